@@ -1,0 +1,198 @@
+Imports Cdatos.clsAltasBajas
+Imports Cdatos.ClsObtenerValor
+Imports clsOtros.ClassOtros
+Imports DevExpress.XtraEditors
+Imports Controles.clsValidaObligatorio
+
+Partial Public Class frmAddGuias
+    Inherits DevExpress.XtraEditors.XtraForm
+
+#Region " Memory Table "
+
+#End Region
+
+
+#Region " Carga "
+    Private Sub LoadDatos()
+        Dim dtsGuia As New DataSet
+        Try
+            Dim StrCliente As String = "SELECT * FROM FAC_GUIAS WHERE CIA_CODIGO='" & m_CompaniaNet.Codigo & "' AND FAC_GUIA_NUMERO='" & txtNroGuia.Text.Trim & "'"
+            dtsGuia = New DataSet
+            dtsGuia = objCdatos.Consultar(StrCliente, 4)
+            If dtsGuia.Tables(0).Rows.Count = 1 Then
+
+                Select Case dtsGuia.Tables(0).Rows(0)("FAC_GUIACONTROL")
+                    Case 0 : chkGuiaControl.CheckState = CheckState.Unchecked
+                    Case 1 : chkGuiaControl.CheckState = CheckState.Checked
+                End Select
+
+                If dtsGuia.Tables(0).Rows(0)("FAC_IMPRESA") = 1 Then btnGuardar.Enabled = False Else btnGuardar.Enabled = True
+
+                Dim StrNumero As String = dtsGuia.Tables(0).Rows(0)("FAC_GUIA_NUMERO").ToString
+                dtpFecha.Text = NSV(dtsGuia.Tables(0).Rows(0)("FAC_FECHA"), "")
+                dtpFechaTraslado.Text = NSV(dtsGuia.Tables(0).Rows(0)("FAC_FECHA_TRASLADO"), "")
+                txtOrdenCompra.Text = NSV(dtsGuia.Tables(0).Rows(0)("FAC_ORDEN_COMPRA"), "")
+                txtNroFactura.Text = NSV(dtsGuia.Tables(0).Rows(0)("GUI_FAC_GENERADA"), "")
+                txtOrdenProduccion.Text = NSV(dtsGuia.Tables(0).Rows(0)("PRO_NUMERO"), "")
+
+                txtCodCliente.Text = NSV(dtsGuia.Tables(0).Rows(0)("CLI_CLIENTE"), "")
+                txtNomCliente.Text = NSV(dtsGuia.Tables(0).Rows(0)("CLI_NOMBRE"), "")
+                txtDireOficina.Text = ObtenerValor.ObtenerValor("CLI_CLIENTES", "CLI_DIRECCION", " CIA_CODIGO='" & m_CompaniaNet.Codigo & "' AND CLI_CLIENTE='" & txtCodCliente.Text.Trim & "'")
+                txtCodDireDespacho.Text = NSV(dtsGuia.Tables(0).Rows(0)("CLI_DIRECCION_DESPACHO"), "")
+                txtNomDireDespacho.Text = ObtenerValor.ObtenerValor("CLI_DIRECCIONES", "CLI_DIRECCION", " CIA_CODIGO='" & m_CompaniaNet.Codigo & "' AND CLI_CODIGO='" & txtCodCliente.Text.Trim & "' AND CLI_CODIGO_DIRECCION=" & txtCodDireDespacho.Text.Trim)
+
+                txtCodTransportista.Text = NSV(dtsGuia.Tables(0).Rows(0)("TRA_CODIGO"), "")
+                txtNomTransportista.Text = ObtenerValor.ObtenerValor("TRA_TRANSPORTISTAS", "TRA_NOMBRE", " CIA_CODIGO='" & m_CompaniaNet.Codigo & "' AND TRA_CODIGO='" & txtCodTransportista.Text.Trim & "'")
+                txtRucEmpresa.Text = ObtenerValor.ObtenerValor("TRA_TRANSPORTISTAS", "TRA_RUC_EMPRESA", " CIA_CODIGO='" & m_CompaniaNet.Codigo & "' AND TRA_CODIGO='" & txtCodTransportista.Text.Trim & "'")
+                txtNroPlaca.Text = ObtenerValor.ObtenerValor("TRA_TRANSPORTISTAS", "TRA_NUMERO_PLACA", " CIA_CODIGO='" & m_CompaniaNet.Codigo & "' AND TRA_CODIGO='" & txtCodTransportista.Text.Trim & "'")
+                txtEmpresaTransporte.Text = ObtenerValor.ObtenerValor("TRA_TRANSPORTISTAS", "TRA_NOMBRE_EMPRESA", " CIA_CODIGO='" & m_CompaniaNet.Codigo & "' AND TRA_CODIGO='" & txtCodTransportista.Text.Trim & "'")
+                txtHoraAtencion.Text = ObtenerValor.ObtenerValor("CLI_DIRECCIONES", "CLI_H_ATENCION", " CIA_CODIGO='" & m_CompaniaNet.Codigo & "' AND CLI_CODIGO='" & txtCodCliente.Text.Trim & "' AND CLI_CODIGO_DIRECCION=" & txtCodDireDespacho.Text.Trim)
+
+                txtCodBodega.Text = NSV(dtsGuia.Tables(0).Rows(0)("BOD_BODEGA"), "")
+                txtNomBodega.Text = ObtenerValor.ObtenerValor("BOD_BODEGAS", "BOD_NOMBRE", " CIA_CODIGO='" & m_CompaniaNet.Codigo & "' AND BOD_BODEGA='" & txtCodBodega.Text.Trim & "'")
+                txtObservacion.Text = NSV(dtsGuia.Tables(0).Rows(0)("FAC_OBSERVACION"), "")
+
+                txtTipoCambio.Text = NZ(dtsGuia.Tables(0).Rows(0)("FAC_TIPOCAMBIO"), 0)
+                txtSubTotalMN.Text = NZ(dtsGuia.Tables(0).Rows(0)("FAC_SUBTOTAL"), 0)
+                txtImpuestoMN.Text = NZ(dtsGuia.Tables(0).Rows(0)("FAC_IMPUESTO"), 0)
+                txtTotalMN.Text = NZ(dtsGuia.Tables(0).Rows(0)("FAC_TOTAL"), 0)
+
+                LoadDetalle(StrNumero)
+
+
+            End If
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+    End Sub
+    Private Sub LoadDetalle(ByVal strNroGuias As String)
+        Dim dtsDetalle As New DataSet
+        Try
+            Dim StrSql As String = "SELECT A.DET_NROITEM,A.INV_CODIGO,A.DET_CANTIDAD,A.UNI_CODIGO,B.UNI_NOMBRE,A.INV_NOMBRE,A.TIPO_PRODUCTO,A.PRO_NUMERO,A.PRO_OC,A.DET_PRECIO,A.DET_TOTAL,A.FAC_TALLA,A.FAC_COLOR,C.COL_NOMBRE,A.INV_PLAZOGARANTIA FROM FAC_DETALLE_GUIA A INNER JOIN UNI_MEDIDA B ON A.UNI_CODIGO=B.UNI_CODIGO LEFT JOIN TIP_COLOR C ON A.FAC_COLOR=C.COL_CODIGO WHERE A.CIA_CODIGO='" & m_CompaniaNet.Codigo & "' AND A.FAC_GUIA_NUMERO='" & strNroGuias & "' ORDER BY A.DET_NROITEM"
+            dtsDetalle = New DataSet
+            dtsDetalle = objCdatos.Consultar(StrSql, 4)
+            CrearTemporalGuia()
+            For i As Integer = 0 To dtsDetalle.Tables(0).Rows.Count - 1
+                TempColumGuia = TempoGuia.NewRow()
+                TempColumGuia("INV_CODIGO") = dtsDetalle.Tables(0).Rows(i)("INV_CODIGO").ToString
+                TempColumGuia("INV_NOMBRE") = dtsDetalle.Tables(0).Rows(i)("INV_NOMBRE").ToString
+                TempColumGuia("UNI_CODIGO") = dtsDetalle.Tables(0).Rows(i)("UNI_CODIGO").ToString
+                TempColumGuia("UNI_NOMBRE") = dtsDetalle.Tables(0).Rows(i)("UNI_NOMBRE").ToString
+
+                TempColumGuia("DET_CANTIDAD") = NZ(dtsDetalle.Tables(0).Rows(i)("DET_CANTIDAD").ToString, 0)
+                TempColumGuia("FAC_TALLA") = NZ(dtsDetalle.Tables(0).Rows(i)("FAC_TALLA").ToString, 0)
+                TempColumGuia("DET_PRECIO") = NZ(dtsDetalle.Tables(0).Rows(i)("DET_PRECIO").ToString, 0)
+                TempColumGuia("DET_TOTAL") = NZ(dtsDetalle.Tables(0).Rows(i)("DET_TOTAL").ToString, 0)
+                TempColumGuia("INV_MODELO") = NZ(dtsDetalle.Tables(0).Rows(i)("INV_PLAZOGARANTIA").ToString, 0)
+
+                TempColumGuia("PRO_NUMERO") = dtsDetalle.Tables(0).Rows(i)("PRO_NUMERO").ToString
+                TempColumGuia("PRO_OC") = dtsDetalle.Tables(0).Rows(i)("PRO_OC").ToString
+                TempColumGuia("TIPO_PRODUCTO") = dtsDetalle.Tables(0).Rows(i)("TIPO_PRODUCTO").ToString
+                TempoGuia.Rows.Add(TempColumGuia)
+            Next
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+    End Sub
+#End Region
+
+#Region "Opciones Controles"
+    Private Sub toolAdicionar_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles toolAdicionar.Click
+        If txtCodCliente.Text = "" Then
+            Msgx.Mensaje("Debe Ingresar el Cliente")
+            Exit Sub
+        End If
+        BuscarArticulos()
+    End Sub
+    Private Sub toolEliminarFila_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles toolEliminarFila.Click
+        Try
+            TempoGuia.Rows.RemoveAt(GridView1.FocusedRowHandle)
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+    End Sub
+#End Region
+
+
+#Region " Botones "
+    Private Sub btnGuardar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGuardar.Click
+        Dim i As Integer = 0
+        Dim dtsGuia As New DataSet
+        ItemsMenores = ""
+        If Not VeriDisponible() Then
+            Msgx.Mensaje("La cantidad del Item(s) " & ItemsMenores & " no tiene(n) Stock para despachar")
+            Exit Sub
+        End If
+        Dim StrGuia As String = "UPDATE FAC_GUIAS SET CLI_CLIENTE='" & txtCodCliente.Text.Trim & "',CLI_NOMBRE='" & txtNomCliente.Text.Trim & "',FAC_ORDEN_COMPRA='" & txtOrdenCompra.Text.Trim & "',BOD_BODEGA='" & txtCodBodega.Text.Trim & "',PRO_NUMERO='" & txtOrdenProduccion.Text.Trim & "',FAC_GUIACONTROL=" & chkGuiaControl.CheckState & ",FAC_SUBTOTAL=" & NZ(txtSubTotalMN.Text.Trim, 0) & ",FAC_IMPUESTO=" & NZ(txtImpuestoMN.Text.Trim, 0) & ",FAC_TOTAL=" & NZ(txtTotalMN.Text.Trim, 0) & ",GUI_FAC_GENERADA='" & txtNroFactura.Text.Trim & "',CLI_DIRECCION_DESPACHO='" & txtCodDireDespacho.Text.Trim & "',TRA_CODIGO='" & txtCodTransportista.Text.Trim & "',FAC_TIPOCAMBIO=" & NZ(txtTipoCambio.Text.Trim, 0) & ",FAC_DIRECCIONDESP='" & txtDireOficina.Text.Trim & "',USR_FECHA_MODIFICACION=SYSDATE,USR_USUARIO_MODIFICACION='" & m_ConeccionNet.CodigoUsuario & "' WHERE CIA_CODIGO='" & m_CompaniaNet.Codigo & "' AND FAC_GUIA_NUMERO='" & txtNroGuia.Text.Trim & "'"
+
+        Dim strPedido As String = "INSERT INTO FAC_GUIAS ( " & _
+                        "CIA_CODIGO, " & _
+                        "FAC_GUIA_NUMERO,FAC_FECHA,FAC_FECHA_TRASLADO,PRO_NUMERO,FAC_OBSERVACION,FAC_ORDEN_COMPRA,BOD_BODEGA,CLI_CLIENTE, " & _
+                        "CLI_NOMBRE,FAC_TIPOCAMBIO,FAC_GUIACONTROL,FAC_SUBTOTAL,FAC_IMPUESTO,FAC_TOTAL,FAC_DIRECCIONDESP, " & _
+                        "VEN_VENDEDOR,FAC_ESTADO,GUI_FAC_GENERADA,CLI_DIRECCION_DESPACHO,TRA_CODIGO,USR_FECHA_INCLUSION,USR_USUARIO_INCLUSION " & _
+                        ") VALUES (" & _
+                          "'" & m_CompaniaNet.Codigo & "'," & _
+                          "'" & txtNroGuia.Text.Trim & "'," & _
+                          "'" & dtpFecha.Text.Trim & "'," & _
+                          "'" & dtpFechaTraslado.Text.Trim & "'," & _
+                          "" & NZ(txtOrdenProduccion.Text.Trim, 0) & "," & _
+                          "'" & txtObservacion.Text.Trim & "'," & _
+                          "'" & txtOrdenCompra.Text.Trim & "'," & _
+                          "'" & txtCodBodega.Text.Trim & "'," & _
+                          "'" & txtCodCliente.Text.Trim & "'," & _
+                          "'" & txtNomCliente.Text.Trim & "'," & _
+                          "" & NZ(txtTipoCambio.Text.Trim, 0) & "," & _
+                          "" & chkGuiaControl.CheckState & "," & _
+                          "" & NZ(txtSubTotalMN.Text.Trim, 0) & "," & _
+                          "" & NZ(txtImpuestoMN.Text.Trim, 0) & "," & _
+                          "" & NZ(txtTotalMN.Text.Trim, 0) & "," & _
+                          "" & "'" & txtDireOficina.Text.Trim & "'" & "," & _
+                          "'01','" & "V" & "','" & txtNroFactura.Text.Trim & "','" & NZ(txtCodDireDespacho.Text.Trim, 0) & "','" & txtCodTransportista.Text.Trim & "',SYSDATE" & _
+                          ",'" & m_ConeccionNet.CodigoUsuario & "')"
+
+        Dim strConsulta As String = "SELECT FAC_GUIA_NUMERO FROM FAC_GUIAS WHERE CIA_CODIGO='" & m_CompaniaNet.Codigo & "' AND FAC_GUIA_NUMERO='" & txtNroGuia.Text.Trim & "'"
+        Try
+            Dim Resultado As Integer
+            dtsGuia = objCdatos.Consultar(strConsulta, 4)
+            If dtsGuia.Tables(0).Rows.Count = 1 Then
+                If ValidaObligatorio.Valida(Me) = 1 Then
+                    Msgx.Mensaje("Verifique los Campos con X")
+                Else
+                    Resultado = objCdatos.Actualizar(StrGuia, 4)
+                    If Resultado = 1 Then
+                        If GuardarDetalle() Then
+                            Msgx.Mensaje("Registro Guardado Exitosamente")
+                            OBJ.LIMPIA(Me)
+                        Else
+                            Msgx.Mensaje("Error al Guardar el Registro")
+                        End If
+                    Else
+                        Msgx.Mensaje("Error al Actualizar el Registro")
+                    End If
+                End If
+            Else
+                If ValidaObligatorio.Valida(Me) = 1 Then
+                    Exit Sub
+                Else
+                    Resultado = objCdatos.Guardar(strPedido, 4)
+                    If Resultado = 1 Then
+
+                        If GuardarDetalle() Then
+                            Msgx.Mensaje("Registro Guardado Exitosamente")
+                            OBJ.LIMPIA(Me)
+                        Else
+                            Msgx.Mensaje("Error al Guardar el Registro")
+                        End If
+                    Else
+                        Msgx.Mensaje("Error al Guardar el Registro")
+                    End If
+                End If
+            End If
+            Me.Dispose()
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+    End Sub
+#End Region
+
+End Class

@@ -1,0 +1,32 @@
+Imports System.Data.OracleClient
+Public Class frmImprimirReportes
+    Public m_str As String = ""
+    Public m_ModificaNro As String = ""
+    Public Property NuevoStr() As String
+        Get
+            Return m_str
+        End Get
+        Set(ByVal Value As String)
+            m_str = Value
+        End Set
+    End Property
+    Public Property ModificaNro() As String
+        Get
+            Return m_ModificaNro
+        End Get
+        Set(ByVal Value As String)
+            m_ModificaNro = Value
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' Runs the query held in NuevoStr, so it must be set before the viewer loads; its first result
+    ''' table replaces the report assigned in the designer.
+    ''' </summary>
+    Private Sub crReporte_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles crReporte.Load
+        Dim da As New OracleDataAdapter(m_str, Variables.cnn)
+        Dim ds As New DataSet
+        da.Fill(ds)
+        crReporte.ReportSource = ds.Tables(0)
+    End Sub
+End Class

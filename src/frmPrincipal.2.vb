@@ -1,0 +1,4 @@
+Partial Public Class frmPrincipal
+    Inherits DevExpress.XtraBars.Ribbon.RibbonForm
+
+End Class

@@ -540,6 +540,12 @@ Module Variables
         Dim BitAgregar As Boolean
         Dim BitEliminar As Boolean
     End Structure
+    Public Enum Sentencia
+        Correcta = 1
+    End Enum
+    Public Enum EnumValidacion
+        [Error] = 1
+    End Enum
 
 
 End Module

@@ -328,7 +328,7 @@ Public Class frmAddEntradas
     Private Sub Editor_ButtonClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles Editor.ButtonClick
         Dim index As Integer = 0
         index = GridView1.FocusedRowHandle
-        Dim F As New clsFind.frmBuscarArticulo
+        Dim F As New frmBuscarArticulo
         F.m_Tablas = "VIS_CONSUL_UNIMEDIDA1"
         F.m_Condicion = "CIA_CODIGO='" & m_CompaniaNet.Codigo & "'"
         F.m_Columnas = "INV_CODIGO,COMPLETO,UNI_NOMBRE,INV_PRECIO, INV_DISPONIBLE,MAR_NOMBRE,MOD_NOMBRE,OTR_NOMBRE,COL_NOMBRE,TAL_NOMBRE"

@@ -4,7 +4,7 @@ Imports clsOtros
 
 
 Public Class frmConInventarios
-    Private objCdatos As New CDatos
+    Private objCdatos As New CDatos.CDatos
     Private cnn As New OracleConnection(objCdatos.cadenaconexion)
     Private curFileName As String
     Public m_BodTipo As String = ""

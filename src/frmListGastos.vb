@@ -4,7 +4,7 @@ Imports Cdatos
 
 Partial Public Class frmListGastos
 
-    Dim objCdatos As New CDatos
+    Dim objCdatos As New CDatos.CDatos
     ''' <summary>
     ''' One connection is shared by every method of the form; each one opens it just before a
     ''' command and closes it right after.

@@ -4,7 +4,7 @@ Imports System.Data.OracleClient
 Imports DevExpress.XtraLayout.Utils
 
 Public Class frmListOperarios
-    Dim objCdatos As New CDatos
+    Dim objCdatos As New CDatos.CDatos
     ''' <summary>
     ''' One connection per form, shared by the load and delete code.
     ''' </summary>

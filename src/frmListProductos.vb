@@ -5,7 +5,7 @@ Imports Cdatos
 Imports clsOtros
 
 Public Class frmListProductos
-    Private objCdatos1 As New CDatos
+    Private objCdatos1 As New CDatos.CDatos
     Private objCdatos As New clsAltasBajas
     Private cnn As New OracleConnection(objCdatos1.cadenaconexion())
     Private curFileName As String

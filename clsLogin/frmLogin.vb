@@ -79,7 +79,7 @@ Public Class frmLogin
             Exit Sub
         End If
         Dim Fila As DataRow = ds.Tables(0).Rows(0)
-        If String.Compare(Fila("USR_CLAVE").ToString, txtClave.Text, StringComparison.OrdinalIgnoreCase) <> 0 Then
+        If Fila("USR_CLAVE").ToString <> txtClave.Text Then
             lblMensaje.Text = "Clave incorrecta"
             txtClave.Text = ""
             txtClave.Focus()

@@ -50,7 +50,7 @@ Module Variables
     Public OBJ As New Controles.Variables
     Public AUTORIZACION As Boolean
 
-    Public CONE_PLANILLA As New OleDbConnection("provider=microsoft.jet.oledb.4.0;data source=\\192.168.0.121\tortelin\Data\PLANILLACVM\Planilla.mdb")
+    Public CONE_PLANILLA As OleDbConnection 'provider=microsoft.jet.oledb.4.0;data source=\\192.168.0.121\tortelin\Data\PLANILLACVM\Planilla.mdb: Mono has no OleDb, and nothing opens this connection
 
     Public m_Compania As TCompania
     Public m_Coneccion As TDatos
@@ -542,9 +542,6 @@ Module Variables
     End Structure
     Public Enum Sentencia
         Correcta = 1
-    End Enum
-    Public Enum EnumValidacion
-        [Error] = 1
     End Enum
 
 

@@ -21,7 +21,7 @@ Public Class frmCambiarClave
         cmd.Parameters.AddWithValue("USR_CODIGO", clsOtros.ClassOtros.m_ConeccionNet.CodigoUsuario)
         ' The password boxes are upper case, as in the login, so the stored password is compared
         ' without regard to case.
-        If String.Compare(Convert.ToString(cmd.ExecuteScalar()), TxtExpress1.Text, StringComparison.OrdinalIgnoreCase) <> 0 Then
+        If Convert.ToString(cmd.ExecuteScalar()) <> TxtExpress1.Text Then
           Msgx.Mensaje("La Clave Actual es incorrecta")
           Exit Sub
         End If

@@ -15,7 +15,7 @@ for t in tests/*/; do
   [ -f "$dll" ] || continue
   ls "$t"/*.vb >/dev/null 2>&1 || continue
   out="$(mktemp)"
-  xvfb-run -a -s "-screen 0 1280x1024x24" mono "$runner" "$dll" -noshadow -parallel none 2>&1 | tee "$out"
+  LANG=es_PE.UTF-8 timeout 1800 xvfb-run -a -s "-screen 0 1280x1024x24" mono "$runner" "$dll" -noshadow -parallel none 2>&1 | tee "$out"
   [ "${PIPESTATUS[0]}" -eq 0 ] || rc=1
   tot=$(grep -oE "Total: [0-9]+, Errors: [0-9]+, Failed: [0-9]+, Skipped: [0-9]+" "$out" | tail -1)
   if [ -n "$tot" ]; then

@@ -1,6 +1,6 @@
 ' Stand-in for Oracle's client (System.Data.OracleClient): OracleCommand runs the program's Oracle SQL on
 ' PostgreSQL through Npgsql (rewritten by OracleSql) and calls package procedures PKG_X.SP_Y as PostgreSQL
-' functions in schema PKG_X, fetching the ref cursors they return (see /work/notes/CONVENTIONS.md).
+' functions in schema PKG_X, fetching the ref cursors they return.
 Imports System.Data.Common
 Imports Npgsql
 

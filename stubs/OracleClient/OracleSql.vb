@@ -28,7 +28,7 @@ Namespace System.Data.OracleClient
                         End If
                         j += 1
                     Loop
-                    If j = i + 1 Then sb.Append("NULL") Else sb.Append(sql, i, Math.Min(j + 1, sql.Length) - i)
+                    If j = i + 1 Then sb.Append(" NULL ") Else sb.Append(sql, i, Math.Min(j + 1, sql.Length) - i)
                     i = j + 1
                 ElseIf c = """"c Then
                     j = sql.IndexOf(""""c, i + 1)

@@ -47,6 +47,14 @@ Public Class OwnLibrariesTests
     End Sub
 
     <Fact>
+    Public Sub TraerDataset_devuelve_las_filas_del_procedimiento_de_paquete()
+        'Como frmSeleccionaEmpresaGuia: la sentencia y el "" del cursor de salida
+        Dim ds As DataSet = New Cdatos.CDatos().TraerDataset("PKG_CONSULTA_ESTANDAR1.SP_LISTAR_ESTANDAR1", 1, "SELECT CIA_CODIGO,CIA_NOMBRE,CIA_DIRECCION FROM CIA_COMPANIAS WHERE CIA_CODIGO='01'", "")
+        Assert.Equal(1, ds.Tables(0).Rows.Count)
+        Assert.Equal("01", ds.Tables(0).Rows(0)("CIA_CODIGO").ToString)
+    End Sub
+
+    <Fact>
     Public Sub NumeroaLetras_escribe_el_importe_con_centimos_sobre_100()
         'Los formularios pasan el total con Format(valor, "###0.00#")
         Dim Letras As New NumeroaLetras
@@ -72,7 +80,7 @@ Public Class OwnLibrariesTests
             Assert.False(Principal.Visible)
             Assert.Equal("", ClassOtros.m_ConeccionNet.CodigoUsuario)
 
-            Control(Of TextBox)(Login, "txtClave").Text = "admin"
+            Control(Of TextBox)(Login, "txtClave").Text = "ADMIN"
             Control(Of Button)(Login, "btnAceptar").PerformClick()
             Assert.Equal("ADMIN", ClassOtros.m_ConeccionNet.CodigoUsuario)
             Assert.Equal("ADMINISTRADOR", ClassOtros.m_ConeccionNet.NombreUsuario)

@@ -19,8 +19,6 @@ Public Class frmCambiarClave
         cnn.Open()
         Dim cmd As New OracleClient.OracleCommand("SELECT USR_CLAVE FROM USR_USUARIOS WHERE USR_CODIGO=:USR_CODIGO", cnn)
         cmd.Parameters.AddWithValue("USR_CODIGO", clsOtros.ClassOtros.m_ConeccionNet.CodigoUsuario)
-        ' The password boxes are upper case, as in the login, so the stored password is compared
-        ' without regard to case.
         If Convert.ToString(cmd.ExecuteScalar()) <> TxtExpress1.Text Then
           Msgx.Mensaje("La Clave Actual es incorrecta")
           Exit Sub

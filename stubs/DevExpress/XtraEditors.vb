@@ -47,6 +47,13 @@ Namespace DevExpress.XtraEditors
             Appearance.ApplyTo(Me)
             MyBase.OnLoad(e)
         End Sub
+
+        ' The program ends its dialogs with Me.Dispose(). Mono's WinForms then leaves the modal loop without
+        ' enabling the forms behind it again, so a dialog still shown is closed first.
+        Protected Overrides Sub Dispose(disposing As Boolean)
+            If disposing AndAlso Modal AndAlso Visible Then Close()
+            MyBase.Dispose(disposing)
+        End Sub
     End Class
 
     Public Class LabelControl

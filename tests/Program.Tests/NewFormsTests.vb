@@ -57,18 +57,18 @@ Public Class NewFormsTests
     End Sub
 
     Private Shared Sub Invocar(ByVal objeto As Object, ByVal metodo As String)
-        objeto.GetType().GetMethod(metodo, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(objeto, New Object() {objeto, EventArgs.Empty})
+        objeto.GetType().GetMethod(metodo, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(objeto, New Object() {Nothing, Nothing})
     End Sub
 
     ''' <summary>
     ''' Runs abrir, which shows a modal dialog. A timer hands each form shown meanwhile to alMostrar
     ''' (posted to the form, so a dialog it opens runs under the same timer) and closes every message
-    ''' box; after 30 s it closes whatever modal form is left, so nothing stays open.
+    ''' box; after 20 s it disposes whatever modal form is left, so nothing stays open.
     ''' </summary>
     Private Shared Sub ConDialogos(ByVal abrir As Action, ByVal alMostrar As Action(Of Form))
         Dim vistos As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form)())
         Dim errores As New List(Of Exception)
-        Dim limite As Date = Date.Now.AddSeconds(30)
+        Dim limite As Date = Date.Now.AddSeconds(20)
         Dim reloj As New Windows.Forms.Timer With {.Interval = 100}
         AddHandler reloj.Tick,
             Sub()
@@ -85,12 +85,12 @@ Public Class NewFormsTests
                                         alMostrar(forma)
                                     Catch ex As Exception
                                         errores.Add(ex)
-                                        forma.Close()
+                                        forma.Dispose()
                                     End Try
                                 End Sub))
                         End If
                     ElseIf Date.Now > limite AndAlso forma.Modal Then
-                        forma.Close()
+                        forma.Dispose()
                     End If
                 Next
             End Sub
@@ -129,7 +129,7 @@ Public Class NewFormsTests
             Assert.Equal(3.512D, CDec(t.Rows(0)(0)))
             Assert.Equal(3.526D, CDec(t.Rows(0)(1)))
         Finally
-            lista.Close()
+            lista.Dispose()
             Ejecutar("DELETE FROM TCA_TIPOS_CAMBIO WHERE TCA_FECHA=:F", "F", dia)
         End Try
     End Sub
@@ -159,7 +159,7 @@ Public Class NewFormsTests
             Dim det = Consultar("SELECT INV_CODIGO,SAL_CANTIDAD FROM SAL_DETALLE WHERE CIA_CODIGO=:C AND SAL_NUMERO=:N ORDER BY INV_CODIGO", "C", Cia, "N", numero)
             Assert.Equal(New String() {"NF-ART-1:3", "NF-ART-2:5"}, det.Rows.Cast(Of DataRow)().Select(Function(r) r(0).ToString() & ":" & CDec(r(1)).ToString("0")).ToArray())
         Finally
-            lista.Close()
+            lista.Dispose()
             Ejecutar("DELETE FROM SAL_DETALLE WHERE CIA_CODIGO=:C AND SAL_NUMERO=:N", "C", Cia, "N", numero)
             Ejecutar("DELETE FROM SAL_SALIDAS WHERE CIA_CODIGO=:C AND SAL_NUMERO=:N", "C", Cia, "N", numero)
         End Try
@@ -188,6 +188,7 @@ Public Class NewFormsTests
                                 Clic(f, "btnAdicionar")
                                 filas = DirectCast(DirectCast(Ctl(f, "grd"), DevExpress.XtraGrid.GridControl).DataSource, DataTable).Rows.Count
                                 Clic(f, "btnSalir")
+                                Assert.True(f.IsDisposed, "Salir no cierra el seguimiento tras adicionar")
                             ElseIf TypeOf f Is frmAddDatosProcesos Then
                                 Assert.Equal("TROQUELADO NF", Ctl(f, "txtNombre").Text)
                                 DirectCast(Ctl(f, "cboMaquina"), DevExpress.XtraEditors.LookUpEdit).EditValue = "M1"
@@ -201,7 +202,7 @@ Public Class NewFormsTests
             Assert.Equal(1, t.Rows.Count)
             Assert.Equal(120D, CDec(t.Rows(0)(0)))
         Finally
-            lista.Close()
+            lista.Dispose()
             Ejecutar("DELETE FROM PRO_SEGPROCESOS WHERE CIA_CODIGO=:C AND PRO_CODIGO=:P", "C", Cia, "P", Proceso)
             Ejecutar("DELETE FROM PRO_PROFORMAS WHERE CIA_CODIGO=:C AND PRO_NUMERO=:N", "C", Cia, "N", Orden)
             Ejecutar("DELETE FROM PRO_PROCESOS WHERE CIA_CODIGO=:C AND PRO_CODIGO=:P", "C", Cia, "P", Proceso)

@@ -154,7 +154,10 @@ Public Module Usuario
             If TypeOf c Is ToolStrip Then items.AddRange(Elementos(DirectCast(c, ToolStrip).Items))
             If c.ContextMenuStrip IsNot Nothing Then items.AddRange(Elementos(c.ContextMenuStrip.Items))
             Dim item = items.FirstOrDefault(Function(i) i.Text = texto)
-            If item IsNot Nothing Then
+            If TypeOf item Is ToolStripDropDownButton Then
+                DirectCast(item, ToolStripDropDownButton).ShowDropDown()
+                Return
+            ElseIf item IsNot Nothing Then
                 item.PerformClick()
                 Return
             End If

@@ -60,8 +60,11 @@ CREATE TABLE VEN_VENDEDORES (
     USR_FECHA_INCLUSION timestamp, USR_USUARIO_INCLUSION varchar, USR_FECHA_MODIFICACION timestamp, USR_USUARIO_MODIFICACION varchar
 );
 
+-- Codes the forms number as MAX(code)+1 order as numbers ('10' after '9'), so the next code stays free past 9.
+CREATE COLLATION codigo_numerico (provider = icu, locale = 'und-u-kn-true');
+
 CREATE TABLE TIP_TIPO_PAGO (
-    FAC_TIPOPAGO varchar PRIMARY KEY, FAC_NOMBRETIPOPAGO varchar,
+    FAC_TIPOPAGO varchar COLLATE codigo_numerico PRIMARY KEY, FAC_NOMBRETIPOPAGO varchar,
     USR_FECHA_INCLUSION timestamp, USR_USUARIO_INCLUSION varchar, USR_FECHA_MODIFICACION timestamp, USR_USUARIO_MODIFICACION varchar
 );
 
@@ -126,7 +129,7 @@ CREATE TABLE FAM_FAMILIAS (
 );
 
 CREATE TABLE UNI_MEDIDA (
-    CIA_CODIGO varchar, UNI_CODIGO varchar, UNI_NOMBRE varchar,
+    CIA_CODIGO varchar, UNI_CODIGO varchar COLLATE codigo_numerico, UNI_NOMBRE varchar,
     USR_FECHA_INCLUSION timestamp, USR_USUARIO_INCLUSION varchar, USR_FECHA_MODIFICACION timestamp, USR_USUARIO_MODIFICACION varchar,
     PRIMARY KEY (CIA_CODIGO, UNI_CODIGO)
 );
@@ -134,23 +137,23 @@ CREATE TABLE UNI_MEDIDA (
 -- Article attributes. Their codes are text like the INV_INVENTARIO columns that hold them (INV_TALLA, INV_MARCA,
 -- INV_COLOR, INV_MODELO, INV_OTROS1), which the lists join to them.
 CREATE TABLE TIP_TALLA (
-    TAL_CODIGO varchar PRIMARY KEY, TAL_NOMBRE varchar,
+    TAL_CODIGO varchar COLLATE codigo_numerico PRIMARY KEY, TAL_NOMBRE varchar,
     USR_FECHA_INCLUSION timestamp, USR_USUARIO_INCLUSION varchar, USR_FECHA_MODIFICACION timestamp, USR_USUARIO_MODIFICACION varchar
 );
 CREATE TABLE TIP_MARCA (
-    MAR_CODIGO varchar PRIMARY KEY, MAR_NOMBRE varchar,
+    MAR_CODIGO varchar COLLATE codigo_numerico PRIMARY KEY, MAR_NOMBRE varchar,
     USR_FECHA_INCLUSION timestamp, USR_USUARIO_INCLUSION varchar, USR_FECHA_MODIFICACION timestamp, USR_USUARIO_MODIFICACION varchar
 );
 CREATE TABLE TIP_COLOR (
-    COL_CODIGO varchar PRIMARY KEY, COL_NOMBRE varchar,
+    COL_CODIGO varchar COLLATE codigo_numerico PRIMARY KEY, COL_NOMBRE varchar,
     USR_FECHA_INCLUSION timestamp, USR_USUARIO_INCLUSION varchar, USR_FECHA_MODIFICACION timestamp, USR_USUARIO_MODIFICACION varchar
 );
 CREATE TABLE TIP_MODELO (
-    MOD_CODIGO varchar PRIMARY KEY, MOD_NOMBRE varchar,
+    MOD_CODIGO varchar COLLATE codigo_numerico PRIMARY KEY, MOD_NOMBRE varchar,
     USR_FECHA_INCLUSION timestamp, USR_USUARIO_INCLUSION varchar, USR_FECHA_MODIFICACION timestamp, USR_USUARIO_MODIFICACION varchar
 );
 CREATE TABLE TIP_OTROS1 (
-    OTR_CODIGO varchar PRIMARY KEY, OTR_NOMBRE varchar,
+    OTR_CODIGO varchar COLLATE codigo_numerico PRIMARY KEY, OTR_NOMBRE varchar,
     USR_FECHA_INCLUSION timestamp, USR_USUARIO_INCLUSION varchar, USR_FECHA_MODIFICACION timestamp, USR_USUARIO_MODIFICACION varchar
 );
 
@@ -272,7 +275,7 @@ CREATE TABLE COM_COMPRAS (
     CIA_CODIGO varchar, COM_SECUENCIA numeric, CXP_SERIE varchar, COM_NUMERO varchar, COM_FECHA timestamp,
     PRO_CODIGO varchar, PRO_NOMBRE varchar, COM_OBSERVACION varchar, COM_SUBTOTAL numeric, COM_DESCUENTO numeric,
     COM_IMPUESTO numeric, COM_TOTAL numeric, COM_SALDO numeric, COM_FECHAVENCIMIENTO timestamp, COM_MONEDA varchar,
-    COM_TIPOCAMBIO numeric, CXP_TIPO_DOCUMENTO varchar, COM_ESTADO varchar,
+    COM_TIPOCAMBIO numeric, CXP_TIPO_DOCUMENTO varchar, COM_ESTADO varchar DEFAULT 'V', -- V valid, A voided (the insert leaves it out)
     USR_FECHA_INCLUSION timestamp, USR_USUARIO_INCLUSION varchar, USR_FECHA_MODIFICACION timestamp, USR_USUARIO_MODIFICACION varchar,
     PRIMARY KEY (CIA_CODIGO, COM_SECUENCIA)
 );
@@ -346,6 +349,17 @@ END $$;
 CREATE TRIGGER SAL_DETALLE_STOCK AFTER INSERT OR UPDATE OR DELETE ON SAL_DETALLE
     FOR EACH ROW EXECUTE FUNCTION INV_ACUMULA_SALIDA();
 
+-- A physical count (frmAddInventarioFisico) writes the counted stock into INV_CANT_INICIAL: the movements
+-- so far are in that count, so they are counted again from zero.
+CREATE FUNCTION INV_CONTEO() RETURNS trigger LANGUAGE plpgsql AS $$
+BEGIN
+    NEW.INV_ENT_ACUM := 0;
+    NEW.INV_SAL_ACUM := 0;
+    RETURN NEW;
+END $$;
+CREATE TRIGGER INV_INVENTARIO_CONTEO BEFORE UPDATE OF INV_CANT_INICIAL ON INV_INVENTARIO
+    FOR EACH ROW EXECUTE FUNCTION INV_CONTEO();
+
 CREATE TABLE INV_TRANSFORMACION (
     CIA_CODIGO varchar, TRA_NUMERO numeric, TRA_FECHA timestamp, TRA_MES varchar, INV_CODIGO varchar, INV_NOMBRE varchar,
     USR_FECHA_INCLUSION timestamp, USR_USUARIO_INCLUSION varchar, USR_FECHA_MODIFICACION timestamp, USR_USUARIO_MODIFICACION varchar,
@@ -417,7 +431,8 @@ CREATE TABLE FAC_GUIAS (
 CREATE TABLE FAC_DETALLE_GUIA (
     CIA_CODIGO varchar, FAC_GUIA_NUMERO varchar, DET_NROITEM numeric, INV_CODIGO varchar, INV_NOMBRE varchar, UNI_CODIGO varchar,
     DET_CANTIDAD numeric, DET_PRECIO numeric, DET_TOTAL numeric, PRO_NUMERO numeric, PRO_OC varchar, TIPO_PRODUCTO varchar,
-    FAC_TALLA numeric, FAC_COLOR varchar, INV_PLAZOGARANTIA numeric
+    -- default 0: the control-note print (R11) groups and compares on them, and the delivery-note form does not write them
+    FAC_TALLA numeric DEFAULT 0, FAC_COLOR varchar, INV_PLAZOGARANTIA numeric DEFAULT 0
 );
 
 -- Scratch table of the control-note / size reports (frmConInventariosxTallaPT, frmImpReporte R11): the
@@ -490,7 +505,8 @@ CREATE TABLE CXC_DETALLE (
 );
 
 -- Read by report option 10 (frmImpReporte R21); nothing in the program fills it or names its columns.
-CREATE TABLE TMP_SALDOSXBOBINA ();
+-- One column, the reel width SaldosxBobina loops over: a result with no columns gives the report no table.
+CREATE TABLE TMP_SALDOSXBOBINA (INV_ANCHO numeric);
 
 ------------------------------------------------------------------------------------------------
 -- Views

@@ -101,9 +101,12 @@ INSERT INTO TIP_TIPO_MONEDA (TIP_TIPO_MONEDA, TIP_NOMBRETIPOMONEDA) VALUES
 ('S', 'NUEVOS SOLES'),
 ('D', 'DOLARES');
 
--- Stock movement types the forms write: ENT quick receipt, SAL quick issue, SAV sale, ENTA return of a cancelled invoice.
+-- Stock movement types the forms write: ENT quick receipt, SAL quick issue, SAV sale, ENTA return of a cancelled invoice,
+-- ECOMN/ECOME receipt of a purchase order in soles/dollars.
 INSERT INTO INV_TIPOMOVINVENTARIO (TIP_CODIGO, TIP_DESCRIPCION, TIP_TIPO, USR_FECHA_INCLUSION, USR_USUARIO_INCLUSION) VALUES
 ('ENT', 'ENTRADA', 'E', LOCALTIMESTAMP(0), 'ADMIN'),
 ('SAL', 'SALIDA', 'S', LOCALTIMESTAMP(0), 'ADMIN'),
 ('SAV', 'SALIDA POR VENTA', 'S', LOCALTIMESTAMP(0), 'ADMIN'),
-('ENTA', 'ENTRADA POR ANULACION', 'E', LOCALTIMESTAMP(0), 'ADMIN');
+('ENTA', 'ENTRADA POR ANULACION', 'E', LOCALTIMESTAMP(0), 'ADMIN'),
+('ECOMN', 'ENTRADA POR COMPRA M.N.', 'E', LOCALTIMESTAMP(0), 'ADMIN'),
+('ECOME', 'ENTRADA POR COMPRA M.E.', 'E', LOCALTIMESTAMP(0), 'ADMIN');

@@ -61,7 +61,8 @@ Partial Public Class frmAddGuias
             ' Each row whose DET_CANTIDAD exceeds INV_DISPONIBLE sets the result to False and
             ' appends its code to ItemsMenores. True is set only on the first row, so the result
             ' is True only when no row exceeds its stock. With an empty table the result is False.
-            If TempColumGuia.Table.Rows(I)("DET_CANTIDAD") > TempColumGuia.Table.Rows(I)("INV_DISPONIBLE") Then
+            ' Lines loaded from a saved note carry no stock figure and are not checked.
+            If Not IsDBNull(TempColumGuia.Table.Rows(I)("INV_DISPONIBLE")) AndAlso TempColumGuia.Table.Rows(I)("DET_CANTIDAD") > TempColumGuia.Table.Rows(I)("INV_DISPONIBLE") Then
                 VeriDisponible = False
                 ItemsMenores = ItemsMenores & " " & TempColumGuia.Table.Rows(I)("INV_CODIGO")
             ElseIf I = 0 Then
@@ -92,7 +93,7 @@ Partial Public Class frmAddGuias
         ' still opens.
         Try
             strCodProducto = dtRow(0)
-            strNomProducto = dtRow(3)
+            strNomProducto = dtRow(1)
         Catch ex As Exception
             strCodProducto = ""
             strNomProducto = ""
@@ -118,8 +119,7 @@ Partial Public Class frmAddGuias
             frmAddSeleccionarLote.m_NomProducto = dtRow("INV_NOMBRE")
             frmAddSeleccionarLote.Text = "Selecciona Informacion del Lote"
             frmAddSeleccionarLote.ShowDialog()
-            ' The value goes into TempColumGuia, the row last assigned, not into dtRow.
-            TempColumGuia("DET_CANTIDAD") = RetornaSeccionLote
+            dtRow("DET_CANTIDAD") = RetornaSeccionLote
         Catch ex As Exception
         End Try
     End Sub

@@ -178,9 +178,9 @@ Public Class frmAddClientesDireDespacho
         Dim ds As New DataSet
         Dim sql As String
         Try
-            sql = "SELECT * FROM  CLI_DIRECCIONES WHERE A.CIA_CODIGO='" & m_CompaniaNet.Codigo & "'" _
+            sql = "SELECT * FROM  CLI_DIRECCIONES A INNER JOIN CLI_CLIENTES B ON A.CIA_CODIGO=B.CIA_CODIGO AND A.CLI_CODIGO=B.CLI_CLIENTE WHERE A.CIA_CODIGO='" & m_CompaniaNet.Codigo & "'" _
                 & " AND CLI_CODIGO='" & SqlTexto(txtCodigoCliente.Text.Trim) & "'" _
-                & " AND CLI_CODIGO_DIRECCION="
+                & " AND CLI_CODIGO_DIRECCION=" & SqlNumero(txtCodigo.Text)
             ds = New DataSet
             ds = objCdatos.Consultar(sql, 4)
             If ds.Tables(0).Rows.Count = 1 Then

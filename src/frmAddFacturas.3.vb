@@ -189,12 +189,12 @@ Partial Public Class frmAddFacturas
                     "FAC_ORDEN_COMPRA='" & SqlTexto(txtOrdenCompra.Text.Trim) & "'," & _
                     "BOD_BODEGA='" & SqlTexto(txtCodBodega.Text.Trim) & "'," & _
                     "FAC_INCLUYEIGV=" & chkIncluyeIGV.CheckState & "," & _
-                    "FAC_ESDECREDITO=" & SqlNumero(txtPlazoenDias.Text.Trim) & "," & _
+                    "FAC_ESDECREDITO=" & SqlNumero(NZ(txtPlazoenDias.Text.Trim, 0)) & "," & _
                     "FAC_TIPO_DOCUMENTO='" & SqlTexto(cboTipoDoc.EditValue) & "',FAC_NOAFECTAINV=" & chkNoAfectaInventario.CheckState & "," & _
                     "FAC_NUM_GUIA='" & SqlTexto(txtNroGuia.Text.Trim) & "'," & _
                     "FAC_MONEDA='" & SqlTexto(txtCodMoneda.Text.Trim) & "'," & _
                     "FAC_FORMAPAGO='" & SqlTexto(txtCodFormaPago.Text.Trim) & "'," & _
-                    "PRO_NUMERO=" & SqlNumero(txtOrdenProduccion.Text) & "," & _
+                    "PRO_NUMERO=" & SqlNumero(NZ(txtOrdenProduccion.Text.Trim, 0)) & "," & _
                     "FAC_OBSERVACION='" & SqlTexto(txtObservacion.Text) & "'," & _
                     "FAC_DIRECCION='" & SqlTexto(txtDireOficina.Text.Trim) & "'," & _
                     "FAC_MONTOLETRAS='" & SqlTexto(txtMontoEnLetras.Text.Trim) & "'" & _

@@ -38,7 +38,7 @@ Partial Public Class frmAddGuias
                 txtCodCliente.Text = NSV(dtsGuia.Tables(0).Rows(0)("CLI_CLIENTE"), "")
                 txtNomCliente.Text = NSV(dtsGuia.Tables(0).Rows(0)("CLI_NOMBRE"), "")
                 txtDireOficina.Text = ObtenerValor.ObtenerValor("CLI_CLIENTES", "CLI_DIRECCION", " CIA_CODIGO='" & m_CompaniaNet.Codigo & "' AND CLI_CLIENTE='" & txtCodCliente.Text.Trim & "'")
-                txtCodDireDespacho.Text = NSV(dtsGuia.Tables(0).Rows(0)("CLI_DIRECCION_DESPACHO"), "")
+                txtCodDireDespacho.Text = NZ(dtsGuia.Tables(0).Rows(0)("CLI_DIRECCION_DESPACHO"), 0)
                 txtNomDireDespacho.Text = ObtenerValor.ObtenerValor("CLI_DIRECCIONES", "CLI_DIRECCION", " CIA_CODIGO='" & m_CompaniaNet.Codigo & "' AND CLI_CODIGO='" & txtCodCliente.Text.Trim & "' AND CLI_CODIGO_DIRECCION=" & txtCodDireDespacho.Text.Trim)
 
                 txtCodTransportista.Text = NSV(dtsGuia.Tables(0).Rows(0)("TRA_CODIGO"), "")

@@ -123,6 +123,7 @@ Public Class frmAddTipoMovimiento
             If dts.Tables(0).Rows.Count = 1 Then
                 Me.txtCodigo.Text = NSV(dts.Tables(0).Rows(0).Item("TIP_CODIGO"), "")
                 Me.txtNombre.Text = NSV(dts.Tables(0).Rows(0).Item("TIP_DESCRIPCION"), "")
+                If NSV(dts.Tables(0).Rows(0).Item("TIP_TIPO"), "") = "S" Then Me.rdTipo.SelectedIndex = 1
 
             End If
 

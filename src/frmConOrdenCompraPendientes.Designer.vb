@@ -540,7 +540,7 @@ Partial Class frmConOrdenCompraPendientes
         'GridColumn17
         '
         Me.GridColumn17.Caption = "Total"
-        Me.GridColumn17.FieldName = "ORD_TOTAL"
+        Me.GridColumn17.FieldName = "ORD_TOTALD"
         Me.GridColumn17.Name = "GridColumn17"
         Me.GridColumn17.OptionsFilter.AutoFilterCondition = DevExpress.XtraGrid.Columns.AutoFilterCondition.Contains
         Me.GridColumn17.Visible = True

@@ -225,7 +225,8 @@ Public Class frmConOrdenCompraPendientes
                     TempColum("INV_CODIGO") = ds.Tables(0).Rows(i)("INV_CODIGO").ToString
                     TempColum("INV_NOMBRE") = ds.Tables(0).Rows(i)("INV_NOMBRE").ToString
                     TempColum("ORD_CANTIDAD") = Variables.NZ(ds.Tables(0).Rows(i)("ORD_CANTIDAD"), 0)
-                    TempColum("ORD_COSTO") = Variables.NZ(ds.Tables(0).Rows(i)("ORD_COSTO").ToString, 0)
+                    ' D.ORD_COSTO, the line cost, comes second to A.ORD_COSTO, so the adapter names it ORD_COSTO1.
+                    TempColum("ORD_COSTO") = Variables.NZ(ds.Tables(0).Rows(i)("ORD_COSTO1").ToString, 0)
                     TempColum("ORD_TOTALD") = Variables.NZ(ds.Tables(0).Rows(i)("ORD_TOTALD").ToString, 0)
                     TempColum("ORD_NOTAS") = ds.Tables(0).Rows(i)("ORD_NOTAS").ToString
                 End If

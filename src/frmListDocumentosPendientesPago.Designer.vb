@@ -332,7 +332,7 @@ Partial Class frmListDocumentosPendientesPago
         'GridColumn10
         '
         Me.GridColumn10.Caption = "Estado"
-        Me.GridColumn10.FieldName = "FAC_ESTADO"
+        Me.GridColumn10.FieldName = "CXC_ESTADO"
         Me.GridColumn10.Name = "GridColumn10"
         Me.GridColumn10.OptionsFilter.AutoFilterCondition = DevExpress.XtraGrid.Columns.AutoFilterCondition.Contains
         Me.GridColumn10.Visible = True

@@ -152,6 +152,7 @@ Public Class frmListEntradas
                         frmAddEntradasPT.ShowDialog()
 
                 End Select
+                CargarDatos()
 
             Case "Editar"
                 EditarEnt()

@@ -215,7 +215,7 @@ Public Class frmListEstadoCuenta
         End Try
     End Sub
     Private Sub rptImprimir()
-        Dim row As DataRow = Me.GridView1.GetDataRow(Me.GridView1.FocusedRowHandle)
+        Dim row As DataRow = Me.GridView4.GetDataRow(Me.GridView4.FocusedRowHandle)
         Dim path As String = Application.StartupPath
         Try
             ' A new report form is created on each call, so nothing set here carries over to the

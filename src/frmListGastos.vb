@@ -126,7 +126,7 @@ Partial Public Class frmListGastos
         If (row.Item("COM_ESTADO").ToString = "A") Then
             Rpta = MsgBox("Esta seguro de eliminar el registro?", MsgBoxStyle.OkCancel, "Mensaje")
             If Rpta = MsgBoxResult.Ok Then
-                EliminarDatos(row.Item(0).ToString)
+                EliminarDatos(row.Item(1).ToString)
                 CargarDatos()
             End If
         Else
@@ -147,7 +147,7 @@ Partial Public Class frmListGastos
         Try
 
             Dim frm As New frmImpReporte
-            If row.Item("COM_TIPO_DOCUMENTO") = "NV" Then
+            If row.Item("CXP_TIPO_DOCUMENTO") = "NV" Then
                 frm.m_NroReporte = 24
             Else
                 frm.m_NroReporte = 3

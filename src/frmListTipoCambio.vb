@@ -42,9 +42,7 @@ Public Class frmListTipoCambio
 
             strSQL = "DELETE TCA_TIPOS_CAMBIO WHERE TCA_FECHA=:fecha"
             Dim com As New OracleCommand(strSQL, cnn)
-            ' The date arrives as text made by DataRow ToString, so the match relies on Oracle
-            ' converting it back to TCA_FECHA's type.
-            com.Parameters.AddWithValue("fecha", strCodigo)
+            com.Parameters.AddWithValue("fecha", CDate(strCodigo))
             cnn.Open()
             com.ExecuteNonQuery()
             cnn.Close()

@@ -13,7 +13,7 @@ Public Class frmListTipoMovimiento
         ' The dialog reads these fields when it opens, so they must be set before ShowDialog; the
         ' list reloads however the dialog was closed.
         frmAddTipoMovimiento.m_NuevoModifica = "N"
-        frmAddTipoMovimiento.Text = "Adiciona " & frmPrincipal.btnFamilias.Caption
+        frmAddTipoMovimiento.Text = "Adiciona " & frmPrincipal.btnTipoMovimiento.Caption
         frmAddTipoMovimiento.ShowDialog()
         CargarDatos()
     End Sub
@@ -67,7 +67,7 @@ Public Class frmListTipoMovimiento
         Select Case e.Link.Caption
             Case "Nuevo"
                 frmAddTipoMovimiento.m_NuevoModifica = "N"
-                frmAddTipoMovimiento.Text = "Adiciona " & frmPrincipal.btnFamilias.Caption
+                frmAddTipoMovimiento.Text = "Adiciona " & frmPrincipal.btnTipoMovimiento.Caption
                 frmAddTipoMovimiento.ShowDialog()
                 CargarDatos()
             Case "Editar"
@@ -120,7 +120,7 @@ Public Class frmListTipoMovimiento
         Try
             frmAddTipoMovimiento.m_NuevoModifica = "E"
             frmAddTipoMovimiento.m_ModificaNro = id
-            frmAddTipoMovimiento.Text = "Editar " & frmPrincipal.btnFamilias.Caption
+            frmAddTipoMovimiento.Text = "Editar " & frmPrincipal.btnTipoMovimiento.Caption
             frmAddTipoMovimiento.ShowDialog()
             CargarDatos()
         Catch ex As Exception

@@ -9,7 +9,7 @@ Public Class frmListTipoPago
     Dim curFileName As String
     Private Sub toolAdiciona_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles toolAdiciona.Click
         frmAddTipoPago.m_NuevoModifica = "N"
-        frmAddTipoPago.Text = "Adiciona " & frmPrincipal.btnFamilias.Caption
+        frmAddTipoPago.Text = "Adiciona " & frmPrincipal.btnTipoPago.Caption
         ' ShowDialog blocks, so the reload runs only after the dialog closes.
         frmAddTipoPago.ShowDialog()
         CargarDatos()
@@ -74,7 +74,7 @@ Public Class frmListTipoPago
         Select Case e.Link.Caption
             Case "Nuevo"
                 frmAddTipoPago.m_NuevoModifica = "N"
-                frmAddTipoPago.Text = "Adiciona " & frmPrincipal.btnFamilias.Caption
+                frmAddTipoPago.Text = "Adiciona " & frmPrincipal.btnTipoPago.Caption
                 frmAddTipoPago.ShowDialog()
                 CargarDatos()
 

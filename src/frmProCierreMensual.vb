@@ -134,11 +134,30 @@ Public Class frmProCierreMensual
         If txtCodBodega.Text = "" Then
             Msgx.Mensaje(" Debe Escoger la bodega ")
         Else
-            If MsgBox("Se realizara el Cierre Mensual para el mes de ", MsgBoxStyle.YesNo, "Mensaje") = MsgBoxResult.Yes Then
-
+            If MsgBox("Se realizara el Cierre Mensual para el mes de " & txtMesProceso.Text, MsgBoxStyle.YesNo, "Mensaje") = MsgBoxResult.Yes Then
+                ' The company's working month (YYYYMM) moves on to the next month.
+                Dim Siguiente As String = Format(DateSerial(Val(Mid(m_CompaniaNet.PeriodoNet, 1, 4)), Val(Mid(m_CompaniaNet.PeriodoNet, 5, 2)) + 1, 1), "yyyyMM")
+                Try
+                    Using cnn As New OracleClient.OracleConnection(New Cdatos.CDatos().cadenaconexion)
+                        Dim cmd As New OracleClient.OracleCommand("UPDATE CIA_COMPANIAS SET CIA_PERIODO=:PERIODO WHERE CIA_CODIGO=:CIA_CODIGO", cnn)
+                        cmd.Parameters.AddWithValue("PERIODO", Siguiente)
+                        cmd.Parameters.AddWithValue("CIA_CODIGO", m_CompaniaNet.Codigo)
+                        cnn.Open()
+                        cmd.ExecuteNonQuery()
+                    End Using
+                    m_CompaniaNet.PeriodoNet = Siguiente
+                    frmPrincipal.barMes.Caption = String.Format("   Mes Proceso: {0}   ", m_CompaniaNet.PeriodoNet)
+                    Me.Close()
+                Catch ex As Exception
+                    MsgBox(ex.Message)
+                End Try
             End If
         End If
 
+    End Sub
+
+    Private Sub btnMesProceso_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMesProceso.Click
+        txtMesProceso.Text = m_CompaniaNet.PeriodoNet
     End Sub
 
 End Class

@@ -513,7 +513,9 @@ Namespace DevExpress.XtraEditors
                 Controls.Add(r)
             Next
             ResumeLayout()
-            If _selectedIndex < 0 AndAlso n > 0 Then SelectedIndex = 0 Else Marcar()
+            ' The first item is selected from the start (its Value is Nothing, like EditValue): no change to announce.
+            If _selectedIndex < 0 AndAlso n > 0 Then _selectedIndex = 0
+            Marcar()
         End Sub
 
         Private Sub Marcar()

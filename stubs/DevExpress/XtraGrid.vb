@@ -643,7 +643,8 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public Sub BestFitColumns()
             Dim t = Tabla
             If t Is Nothing Then Return
-            For Each col As DataGridViewColumn In t.Columns
+            ' A column's new Width rebuilds the shown columns: go through a copy.
+            For Each col As DataGridViewColumn In t.Columns.Cast(Of DataGridViewColumn)().ToList()
                 Dim c = TryCast(col.Tag, GridColumn)
                 If c Is Nothing Then Continue For
                 Dim ancho = TextRenderer.MeasureText(col.HeaderText, t.Font).Width + 24

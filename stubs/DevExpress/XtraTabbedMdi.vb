@@ -27,8 +27,17 @@ Namespace DevExpress.XtraTabbedMdi
             Set(value As Form)
                 _mdiParent = value
                 If value IsNot Nothing Then value.IsMdiContainer = True
+                If value IsNot Nothing Then AddHandler value.MdiChildActivate, AddressOf Hija_Activada
             End Set
         End Property
+
+        ''' <summary>A tab page holds its child at the whole area: a docked MDI window would resize against the MDI area without end under Mono.</summary>
+        Private Sub Hija_Activada(sender As Object, e As EventArgs)
+            Dim hija = _mdiParent.ActiveMdiChild
+            If hija Is Nothing OrElse hija.Dock = DockStyle.None Then Return
+            hija.Dock = DockStyle.None
+            hija.WindowState = FormWindowState.Maximized
+        End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub

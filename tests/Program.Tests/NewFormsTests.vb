@@ -250,7 +250,7 @@ Public Class NewFormsTests
 
     <Fact>
     Public Sub SelectFormatImp_second_format_prints_the_invoice_with_rptFacturaF1()
-        Const Factura As String = "NF-F1-0001"
+        Const Factura As String = "9990101"
         Ejecutar("DELETE FROM FAC_DETALLE WHERE CIA_CODIGO=:C AND FAC_NUMERO=:N", "C", Cia, "N", Factura)
         Ejecutar("DELETE FROM FAC_FACTURAS WHERE CIA_CODIGO=:C AND FAC_NUMERO=:N", "C", Cia, "N", Factura)
         Ejecutar("INSERT INTO FAC_FACTURAS (CIA_CODIGO,FAC_NUMERO,FAC_FECHA,CLI_NOMBRE,FAC_TIPO_DOCUMENTO,FAC_TOTAL) VALUES (:C,:N,:F,'CLIENTE NF','FA',10)",

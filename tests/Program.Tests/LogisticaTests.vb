@@ -1,0 +1,456 @@
+Imports System.Data.OracleClient
+Imports PRD_ORDENTRABAJO
+Imports Xunit
+
+''' <summary>Purchasing and stock jobs (Trasacciones > Logistica, the product list and Configuracion), run from
+''' the main window as a user does. The supplier and the articles belong to other jobs, so they are made with SQL.</summary>
+Public Class LogisticaTests
+    Implements IDisposable
+
+    Private Const Proveedor As String = "LOGC-PRV"
+    ' Digits only: the product form numbers new codes as MAX(INV_CODIGO)+1.
+    Private Const ArticuloA As String = "9300001"
+    Private Const ArticuloB As String = "9300002"
+
+    Public Sub New()
+        Sql("INSERT INTO PRO_PROVEEDOR (CIA_CODIGO,PRO_CODIGO,PRO_NOMBRE,PRO_DIRECCION,PRO_CONDICION,PRO_DIASCREDITO) " &
+            "VALUES ('01',:cod,'PROVEEDOR LOGISTICA','AV. PRUEBA 1','1',30) ON CONFLICT DO NOTHING", "cod", Proveedor)
+        For Each codigo In {ArticuloA, ArticuloB}
+            Sql("INSERT INTO INV_INVENTARIO (CIA_CODIGO,INV_CODIGO,INV_NOMBRE,UNI_CODIGO,BOD_TIPO,INV_PRECIO,INV_CANT_INICIAL) " &
+                "VALUES ('01',:cod,:nom,'01',0,5,0) ON CONFLICT DO NOTHING", "cod", codigo, "nom", "ARTICULO " & codigo)
+        Next
+    End Sub
+
+    ''' <summary>After each test: takes away the supplier, its orders, the articles and every movement of them.</summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Sql("DELETE FROM ORD_ORDEN_DETALLE WHERE CIA_CODIGO='01' AND ORD_NUMERO IN (SELECT ORD_NUMERO FROM ORD_ORDEN_COMPRA WHERE CIA_CODIGO='01' AND PRO_CODIGO=:p)", "p", Proveedor)
+        Sql("DELETE FROM ORD_ORDEN_COMPRA WHERE CIA_CODIGO='01' AND PRO_CODIGO=:p", "p", Proveedor)
+        Sql("DELETE FROM ENT_ENTRADAS WHERE CIA_CODIGO='01' AND ENT_NUMERO IN (SELECT ENT_NUMERO FROM ENT_DETALLE WHERE CIA_CODIGO='01' AND INV_CODIGO IN (:a,:b))", "a", ArticuloA, "b", ArticuloB)
+        Sql("DELETE FROM SAL_SALIDAS WHERE CIA_CODIGO='01' AND SAL_NUMERO IN (SELECT SAL_NUMERO FROM SAL_DETALLE WHERE CIA_CODIGO='01' AND INV_CODIGO IN (:a,:b))", "a", ArticuloA, "b", ArticuloB)
+        Sql("DELETE FROM ENT_DETALLE WHERE CIA_CODIGO='01' AND INV_CODIGO IN (:a,:b)", "a", ArticuloA, "b", ArticuloB)
+        Sql("DELETE FROM SAL_DETALLE WHERE CIA_CODIGO='01' AND INV_CODIGO IN (:a,:b)", "a", ArticuloA, "b", ArticuloB)
+        Sql("DELETE FROM INV_INVENTARIO WHERE CIA_CODIGO='01' AND INV_CODIGO IN (:a,:b)", "a", ArticuloA, "b", ArticuloB)
+        Sql("DELETE FROM PRO_PROVEEDOR WHERE CIA_CODIGO='01' AND PRO_CODIGO=:p", "p", Proveedor)
+    End Sub
+
+#Region "Helpers"
+
+    Private Shared Function Comando(ByVal cnn As OracleConnection, ByVal texto As String, ByVal valores() As Object) As OracleCommand
+        Dim cmd As New OracleCommand(texto, cnn)
+        For i = 0 To valores.Length - 1 Step 2
+            cmd.Parameters.AddWithValue(CStr(valores(i)), valores(i + 1))
+        Next
+        Return cmd
+    End Function
+
+    Private Shared Sub Sql(ByVal texto As String, ByVal ParamArray valores() As Object)
+        Using cnn = Conexion()
+            Comando(cnn, texto, valores).ExecuteNonQuery()
+        End Using
+    End Sub
+
+    Private Shared Function Tabla(ByVal texto As String, ByVal ParamArray valores() As Object) As DataTable
+        Dim t As New DataTable
+        Using cnn = Conexion()
+            Call New OracleDataAdapter(Comando(cnn, texto, valores)).Fill(t)
+        End Using
+        Return t
+    End Function
+
+    Private Shared Function Dato(ByVal texto As String, ByVal ParamArray valores() As Object) As Object
+        Dim t = Tabla(texto, valores)
+        Return If(t.Rows.Count = 0, Nothing, t.Rows(0)(0))
+    End Function
+
+    ''' <summary>In the search dialog, types the code in the filter box, clicks the row whose code it is and accepts.</summary>
+    Private Shared Sub Elegir(ByVal busqueda As clsFind.frmBusqueda, ByVal codigo As String)
+        Uno(Of TextBox)(busqueda, "txtFiltro").Text = codigo
+        Dim grid = Uno(Of DataGridView)(busqueda, "grdDatos")
+        For Each r As DataGridViewRow In grid.Rows
+            If CStr(r.Cells(0).Value) = codigo Then grid.CurrentCell = r.Cells(0)
+        Next
+        Pulsar(busqueda, "Aceptar")
+    End Sub
+
+    ''' <summary>In the article search, clicks the article's row and accepts.</summary>
+    Private Shared Sub ElegirArticulo(ByVal busqueda As frmBuscarArticulo, ByVal codigo As String)
+        For i = 0 To busqueda.GridView1.RowCount - 1
+            If CStr(busqueda.GridView1.GetRowCellValue(i, "INV_CODIGO")) = codigo Then busqueda.GridView1.FocusedRowHandle = i
+        Next
+        Pulsar(busqueda, "Aceptar")
+    End Sub
+
+    ''' <summary>Clicks the "..." button of the code cell in row i of a detail grid.</summary>
+    Private Shared Sub BotonCelda(ByVal vista As DevExpress.XtraGrid.Views.Grid.GridView, ByVal editor As DevExpress.XtraEditors.Repository.RepositoryItemButtonEdit, ByVal i As Integer)
+        vista.FocusedRowHandle = i
+        editor.RaiseButtonClick(vista.GridControl, editor.Buttons(0))
+    End Sub
+
+    Private Shared Function Fila(ByVal lista As Form, ByVal campo As String, ByVal valor As String) As Integer
+        Dim vista = Todos(Of DevExpress.XtraGrid.GridControl)(lista).First().MainView
+        Dim gv = DirectCast(vista, DevExpress.XtraGrid.Views.Grid.GridView)
+        For i = 0 To gv.RowCount - 1
+            If CStr(gv.GetRowCellValue(i, campo)) = valor Then
+                gv.FocusedRowHandle = i
+                Return i
+            End If
+        Next
+        Return -1
+    End Function
+
+    ''' <summary>Stock of the article as the schema keeps it in INV_INVENTARIO.</summary>
+    Private Shared Function Stock(ByVal codigo As String) As Decimal
+        Return CDec(Dato("SELECT INV_DISPONIBLE FROM INV_INVENTARIO WHERE CIA_CODIGO='01' AND INV_CODIGO=:c", "c", codigo))
+    End Function
+
+    ''' <summary>Stock of the article as the stock consults read it (VIS_KARDEX_ALMACEN).</summary>
+    Private Shared Function Kardex(ByVal codigo As String) As Decimal
+        Return CDec(Dato("SELECT INV_DISPONIBLE FROM VIS_KARDEX_ALMACEN WHERE CIA_CODIGO='01' AND INV_CODIGO=:c", "c", codigo))
+    End Function
+
+    Private Shared Function Codigos(ByVal t As DataTable) As String()
+        Return t.Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))).ToArray()
+    End Function
+
+    Private Shared Function Cantidades(ByVal t As DataTable) As Decimal()
+        Return t.Rows.Cast(Of DataRow)().Select(Function(r) CDec(r(1))).ToArray()
+    End Function
+
+    ''' <summary>A purchase order still open ('V') for the supplier, with 10 of article A and 20 of article B at 2.50.</summary>
+    Private Shared Function OrdenAbierta() As Integer
+        Dim numero = CInt(Dato("SELECT COALESCE(MAX(ORD_NUMERO),0)+1 FROM ORD_ORDEN_COMPRA WHERE CIA_CODIGO='01'"))
+        Sql("INSERT INTO ORD_ORDEN_COMPRA (CIA_CODIGO,ORD_NUMERO,PRO_CODIGO,BOD_BODEGA,ORD_FECHA,ORD_FECHA_ENTREGA,ORD_COSTO,ORD_IMPUESTO,ORD_TOTAL,ORD_SALDO,ORD_MONEDA,ORD_FORMA_PAGO,ORD_ESTADO,ORD_TIPOCAMBIO) " &
+            "VALUES ('01',:n,:p,'01',LOCALTIMESTAMP(0),LOCALTIMESTAMP(0),75,13.5,88.5,88.5,'S','1','V',3.75)", "n", numero, "p", Proveedor)
+        Dim i = 1
+        For Each codigo In {ArticuloA, ArticuloB}
+            Sql("INSERT INTO ORD_ORDEN_DETALLE (CIA_CODIGO,ORD_NUMERO,INV_CODIGO,ORD_CANTIDAD,ORD_COSTO,ORD_TOTAL,ORD_PORC_DESC,ORD_CONSECUTIVO,SOLI_NRO) " &
+                "VALUES ('01',:n,:c,:q,2.5,:t,0,:i,0)", "n", numero, "c", codigo, "q", 10 * i, "t", 25 * i, "i", i)
+            i += 1
+        Next
+        Return numero
+    End Function
+
+#End Region
+
+    <Fact>
+    Public Sub OrdenCompra_nueva_con_dos_lineas_se_guarda_se_edita_y_se_anula()
+        Dim principal = Usuario.Principal()
+        Try
+            Pulsar(principal, "Orden de Compra")
+            Dim lista = Hija(principal, "Orden de Compra")
+            Assert.Same(principal, lista.MdiParent)
+            Dim numero As String = Nothing
+            AlAbrir(Of frmAddOrdenCompra)(Sub(f)
+                                              numero = f.txtNroOrden.Text
+                                              AlAbrir(Of clsFind.frmBusqueda)(Sub(b) Elegir(b, Proveedor))
+                                              f.btnProveedor.PerformClick()
+                                              Dim i = 0
+                                              For Each codigo In {ArticuloA, ArticuloB}
+                                                  Pulsar(f.grd, "Adicionar Fila (F4)")
+                                                  AlAbrir(Of clsFind.frmBusqueda)(Sub(b) Elegir(b, codigo))
+                                                  BotonCelda(f.GridView1, f.Editor, i)
+                                                  f.GridView1.SetRowCellValue(i, "ORD_CANTIDAD", 10 * (i + 1))
+                                                  f.GridView1.SetRowCellValue(i, "ORD_COSTO", 2.5)
+                                                  i += 1
+                                              Next
+                                              Pulsar(f, "Guardar")
+                                          End Sub)
+            Pulsar(lista, "Nuevo")
+            Assert.Contains("Registro Guardado Exitosamente", Mensajes)
+            Dim cab = Tabla("SELECT PRO_CODIGO,ORD_ESTADO,ORD_COSTO FROM ORD_ORDEN_COMPRA WHERE CIA_CODIGO='01' AND ORD_NUMERO=:n", "n", CInt(numero))
+            Assert.Equal(Proveedor, cab.Rows(0)("PRO_CODIGO"))
+            Assert.Equal(75D, CDec(cab.Rows(0)("ORD_COSTO")))
+            Dim det = Tabla("SELECT INV_CODIGO,ORD_CANTIDAD FROM ORD_ORDEN_DETALLE WHERE CIA_CODIGO='01' AND ORD_NUMERO=:n ORDER BY ORD_CONSECUTIVO", "n", CInt(numero))
+            Assert.Equal({ArticuloA, ArticuloB}, Codigos(det))
+            Assert.Equal({10D, 20D}, Cantidades(det))
+            Assert.True(Fila(lista, "ORD_NUMERO", CInt(numero).ToString()) >= 0)
+
+            Mensajes.Clear()
+            Dim filas = 0
+            AlAbrir(Of frmAddOrdenCompra)(Sub(f)
+                                              filas = f.GridView1.RowCount
+                                              f.txtObservacion.Text = "CAMBIADA"
+                                              f.GridView1.FocusedRowHandle = 1
+                                              f.GridView1.SetRowCellValue(1, "ORD_CANTIDAD", 30)
+                                              Pulsar(f, "Guardar")
+                                          End Sub)
+            Pulsar(lista, "Editar")
+            Assert.Equal(2, filas)
+            Assert.Contains("Registro Guardado Exitosamente", Mensajes)
+            Assert.Equal("CAMBIADA", Dato("SELECT ORD_OBSERVACION FROM ORD_ORDEN_COMPRA WHERE CIA_CODIGO='01' AND ORD_NUMERO=:n", "n", CInt(numero)))
+            Assert.Equal(100D, CDec(Dato("SELECT ORD_COSTO FROM ORD_ORDEN_COMPRA WHERE CIA_CODIGO='01' AND ORD_NUMERO=:n", "n", CInt(numero))))
+            Assert.Equal(30D, CDec(Dato("SELECT ORD_CANTIDAD FROM ORD_ORDEN_DETALLE WHERE CIA_CODIGO='01' AND INV_CODIGO=:c AND ORD_NUMERO=:n", "c", ArticuloB, "n", CInt(numero))))
+
+            Respuesta = DialogResult.OK
+            Fila(lista, "ORD_NUMERO", CInt(numero).ToString())
+            Pulsar(lista, "Anular")
+            Assert.Equal("A", Dato("SELECT ORD_ESTADO FROM ORD_ORDEN_COMPRA WHERE CIA_CODIGO='01' AND ORD_NUMERO=:n", "n", CInt(numero)))
+            Assert.Equal(0D, CDec(Dato("SELECT COUNT(*) FROM ORD_ORDEN_DETALLE WHERE CIA_CODIGO='01' AND ORD_NUMERO=:n", "n", CInt(numero))))
+        Finally
+            principal.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub OrdenCompra_sin_proveedor_no_admite_lineas_y_no_se_guarda()
+        Dim principal = Usuario.Principal()
+        Try
+            Pulsar(principal, "Orden de Compra")
+            Dim lista = Hija(principal, "Orden de Compra")
+            Dim numero As String = Nothing
+            Dim filas = -1
+            AlAbrir(Of frmAddOrdenCompra)(Sub(f)
+                                              numero = f.txtNroOrden.Text
+                                              Pulsar(f, "Adicionar Fila (F4)")
+                                              filas = f.GridView1.RowCount
+                                              Pulsar(f, "Guardar")
+                                              Pulsar(f, "Salir")
+                                          End Sub)
+            Pulsar(lista, "Nuevo")
+            Assert.Contains("Debe Ingresar el Proveedor", Mensajes)
+            Assert.Equal(0, filas)
+            Assert.Null(Dato("SELECT ORD_NUMERO FROM ORD_ORDEN_COMPRA WHERE CIA_CODIGO='01' AND ORD_NUMERO=:n", "n", CInt(numero)))
+        Finally
+            principal.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Entrada_de_suministros_carga_la_orden_de_compra_guarda_sus_lineas_y_sube_el_stock()
+        Dim orden = OrdenAbierta()
+        Dim antes = Stock(ArticuloA)
+        Dim principal = Usuario.Principal()
+        Dim numero As String = Nothing
+        Try
+            Pulsar(principal, "Entrada Suministros")
+            Dim lista = Hija(principal, "Entrada Suministros")
+            Assert.Same(principal, lista.MdiParent)
+            AlAbrir(Of frmAddEntradas)(Sub(f)
+                                           numero = f.txtNroEntrada.Text
+                                           AlAbrir(Of clsFind.frmBusqueda)(Sub(b) Elegir(b, orden.ToString()))
+                                           f.txtOrdenCompra.PerformClick(f.txtOrdenCompra.Properties.Buttons(0))
+                                           f.txtNroFactura.Text = "F-LOGC"
+                                           Pulsar(f, "Guardar")
+                                       End Sub)
+            Pulsar(lista, "Nuevo")
+            Assert.Contains("Registro Guardado Exitosamente", Mensajes)
+            Dim cab = Tabla("SELECT ORD_NUMERO,PRO_CODIGO,ENT_FACTURA FROM ENT_ENTRADAS WHERE CIA_CODIGO='01' AND ENT_NUMERO=:n", "n", CInt(numero))
+            Assert.Equal(orden.ToString(), cab.Rows(0)("ORD_NUMERO"))
+            Assert.Equal(Proveedor, cab.Rows(0)("PRO_CODIGO"))
+            Dim det = Tabla("SELECT INV_CODIGO,ENT_CANTIDAD FROM ENT_DETALLE WHERE CIA_CODIGO='01' AND ENT_NUMERO=:n ORDER BY INV_CODIGO", "n", CInt(numero))
+            Assert.Equal({ArticuloA, ArticuloB}, Codigos(det))
+            Assert.Equal({10D, 20D}, Cantidades(det))
+            Assert.Equal(antes + 10D, Stock(ArticuloA))
+            Assert.Equal(Stock(ArticuloA), Kardex(ArticuloA))
+            Assert.True(Fila(lista, "ENT_NUMERO", CInt(numero).ToString()) >= 0)
+
+            Dim filas = 0
+            Dim oc As String = Nothing
+            AlAbrir(Of frmAddEntradas)(Sub(f)
+                                           filas = f.GridView1.RowCount
+                                           oc = f.txtOrdenCompra.Text
+                                           Pulsar(f, "Salir")
+                                       End Sub)
+            Pulsar(lista, "Editar")
+            Assert.Equal(2, filas)
+            Assert.Equal(orden.ToString(), oc)
+
+            Respuesta = DialogResult.OK
+            Fila(lista, "ENT_NUMERO", CInt(numero).ToString())
+            Pulsar(lista, "Eliminar")
+            Assert.Null(Dato("SELECT ENT_NUMERO FROM ENT_ENTRADAS WHERE CIA_CODIGO='01' AND ENT_NUMERO=:n", "n", CInt(numero)))
+        Finally
+            principal.Close()
+            If numero IsNot Nothing Then Sql("DELETE FROM ENT_DETALLE WHERE CIA_CODIGO='01' AND ENT_NUMERO=:n AND NOT EXISTS (SELECT 1 FROM ENT_ENTRADAS E WHERE E.CIA_CODIGO='01' AND E.ENT_NUMERO=:n2)", "n", CInt(numero), "n2", CInt(numero))
+        End Try
+    End Sub
+
+    ''' <summary>Fills a new goods issue: movement type SAL and warehouse 01 from their searches (unless sinBodega),
+    ''' one line per article from the article search, quantities 1, 2, ...; then Guardar.</summary>
+    Private Shared Sub LlenarSalida(ByVal f As frmAddSalidas, ByVal articulos() As String, ByVal sinBodega As Boolean)
+        f.txtNroDocumento.Text = "S-LOGC"
+        AlAbrir(Of clsFind.frmBusqueda)(Sub(b) Elegir(b, "SAL"))
+        f.btnTipoMovi.PerformClick()
+        If Not sinBodega Then
+            AlAbrir(Of clsFind.frmBusqueda)(Sub(b) Elegir(b, "01"))
+            f.btnBodega.PerformClick()
+        End If
+        For i = 0 To articulos.Length - 1
+            Dim codigo = articulos(i)
+            Pulsar(f, "Nueva Fila")
+            AlAbrir(Of frmBuscarArticulo)(Sub(b) ElegirArticulo(b, codigo))
+            BotonCelda(f.GridView1, f.Editor, i)
+            f.GridView1.SetRowCellValue(i, "SAL_CANTIDAD", i + 1)
+        Next
+        Pulsar(f, "Guardar")
+    End Sub
+
+    <Fact>
+    Public Sub Salida_nueva_con_dos_lineas_baja_el_stock_se_edita_y_se_elimina()
+        Dim antes = Stock(ArticuloB)
+        Dim principal = Usuario.Principal()
+        Dim numero As String = Nothing
+        Try
+            Pulsar(principal, "Salidas")
+            Dim lista = Hija(principal, "Salidas")
+            Assert.Same(principal, lista.MdiParent)
+            AlAbrir(Of frmAddSalidas)(Sub(f)
+                                          numero = f.txtNroSalida.Text
+                                          LlenarSalida(f, {ArticuloA, ArticuloB}, False)
+                                      End Sub)
+            Pulsar(lista, "Nuevo")
+            Assert.Contains("Registro Guardado Exitosamente", Mensajes)
+            Dim cab = Tabla("SELECT TIP_CODIGO,BOD_BODEGA FROM SAL_SALIDAS WHERE CIA_CODIGO='01' AND SAL_NUMERO=:n", "n", CInt(numero))
+            Assert.Equal("SAL", cab.Rows(0)("TIP_CODIGO"))
+            Assert.Equal("01", cab.Rows(0)("BOD_BODEGA"))
+            Dim det = Tabla("SELECT INV_CODIGO,SAL_CANTIDAD FROM SAL_DETALLE WHERE CIA_CODIGO='01' AND SAL_NUMERO=:n ORDER BY INV_CODIGO", "n", CInt(numero))
+            Assert.Equal({ArticuloA, ArticuloB}, Codigos(det))
+            Assert.Equal({1D, 2D}, Cantidades(det))
+            Assert.Equal(antes - 2D, Stock(ArticuloB))
+            Assert.Equal(Stock(ArticuloB), Kardex(ArticuloB))
+            Assert.True(Fila(lista, "SAL_NUMERO", CInt(numero).ToString()) >= 0)
+
+            Mensajes.Clear()
+            Dim filas = 0
+            AlAbrir(Of frmAddSalidas)(Sub(f)
+                                          filas = f.GridView1.RowCount
+                                          f.GridView1.FocusedRowHandle = 1
+                                          f.GridView1.SetRowCellValue(1, "SAL_CANTIDAD", 5)
+                                          Pulsar(f, "Guardar")
+                                      End Sub)
+            Pulsar(lista, "Editar")
+            Assert.Equal(2, filas)
+            Assert.Contains("Registro Actualizado Exitosamente", Mensajes)
+            Assert.Equal(antes - 5D, Stock(ArticuloB))
+
+            Respuesta = DialogResult.OK
+            Fila(lista, "SAL_NUMERO", CInt(numero).ToString())
+            Pulsar(lista, "Eliminar")
+            Assert.Null(Dato("SELECT SAL_NUMERO FROM SAL_SALIDAS WHERE CIA_CODIGO='01' AND SAL_NUMERO=:n", "n", CInt(numero)))
+        Finally
+            principal.Close()
+            If numero IsNot Nothing Then Sql("DELETE FROM SAL_DETALLE WHERE CIA_CODIGO='01' AND SAL_NUMERO=:n AND NOT EXISTS (SELECT 1 FROM SAL_SALIDAS S WHERE S.CIA_CODIGO='01' AND S.SAL_NUMERO=:n2)", "n", CInt(numero), "n2", CInt(numero))
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Salida_sin_bodega_se_rechaza_con_el_mensaje_del_programa()
+        Dim principal = Usuario.Principal()
+        Try
+            Pulsar(principal, "Salidas")
+            Dim lista = Hija(principal, "Salidas")
+            Dim numero As String = Nothing
+            AlAbrir(Of frmAddSalidas)(Sub(f)
+                                          numero = f.txtNroSalida.Text
+                                          LlenarSalida(f, {ArticuloA}, True)
+                                          Pulsar(f, "Salir")
+                                      End Sub)
+            Pulsar(lista, "Nuevo")
+            Assert.Contains("Verifique los Campos con X", Mensajes)
+            Assert.Null(Dato("SELECT SAL_NUMERO FROM SAL_SALIDAS WHERE CIA_CODIGO='01' AND SAL_NUMERO=:n", "n", CInt(numero)))
+        Finally
+            principal.Close()
+        End Try
+    End Sub
+
+    ''' <summary>Opens Suministros showing every article and focuses the row of article A.</summary>
+    Private Shared Function ListaProductos(ByVal principal As Form) As frmListProductos
+        Pulsar(principal, "Suministros")
+        Dim lista = DirectCast(Hija(principal, "Suministros"), frmListProductos)
+        lista.opcOpciones.SelectedIndex = 2
+        Pulsar(lista, "Refrescar")
+        Assert.True(Fila(lista, "INV_CODIGO", ArticuloA) >= 0)
+        Return lista
+    End Function
+
+    <Fact>
+    Public Sub Entrada_y_salida_rapida_desde_la_lista_de_productos_mueven_el_stock()
+        Dim antes = Stock(ArticuloA)
+        Dim principal = Usuario.Principal()
+        Try
+            Dim lista = ListaProductos(principal)
+            Dim entrada As String = Nothing
+            AlAbrir(Of frmAddEntradaRapida)(Sub(f)
+                                                entrada = f.txtNroEntrada.Text
+                                                f.txtCantidad.Text = "7"
+                                                Pulsar(f, "Guardar")
+                                            End Sub)
+            Pulsar(lista, "Entrada a Almacen")
+            Assert.Contains("Registro Guardado Exitosamente", Mensajes)
+            Dim det = Tabla("SELECT INV_CODIGO,ENT_CANTIDAD FROM ENT_DETALLE WHERE CIA_CODIGO='01' AND ENT_NUMERO=:n", "n", CInt(entrada))
+            Assert.Equal({ArticuloA}, Codigos(det))
+            Assert.Equal({7D}, Cantidades(det))
+            Assert.Equal("ENT", Dato("SELECT TIP_CODIGO FROM ENT_ENTRADAS WHERE CIA_CODIGO='01' AND ENT_NUMERO=:n", "n", CInt(entrada)))
+
+            Mensajes.Clear()
+            Dim salida As String = Nothing
+            Fila(lista, "INV_CODIGO", ArticuloA)
+            AlAbrir(Of frmAddSalidaRapida)(Sub(f)
+                                               salida = f.txtNroEntrada.Text
+                                               f.txtCantidad.Text = "3"
+                                               Pulsar(f, "Guardar")
+                                           End Sub)
+            Pulsar(lista, "Salida de Almacen")
+            Assert.Contains("Registro Guardado Exitosamente", Mensajes)
+            det = Tabla("SELECT INV_CODIGO,SAL_CANTIDAD FROM SAL_DETALLE WHERE CIA_CODIGO='01' AND SAL_NUMERO=:n", "n", CInt(salida))
+            Assert.Equal({ArticuloA}, Codigos(det))
+            Assert.Equal({3D}, Cantidades(det))
+            Assert.Equal(antes + 4D, Stock(ArticuloA))
+            Assert.Equal(Stock(ArticuloA), Kardex(ArticuloA))
+        Finally
+            principal.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Entrada_rapida_sin_cantidad_se_rechaza_con_el_mensaje_del_programa()
+        Dim principal = Usuario.Principal()
+        Try
+            Dim lista = ListaProductos(principal)
+            Dim entrada As String = Nothing
+            AlAbrir(Of frmAddEntradaRapida)(Sub(f)
+                                                entrada = f.txtNroEntrada.Text
+                                                Pulsar(f, "Guardar")
+                                                Pulsar(f, "Salir")
+                                            End Sub)
+            Pulsar(lista, "Entrada a Almacen")
+            Assert.Contains("Debe Ingresar la Cantidad", Mensajes)
+            Assert.Null(Dato("SELECT ENT_NUMERO FROM ENT_ENTRADAS WHERE CIA_CODIGO='01' AND ENT_NUMERO=:n", "n", CInt(entrada)))
+        Finally
+            principal.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Inventario_fisico_desde_Configuracion_guarda_la_cantidad_contada()
+        ' Guardar writes every supply article: the others get back what they had.
+        Dim previo = Tabla("SELECT INV_CODIGO,INV_CANT_INICIAL FROM INV_INVENTARIO WHERE CIA_CODIGO='01' AND BOD_TIPO=0 AND INV_CODIGO<>:a", "a", ArticuloA)
+        Dim principal = Usuario.Principal()
+        Try
+            Dim contado = Stock(ArticuloA) + 40D
+            Dim encontrado = False
+            AlAbrir(Of frmAddInventarioFisico)(Sub(f)
+                                                   For i = 0 To f.GridView2.RowCount - 1
+                                                       If CStr(f.GridView2.GetRowCellValue(i, "INV_CODIGO")) = ArticuloA Then
+                                                           encontrado = True
+                                                           f.GridView2.FocusedRowHandle = i
+                                                           f.GridView2.SetRowCellValue(i, "INV_DISPONIBLE", contado)
+                                                       End If
+                                                   Next
+                                                   Pulsar(f, "Guardar")
+                                                   Pulsar(f, "Salir")
+                                               End Sub)
+            Pulsar(principal, "Configuracion")
+            Assert.True(encontrado)
+            Assert.Contains("Datos Actualidados correctamente", Mensajes)
+            Assert.Equal(contado, CDec(Dato("SELECT INV_CANT_INICIAL FROM INV_INVENTARIO WHERE CIA_CODIGO='01' AND INV_CODIGO=:c", "c", ArticuloA)))
+            Assert.Equal(contado, CDec(Dato("SELECT INV_CANT_INICIAL FROM VIS_KARDEX_ALMACEN WHERE CIA_CODIGO='01' AND INV_CODIGO=:c", "c", ArticuloA)))
+        Finally
+            principal.Close()
+            For Each r As DataRow In previo.Rows
+                Sql("UPDATE INV_INVENTARIO SET INV_CANT_INICIAL=:q WHERE CIA_CODIGO='01' AND INV_CODIGO=:c", "q", r(1), "c", r(0))
+            Next
+        End Try
+    End Sub
+
+End Class

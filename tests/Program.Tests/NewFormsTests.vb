@@ -107,7 +107,7 @@ Public Class NewFormsTests
 #End Region
 
     <Fact>
-    Public Sub TipoCambio_Nuevo_from_the_list_saves_the_rate_of_the_day()
+    Public Sub TipoCambio_Nuevo_desde_la_lista_guarda_el_cambio_del_dia()
         Dim dia As New Date(2031, 3, 14)
         Ejecutar("DELETE FROM TCA_TIPOS_CAMBIO WHERE TCA_FECHA=:F", "F", dia)
         Dim lista As New frmListTipoCambio
@@ -135,7 +135,7 @@ Public Class NewFormsTests
     End Sub
 
     <Fact>
-    Public Sub Salidas_Nuevo_from_the_list_saves_the_header_and_its_lines()
+    Public Sub Salidas_Nuevo_desde_la_lista_guarda_la_cabecera_y_sus_lineas()
         Dim numero As Integer = 0
         Dim lista As New frmListSalidas
         Try
@@ -166,7 +166,7 @@ Public Class NewFormsTests
     End Sub
 
     <Fact>
-    Public Sub SeguimientoProcesos_from_the_work_order_list_adds_a_tracking_entry()
+    Public Sub SeguimientoProcesos_desde_la_lista_de_ordenes_de_trabajo_agrega_un_seguimiento()
         Const Orden As Integer = 990001
         Const Proceso As Integer = 991
         Ejecutar("DELETE FROM PRO_SEGPROCESOS WHERE CIA_CODIGO=:C AND PRO_CODIGO=:P", "C", Cia, "P", Proceso)
@@ -219,7 +219,7 @@ Public Class NewFormsTests
     End Sub
 
     <Fact>
-    Public Sub SeleccionarLote_returns_the_quantity_taken_from_a_lot_of_the_product()
+    Public Sub SeleccionarLote_devuelve_la_cantidad_tomada_de_un_lote_del_producto()
         BorrarLotes()
         Lote("NF-LOT-A", "L-VACIO", 0D, Date.Today.AddDays(3))
         Lote("NF-LOT-A", "L-1", 8D, Date.Today.AddDays(10))
@@ -249,7 +249,7 @@ Public Class NewFormsTests
     End Sub
 
     <Fact>
-    Public Sub SelectFormatImp_second_format_prints_the_invoice_with_rptFacturaF1()
+    Public Sub SelectFormatImp_segundo_formato_imprime_la_factura_con_rptFacturaF1()
         Const Factura As String = "9990101"
         Ejecutar("DELETE FROM FAC_DETALLE WHERE CIA_CODIGO=:C AND FAC_NUMERO=:N", "C", Cia, "N", Factura)
         Ejecutar("DELETE FROM FAC_FACTURAS WHERE CIA_CODIGO=:C AND FAC_NUMERO=:N", "C", Cia, "N", Factura)
@@ -288,7 +288,7 @@ Public Class NewFormsTests
     End Sub
 
     <Fact>
-    Public Sub Vencimientos_from_the_main_window_lists_the_stocked_lots_expiring_in_the_next_month()
+    Public Sub Vencimientos_desde_la_ventana_principal_lista_los_lotes_con_stock_que_vencen_en_el_mes()
         BorrarLotes()
         Lote("NF-LOT-A", "L-PRONTO", 5D, Date.Today.AddDays(10))
         Lote("NF-LOT-A", "L-VACIO", 0D, Date.Today.AddDays(5))

@@ -43,15 +43,6 @@ Public Class DespachoTests
                  "('01','9200001','CAJA DESPACHO JD A1','01',10,1,12),('01','9200002','CAJA DESPACHO JD A2','01',25,1,6) ON CONFLICT DO NOTHING")
         Ejecutar("UPDATE INV_INVENTARIO SET INV_PRECIO=CASE INV_CODIGO WHEN '9200001' THEN 10 ELSE 25 END, INV_CANT_INICIAL=100 " &
                  "WHERE CIA_CODIGO='01' AND INV_CODIGO IN ('9200001','9200002')")
-        Ejecutar("UPDATE INV_INVENTARIO SET INV_CANT_INICIAL=INV_CANT_INICIAL+100-INV_DISPONIBLE WHERE CIA_CODIGO='01' AND INV_CODIGO IN ('9200001','9200002')")
-    End Sub
-
-    ''' <summary>Answers the next search dialog by typing the code in its filter and accepting the row left.</summary>
-    Private Shared Sub ElegirEnBusqueda(ByVal codigo As String)
-        AlAbrir(Of clsFind.frmBusqueda)(Sub(b)
-                                            Uno(Of TextBox)(b, "txtFiltro").Text = codigo
-                                            Pulsar(b, "Aceptar")
-                                        End Sub)
     End Sub
 
     ''' <summary>Answers the next article search by ticking these articles and accepting.</summary>
@@ -102,7 +93,7 @@ Public Class DespachoTests
             Dim numero As String = Nothing
             AlAbrir(Of frmAddProforma)(Sub(f)
                                            numero = f.txtNroFactura.Text
-                                           ElegirEnBusqueda(Cliente)
+                                           Elegir(Cliente)
                                            f.btnCliente.PerformClick()
                                            ElegirArticulos("9200001", "9200002")
                                            Pulsar(f, "Adicionar Fila")
@@ -152,7 +143,7 @@ Public Class DespachoTests
             Dim lista = Hija(principal, "Guias")
             AlAbrir(Of frmAddGuias)(Sub(f)
                                         numero = f.txtNroGuia.Text
-                                        ElegirEnBusqueda(Cliente)
+                                        Elegir(Cliente)
                                         f.btnCliente.PerformClick()
                                         f.txtOrdenCompra.Text = "OC-JD"
                                         ElegirArticulos("9200001", "9200002")
@@ -226,7 +217,7 @@ Public Class DespachoTests
             Dim lista = Hija(principal, "Guias")
             Dim primero As String = Nothing, cantidades As String = Nothing, producto As String = Nothing
             AlAbrir(Of frmAddGuias)(Sub(f)
-                                        ElegirEnBusqueda(Cliente)
+                                        Elegir(Cliente)
                                         f.btnCliente.PerformClick()
                                         ElegirArticulos("9200001", "9200002")
                                         Pulsar(f, "Adicionar Fila")
@@ -285,7 +276,7 @@ Public Class DespachoTests
             Dim lista = Hija(principal, "Facturas")
             AlAbrir(Of frmAddFacturas)(Sub(f)
                                            numero = f.txtNroFactura.Text
-                                           ElegirEnBusqueda(Cliente)
+                                           Elegir(Cliente)
                                            f.btnCliente.PerformClick()
                                            ElegirArticulos("9200001", "9200002")
                                            Pulsar(f, "Adicionar Fila")
@@ -367,7 +358,7 @@ Public Class DespachoTests
             AlAbrir(Of frmAddPackList)(Sub(f)
                                            numero = CInt(f.txtNroPackingList.Text).ToString
                                            For Each lote In {"990401", "990402"}
-                                               ElegirEnBusqueda(lote)
+                                               Elegir(lote)
                                                f.txtNroLote.PerformClick(f.txtNroLote.Properties.Buttons(0))
                                                f.lueProducto.ItemIndex = 0
                                                f.txtCantidadPaquetes.Text = "5"
@@ -420,9 +411,9 @@ Public Class DespachoTests
             Dim lista = Hija(principal, "Facturas")
             AlAbrir(Of frmAddFacturas)(Sub(f)
                                            numero = f.txtNroFactura.Text
-                                           ElegirEnBusqueda(Cliente)
+                                           Elegir(Cliente)
                                            f.btnCliente.PerformClick()
-                                           ElegirEnBusqueda(Guia)
+                                           Elegir(Guia)
                                            f.txtNroGuia.PerformClick(f.txtNroGuia.Properties.Buttons(0))
                                            Pulsar(f, "Guardar")
                                        End Sub)
@@ -447,7 +438,7 @@ Public Class DespachoTests
             Dim lista = Hija(principal, "Facturas")
             Dim montos As String = Nothing
             AlAbrir(Of frmAddFacturas)(Sub(f)
-                                           ElegirEnBusqueda(Cliente)
+                                           Elegir(Cliente)
                                            f.btnCliente.PerformClick()
                                            f.chkIncluyeIGV.Checked = False
                                            ElegirArticulos("9200001", "9200002")
@@ -501,7 +492,7 @@ Public Class DespachoTests
             Dim numero As String = Nothing
             AlAbrir(Of frmAddGuias)(Sub(f)
                                         numero = f.txtNroGuia.Text
-                                        ElegirEnBusqueda(Cliente)
+                                        Elegir(Cliente)
                                         f.btnCliente.PerformClick()
                                         ElegirArticulos("9200001", "9200002")
                                         Pulsar(f, "Adicionar Fila")

@@ -13,64 +13,27 @@ Public Class LogisticaTests
     Private Const ArticuloB As String = "9300002"
 
     Public Sub New()
-        Sql("INSERT INTO PRO_PROVEEDOR (CIA_CODIGO,PRO_CODIGO,PRO_NOMBRE,PRO_DIRECCION,PRO_CONDICION,PRO_DIASCREDITO) " &
+        Ejecutar("INSERT INTO PRO_PROVEEDOR (CIA_CODIGO,PRO_CODIGO,PRO_NOMBRE,PRO_DIRECCION,PRO_CONDICION,PRO_DIASCREDITO) " &
             "VALUES ('01',:cod,'PROVEEDOR LOGISTICA','AV. PRUEBA 1','1',30) ON CONFLICT DO NOTHING", "cod", Proveedor)
         For Each codigo In {ArticuloA, ArticuloB}
-            Sql("INSERT INTO INV_INVENTARIO (CIA_CODIGO,INV_CODIGO,INV_NOMBRE,UNI_CODIGO,BOD_TIPO,INV_PRECIO,INV_CANT_INICIAL) " &
+            Ejecutar("INSERT INTO INV_INVENTARIO (CIA_CODIGO,INV_CODIGO,INV_NOMBRE,UNI_CODIGO,BOD_TIPO,INV_PRECIO,INV_CANT_INICIAL) " &
                 "VALUES ('01',:cod,:nom,'01',0,5,0) ON CONFLICT DO NOTHING", "cod", codigo, "nom", "ARTICULO " & codigo)
         Next
     End Sub
 
     ''' <summary>After each test: takes away the supplier, its orders, the articles and every movement of them.</summary>
     Public Sub Dispose() Implements IDisposable.Dispose
-        Sql("DELETE FROM ORD_ORDEN_DETALLE WHERE CIA_CODIGO='01' AND ORD_NUMERO IN (SELECT ORD_NUMERO FROM ORD_ORDEN_COMPRA WHERE CIA_CODIGO='01' AND PRO_CODIGO=:p)", "p", Proveedor)
-        Sql("DELETE FROM ORD_ORDEN_COMPRA WHERE CIA_CODIGO='01' AND PRO_CODIGO=:p", "p", Proveedor)
-        Sql("DELETE FROM ENT_ENTRADAS WHERE CIA_CODIGO='01' AND ENT_NUMERO IN (SELECT ENT_NUMERO FROM ENT_DETALLE WHERE CIA_CODIGO='01' AND INV_CODIGO IN (:a,:b))", "a", ArticuloA, "b", ArticuloB)
-        Sql("DELETE FROM SAL_SALIDAS WHERE CIA_CODIGO='01' AND SAL_NUMERO IN (SELECT SAL_NUMERO FROM SAL_DETALLE WHERE CIA_CODIGO='01' AND INV_CODIGO IN (:a,:b))", "a", ArticuloA, "b", ArticuloB)
-        Sql("DELETE FROM ENT_DETALLE WHERE CIA_CODIGO='01' AND INV_CODIGO IN (:a,:b)", "a", ArticuloA, "b", ArticuloB)
-        Sql("DELETE FROM SAL_DETALLE WHERE CIA_CODIGO='01' AND INV_CODIGO IN (:a,:b)", "a", ArticuloA, "b", ArticuloB)
-        Sql("DELETE FROM INV_INVENTARIO WHERE CIA_CODIGO='01' AND INV_CODIGO IN (:a,:b)", "a", ArticuloA, "b", ArticuloB)
-        Sql("DELETE FROM PRO_PROVEEDOR WHERE CIA_CODIGO='01' AND PRO_CODIGO=:p", "p", Proveedor)
+        Ejecutar("DELETE FROM ORD_ORDEN_DETALLE WHERE CIA_CODIGO='01' AND ORD_NUMERO IN (SELECT ORD_NUMERO FROM ORD_ORDEN_COMPRA WHERE CIA_CODIGO='01' AND PRO_CODIGO=:p)", "p", Proveedor)
+        Ejecutar("DELETE FROM ORD_ORDEN_COMPRA WHERE CIA_CODIGO='01' AND PRO_CODIGO=:p", "p", Proveedor)
+        Ejecutar("DELETE FROM ENT_ENTRADAS WHERE CIA_CODIGO='01' AND ENT_NUMERO IN (SELECT ENT_NUMERO FROM ENT_DETALLE WHERE CIA_CODIGO='01' AND INV_CODIGO IN (:a,:b))", "a", ArticuloA, "b", ArticuloB)
+        Ejecutar("DELETE FROM SAL_SALIDAS WHERE CIA_CODIGO='01' AND SAL_NUMERO IN (SELECT SAL_NUMERO FROM SAL_DETALLE WHERE CIA_CODIGO='01' AND INV_CODIGO IN (:a,:b))", "a", ArticuloA, "b", ArticuloB)
+        Ejecutar("DELETE FROM ENT_DETALLE WHERE CIA_CODIGO='01' AND INV_CODIGO IN (:a,:b)", "a", ArticuloA, "b", ArticuloB)
+        Ejecutar("DELETE FROM SAL_DETALLE WHERE CIA_CODIGO='01' AND INV_CODIGO IN (:a,:b)", "a", ArticuloA, "b", ArticuloB)
+        Ejecutar("DELETE FROM INV_INVENTARIO WHERE CIA_CODIGO='01' AND INV_CODIGO IN (:a,:b)", "a", ArticuloA, "b", ArticuloB)
+        Ejecutar("DELETE FROM PRO_PROVEEDOR WHERE CIA_CODIGO='01' AND PRO_CODIGO=:p", "p", Proveedor)
     End Sub
 
 #Region "Helpers"
-
-    Private Shared Function Comando(ByVal cnn As OracleConnection, ByVal texto As String, ByVal valores() As Object) As OracleCommand
-        Dim cmd As New OracleCommand(texto, cnn)
-        For i = 0 To valores.Length - 1 Step 2
-            cmd.Parameters.AddWithValue(CStr(valores(i)), valores(i + 1))
-        Next
-        Return cmd
-    End Function
-
-    Private Shared Sub Sql(ByVal texto As String, ByVal ParamArray valores() As Object)
-        Using cnn = Conexion()
-            Comando(cnn, texto, valores).ExecuteNonQuery()
-        End Using
-    End Sub
-
-    Private Shared Function Tabla(ByVal texto As String, ByVal ParamArray valores() As Object) As DataTable
-        Dim t As New DataTable
-        Using cnn = Conexion()
-            Call New OracleDataAdapter(Comando(cnn, texto, valores)).Fill(t)
-        End Using
-        Return t
-    End Function
-
-    Private Shared Function Dato(ByVal texto As String, ByVal ParamArray valores() As Object) As Object
-        Dim t = Tabla(texto, valores)
-        Return If(t.Rows.Count = 0, Nothing, t.Rows(0)(0))
-    End Function
-
-    ''' <summary>In the search dialog, types the code in the filter box, clicks the row whose code it is and accepts.</summary>
-    Private Shared Sub Elegir(ByVal busqueda As clsFind.frmBusqueda, ByVal codigo As String)
-        Uno(Of TextBox)(busqueda, "txtFiltro").Text = codigo
-        Dim grid = Uno(Of DataGridView)(busqueda, "grdDatos")
-        For Each r As DataGridViewRow In grid.Rows
-            If CStr(r.Cells(0).Value) = codigo Then grid.CurrentCell = r.Cells(0)
-        Next
-        Pulsar(busqueda, "Aceptar")
-    End Sub
 
     ''' <summary>In the article search, clicks the article's row and accepts.</summary>
     Private Shared Sub ElegirArticulo(ByVal busqueda As frmBuscarArticulo, ByVal codigo As String)
@@ -100,12 +63,12 @@ Public Class LogisticaTests
 
     ''' <summary>Stock of the article as the schema keeps it in INV_INVENTARIO.</summary>
     Private Shared Function Stock(ByVal codigo As String) As Decimal
-        Return CDec(Dato("SELECT INV_DISPONIBLE FROM INV_INVENTARIO WHERE CIA_CODIGO='01' AND INV_CODIGO=:c", "c", codigo))
+        Return CDec(Valor("SELECT INV_DISPONIBLE FROM INV_INVENTARIO WHERE CIA_CODIGO='01' AND INV_CODIGO=:c", "c", codigo))
     End Function
 
     ''' <summary>Stock of the article as the stock consults read it (VIS_KARDEX_ALMACEN).</summary>
     Private Shared Function Kardex(ByVal codigo As String) As Decimal
-        Return CDec(Dato("SELECT INV_DISPONIBLE FROM VIS_KARDEX_ALMACEN WHERE CIA_CODIGO='01' AND INV_CODIGO=:c", "c", codigo))
+        Return CDec(Valor("SELECT INV_DISPONIBLE FROM VIS_KARDEX_ALMACEN WHERE CIA_CODIGO='01' AND INV_CODIGO=:c", "c", codigo))
     End Function
 
     Private Shared Function Codigos(ByVal t As DataTable) As String()
@@ -118,12 +81,12 @@ Public Class LogisticaTests
 
     ''' <summary>A purchase order still open ('V') for the supplier, with 10 of article A and 20 of article B at 2.50.</summary>
     Private Shared Function OrdenAbierta() As Integer
-        Dim numero = CInt(Dato("SELECT COALESCE(MAX(ORD_NUMERO),0)+1 FROM ORD_ORDEN_COMPRA WHERE CIA_CODIGO='01'"))
-        Sql("INSERT INTO ORD_ORDEN_COMPRA (CIA_CODIGO,ORD_NUMERO,PRO_CODIGO,BOD_BODEGA,ORD_FECHA,ORD_FECHA_ENTREGA,ORD_COSTO,ORD_IMPUESTO,ORD_TOTAL,ORD_SALDO,ORD_MONEDA,ORD_FORMA_PAGO,ORD_ESTADO,ORD_TIPOCAMBIO) " &
+        Dim numero = CInt(Valor("SELECT COALESCE(MAX(ORD_NUMERO),0)+1 FROM ORD_ORDEN_COMPRA WHERE CIA_CODIGO='01'"))
+        Ejecutar("INSERT INTO ORD_ORDEN_COMPRA (CIA_CODIGO,ORD_NUMERO,PRO_CODIGO,BOD_BODEGA,ORD_FECHA,ORD_FECHA_ENTREGA,ORD_COSTO,ORD_IMPUESTO,ORD_TOTAL,ORD_SALDO,ORD_MONEDA,ORD_FORMA_PAGO,ORD_ESTADO,ORD_TIPOCAMBIO) " &
             "VALUES ('01',:n,:p,'01',LOCALTIMESTAMP(0),LOCALTIMESTAMP(0),75,13.5,88.5,88.5,'S','1','V',3.75)", "n", numero, "p", Proveedor)
         Dim i = 1
         For Each codigo In {ArticuloA, ArticuloB}
-            Sql("INSERT INTO ORD_ORDEN_DETALLE (CIA_CODIGO,ORD_NUMERO,INV_CODIGO,ORD_CANTIDAD,ORD_COSTO,ORD_TOTAL,ORD_PORC_DESC,ORD_CONSECUTIVO,SOLI_NRO) " &
+            Ejecutar("INSERT INTO ORD_ORDEN_DETALLE (CIA_CODIGO,ORD_NUMERO,INV_CODIGO,ORD_CANTIDAD,ORD_COSTO,ORD_TOTAL,ORD_PORC_DESC,ORD_CONSECUTIVO,SOLI_NRO) " &
                 "VALUES ('01',:n,:c,:q,2.5,:t,0,:i,0)", "n", numero, "c", codigo, "q", 10 * i, "t", 25 * i, "i", i)
             i += 1
         Next
@@ -142,12 +105,12 @@ Public Class LogisticaTests
             Dim numero As String = Nothing
             AlAbrir(Of frmAddOrdenCompra)(Sub(f)
                                               numero = f.txtNroOrden.Text
-                                              AlAbrir(Of clsFind.frmBusqueda)(Sub(b) Elegir(b, Proveedor))
+                                              Elegir(Proveedor)
                                               f.btnProveedor.PerformClick()
                                               Dim i = 0
                                               For Each codigo In {ArticuloA, ArticuloB}
                                                   Pulsar(f.grd, "Adicionar Fila (F4)")
-                                                  AlAbrir(Of clsFind.frmBusqueda)(Sub(b) Elegir(b, codigo))
+                                                  Elegir(codigo)
                                                   BotonCelda(f.GridView1, f.Editor, i)
                                                   f.GridView1.SetRowCellValue(i, "ORD_CANTIDAD", 10 * (i + 1))
                                                   f.GridView1.SetRowCellValue(i, "ORD_COSTO", 2.5)
@@ -157,35 +120,35 @@ Public Class LogisticaTests
                                           End Sub)
             Pulsar(lista, "Nuevo")
             Assert.Contains("Registro Guardado Exitosamente", Mensajes)
-            Dim cab = Tabla("SELECT PRO_CODIGO,ORD_ESTADO,ORD_COSTO FROM ORD_ORDEN_COMPRA WHERE CIA_CODIGO='01' AND ORD_NUMERO=:n", "n", CInt(numero))
+            Dim cab = Filas("SELECT PRO_CODIGO,ORD_ESTADO,ORD_COSTO FROM ORD_ORDEN_COMPRA WHERE CIA_CODIGO='01' AND ORD_NUMERO=:n", "n", CInt(numero))
             Assert.Equal(Proveedor, cab.Rows(0)("PRO_CODIGO"))
             Assert.Equal(75D, CDec(cab.Rows(0)("ORD_COSTO")))
-            Dim det = Tabla("SELECT INV_CODIGO,ORD_CANTIDAD FROM ORD_ORDEN_DETALLE WHERE CIA_CODIGO='01' AND ORD_NUMERO=:n ORDER BY ORD_CONSECUTIVO", "n", CInt(numero))
+            Dim det = Filas("SELECT INV_CODIGO,ORD_CANTIDAD FROM ORD_ORDEN_DETALLE WHERE CIA_CODIGO='01' AND ORD_NUMERO=:n ORDER BY ORD_CONSECUTIVO", "n", CInt(numero))
             Assert.Equal({ArticuloA, ArticuloB}, Codigos(det))
             Assert.Equal({10D, 20D}, Cantidades(det))
             Assert.True(Fila(lista, "ORD_NUMERO", CInt(numero).ToString()) >= 0)
 
             Mensajes.Clear()
-            Dim filas = 0
+            Dim lineas = 0
             AlAbrir(Of frmAddOrdenCompra)(Sub(f)
-                                              filas = f.GridView1.RowCount
+                                              lineas = f.GridView1.RowCount
                                               f.txtObservacion.Text = "CAMBIADA"
                                               f.GridView1.FocusedRowHandle = 1
                                               f.GridView1.SetRowCellValue(1, "ORD_CANTIDAD", 30)
                                               Pulsar(f, "Guardar")
                                           End Sub)
             Pulsar(lista, "Editar")
-            Assert.Equal(2, filas)
+            Assert.Equal(2, lineas)
             Assert.Contains("Registro Guardado Exitosamente", Mensajes)
-            Assert.Equal("CAMBIADA", Dato("SELECT ORD_OBSERVACION FROM ORD_ORDEN_COMPRA WHERE CIA_CODIGO='01' AND ORD_NUMERO=:n", "n", CInt(numero)))
-            Assert.Equal(100D, CDec(Dato("SELECT ORD_COSTO FROM ORD_ORDEN_COMPRA WHERE CIA_CODIGO='01' AND ORD_NUMERO=:n", "n", CInt(numero))))
-            Assert.Equal(30D, CDec(Dato("SELECT ORD_CANTIDAD FROM ORD_ORDEN_DETALLE WHERE CIA_CODIGO='01' AND INV_CODIGO=:c AND ORD_NUMERO=:n", "c", ArticuloB, "n", CInt(numero))))
+            Assert.Equal("CAMBIADA", Valor("SELECT ORD_OBSERVACION FROM ORD_ORDEN_COMPRA WHERE CIA_CODIGO='01' AND ORD_NUMERO=:n", "n", CInt(numero)))
+            Assert.Equal(100D, CDec(Valor("SELECT ORD_COSTO FROM ORD_ORDEN_COMPRA WHERE CIA_CODIGO='01' AND ORD_NUMERO=:n", "n", CInt(numero))))
+            Assert.Equal(30D, CDec(Valor("SELECT ORD_CANTIDAD FROM ORD_ORDEN_DETALLE WHERE CIA_CODIGO='01' AND INV_CODIGO=:c AND ORD_NUMERO=:n", "c", ArticuloB, "n", CInt(numero))))
 
             Respuesta = DialogResult.OK
             Fila(lista, "ORD_NUMERO", CInt(numero).ToString())
             Pulsar(lista, "Anular")
-            Assert.Equal("A", Dato("SELECT ORD_ESTADO FROM ORD_ORDEN_COMPRA WHERE CIA_CODIGO='01' AND ORD_NUMERO=:n", "n", CInt(numero)))
-            Assert.Equal(0D, CDec(Dato("SELECT COUNT(*) FROM ORD_ORDEN_DETALLE WHERE CIA_CODIGO='01' AND ORD_NUMERO=:n", "n", CInt(numero))))
+            Assert.Equal("A", Valor("SELECT ORD_ESTADO FROM ORD_ORDEN_COMPRA WHERE CIA_CODIGO='01' AND ORD_NUMERO=:n", "n", CInt(numero)))
+            Assert.Equal(0D, CDec(Valor("SELECT COUNT(*) FROM ORD_ORDEN_DETALLE WHERE CIA_CODIGO='01' AND ORD_NUMERO=:n", "n", CInt(numero))))
         Finally
             principal.Close()
         End Try
@@ -198,18 +161,18 @@ Public Class LogisticaTests
             Pulsar(principal, "Orden de Compra")
             Dim lista = Hija(principal, "Orden de Compra")
             Dim numero As String = Nothing
-            Dim filas = -1
+            Dim lineas = -1
             AlAbrir(Of frmAddOrdenCompra)(Sub(f)
                                               numero = f.txtNroOrden.Text
                                               Pulsar(f, "Adicionar Fila (F4)")
-                                              filas = f.GridView1.RowCount
+                                              lineas = f.GridView1.RowCount
                                               Pulsar(f, "Guardar")
                                               Pulsar(f, "Salir")
                                           End Sub)
             Pulsar(lista, "Nuevo")
             Assert.Contains("Debe Ingresar el Proveedor", Mensajes)
-            Assert.Equal(0, filas)
-            Assert.Null(Dato("SELECT ORD_NUMERO FROM ORD_ORDEN_COMPRA WHERE CIA_CODIGO='01' AND ORD_NUMERO=:n", "n", CInt(numero)))
+            Assert.Equal(0, lineas)
+            Assert.Null(Valor("SELECT ORD_NUMERO FROM ORD_ORDEN_COMPRA WHERE CIA_CODIGO='01' AND ORD_NUMERO=:n", "n", CInt(numero)))
         Finally
             principal.Close()
         End Try
@@ -227,41 +190,41 @@ Public Class LogisticaTests
             Assert.Same(principal, lista.MdiParent)
             AlAbrir(Of frmAddEntradas)(Sub(f)
                                            numero = f.txtNroEntrada.Text
-                                           AlAbrir(Of clsFind.frmBusqueda)(Sub(b) Elegir(b, orden.ToString()))
+                                           Elegir(orden.ToString())
                                            f.txtOrdenCompra.PerformClick(f.txtOrdenCompra.Properties.Buttons(0))
                                            f.txtNroFactura.Text = "F-LOGC"
                                            Pulsar(f, "Guardar")
                                        End Sub)
             Pulsar(lista, "Nuevo")
             Assert.Contains("Registro Guardado Exitosamente", Mensajes)
-            Dim cab = Tabla("SELECT ORD_NUMERO,PRO_CODIGO,ENT_FACTURA FROM ENT_ENTRADAS WHERE CIA_CODIGO='01' AND ENT_NUMERO=:n", "n", CInt(numero))
+            Dim cab = Filas("SELECT ORD_NUMERO,PRO_CODIGO,ENT_FACTURA FROM ENT_ENTRADAS WHERE CIA_CODIGO='01' AND ENT_NUMERO=:n", "n", CInt(numero))
             Assert.Equal(orden.ToString(), cab.Rows(0)("ORD_NUMERO"))
             Assert.Equal(Proveedor, cab.Rows(0)("PRO_CODIGO"))
-            Dim det = Tabla("SELECT INV_CODIGO,ENT_CANTIDAD FROM ENT_DETALLE WHERE CIA_CODIGO='01' AND ENT_NUMERO=:n ORDER BY INV_CODIGO", "n", CInt(numero))
+            Dim det = Filas("SELECT INV_CODIGO,ENT_CANTIDAD FROM ENT_DETALLE WHERE CIA_CODIGO='01' AND ENT_NUMERO=:n ORDER BY INV_CODIGO", "n", CInt(numero))
             Assert.Equal({ArticuloA, ArticuloB}, Codigos(det))
             Assert.Equal({10D, 20D}, Cantidades(det))
             Assert.Equal(antes + 10D, Stock(ArticuloA))
             Assert.Equal(Stock(ArticuloA), Kardex(ArticuloA))
             Assert.True(Fila(lista, "ENT_NUMERO", CInt(numero).ToString()) >= 0)
 
-            Dim filas = 0
+            Dim lineas = 0
             Dim oc As String = Nothing
             AlAbrir(Of frmAddEntradas)(Sub(f)
-                                           filas = f.GridView1.RowCount
+                                           lineas = f.GridView1.RowCount
                                            oc = f.txtOrdenCompra.Text
                                            Pulsar(f, "Salir")
                                        End Sub)
             Pulsar(lista, "Editar")
-            Assert.Equal(2, filas)
+            Assert.Equal(2, lineas)
             Assert.Equal(orden.ToString(), oc)
 
             Respuesta = DialogResult.OK
             Fila(lista, "ENT_NUMERO", CInt(numero).ToString())
             Pulsar(lista, "Eliminar")
-            Assert.Null(Dato("SELECT ENT_NUMERO FROM ENT_ENTRADAS WHERE CIA_CODIGO='01' AND ENT_NUMERO=:n", "n", CInt(numero)))
+            Assert.Null(Valor("SELECT ENT_NUMERO FROM ENT_ENTRADAS WHERE CIA_CODIGO='01' AND ENT_NUMERO=:n", "n", CInt(numero)))
         Finally
             principal.Close()
-            If numero IsNot Nothing Then Sql("DELETE FROM ENT_DETALLE WHERE CIA_CODIGO='01' AND ENT_NUMERO=:n AND NOT EXISTS (SELECT 1 FROM ENT_ENTRADAS E WHERE E.CIA_CODIGO='01' AND E.ENT_NUMERO=:n2)", "n", CInt(numero), "n2", CInt(numero))
+            If numero IsNot Nothing Then Ejecutar("DELETE FROM ENT_DETALLE WHERE CIA_CODIGO='01' AND ENT_NUMERO=:n AND NOT EXISTS (SELECT 1 FROM ENT_ENTRADAS E WHERE E.CIA_CODIGO='01' AND E.ENT_NUMERO=:n2)", "n", CInt(numero), "n2", CInt(numero))
         End Try
     End Sub
 
@@ -269,10 +232,10 @@ Public Class LogisticaTests
     ''' one line per article from the article search, quantities 1, 2, ...; then Guardar.</summary>
     Private Shared Sub LlenarSalida(ByVal f As frmAddSalidas, ByVal articulos() As String, ByVal sinBodega As Boolean)
         f.txtNroDocumento.Text = "S-LOGC"
-        AlAbrir(Of clsFind.frmBusqueda)(Sub(b) Elegir(b, "SAL"))
+        Elegir("SAL")
         f.btnTipoMovi.PerformClick()
         If Not sinBodega Then
-            AlAbrir(Of clsFind.frmBusqueda)(Sub(b) Elegir(b, "01"))
+            Elegir("01")
             f.btnBodega.PerformClick()
         End If
         For i = 0 To articulos.Length - 1
@@ -300,10 +263,10 @@ Public Class LogisticaTests
                                       End Sub)
             Pulsar(lista, "Nuevo")
             Assert.Contains("Registro Guardado Exitosamente", Mensajes)
-            Dim cab = Tabla("SELECT TIP_CODIGO,BOD_BODEGA FROM SAL_SALIDAS WHERE CIA_CODIGO='01' AND SAL_NUMERO=:n", "n", CInt(numero))
+            Dim cab = Filas("SELECT TIP_CODIGO,BOD_BODEGA FROM SAL_SALIDAS WHERE CIA_CODIGO='01' AND SAL_NUMERO=:n", "n", CInt(numero))
             Assert.Equal("SAL", cab.Rows(0)("TIP_CODIGO"))
             Assert.Equal("01", cab.Rows(0)("BOD_BODEGA"))
-            Dim det = Tabla("SELECT INV_CODIGO,SAL_CANTIDAD FROM SAL_DETALLE WHERE CIA_CODIGO='01' AND SAL_NUMERO=:n ORDER BY INV_CODIGO", "n", CInt(numero))
+            Dim det = Filas("SELECT INV_CODIGO,SAL_CANTIDAD FROM SAL_DETALLE WHERE CIA_CODIGO='01' AND SAL_NUMERO=:n ORDER BY INV_CODIGO", "n", CInt(numero))
             Assert.Equal({ArticuloA, ArticuloB}, Codigos(det))
             Assert.Equal({1D, 2D}, Cantidades(det))
             Assert.Equal(antes - 2D, Stock(ArticuloB))
@@ -311,25 +274,25 @@ Public Class LogisticaTests
             Assert.True(Fila(lista, "SAL_NUMERO", CInt(numero).ToString()) >= 0)
 
             Mensajes.Clear()
-            Dim filas = 0
+            Dim lineas = 0
             AlAbrir(Of frmAddSalidas)(Sub(f)
-                                          filas = f.GridView1.RowCount
+                                          lineas = f.GridView1.RowCount
                                           f.GridView1.FocusedRowHandle = 1
                                           f.GridView1.SetRowCellValue(1, "SAL_CANTIDAD", 5)
                                           Pulsar(f, "Guardar")
                                       End Sub)
             Pulsar(lista, "Editar")
-            Assert.Equal(2, filas)
+            Assert.Equal(2, lineas)
             Assert.Contains("Registro Actualizado Exitosamente", Mensajes)
             Assert.Equal(antes - 5D, Stock(ArticuloB))
 
             Respuesta = DialogResult.OK
             Fila(lista, "SAL_NUMERO", CInt(numero).ToString())
             Pulsar(lista, "Eliminar")
-            Assert.Null(Dato("SELECT SAL_NUMERO FROM SAL_SALIDAS WHERE CIA_CODIGO='01' AND SAL_NUMERO=:n", "n", CInt(numero)))
+            Assert.Null(Valor("SELECT SAL_NUMERO FROM SAL_SALIDAS WHERE CIA_CODIGO='01' AND SAL_NUMERO=:n", "n", CInt(numero)))
         Finally
             principal.Close()
-            If numero IsNot Nothing Then Sql("DELETE FROM SAL_DETALLE WHERE CIA_CODIGO='01' AND SAL_NUMERO=:n AND NOT EXISTS (SELECT 1 FROM SAL_SALIDAS S WHERE S.CIA_CODIGO='01' AND S.SAL_NUMERO=:n2)", "n", CInt(numero), "n2", CInt(numero))
+            If numero IsNot Nothing Then Ejecutar("DELETE FROM SAL_DETALLE WHERE CIA_CODIGO='01' AND SAL_NUMERO=:n AND NOT EXISTS (SELECT 1 FROM SAL_SALIDAS S WHERE S.CIA_CODIGO='01' AND S.SAL_NUMERO=:n2)", "n", CInt(numero), "n2", CInt(numero))
         End Try
     End Sub
 
@@ -347,7 +310,7 @@ Public Class LogisticaTests
                                       End Sub)
             Pulsar(lista, "Nuevo")
             Assert.Contains("Verifique los Campos con X", Mensajes)
-            Assert.Null(Dato("SELECT SAL_NUMERO FROM SAL_SALIDAS WHERE CIA_CODIGO='01' AND SAL_NUMERO=:n", "n", CInt(numero)))
+            Assert.Null(Valor("SELECT SAL_NUMERO FROM SAL_SALIDAS WHERE CIA_CODIGO='01' AND SAL_NUMERO=:n", "n", CInt(numero)))
         Finally
             principal.Close()
         End Try
@@ -377,10 +340,10 @@ Public Class LogisticaTests
                                             End Sub)
             Pulsar(lista, "Entrada a Almacen")
             Assert.Contains("Registro Guardado Exitosamente", Mensajes)
-            Dim det = Tabla("SELECT INV_CODIGO,ENT_CANTIDAD FROM ENT_DETALLE WHERE CIA_CODIGO='01' AND ENT_NUMERO=:n", "n", CInt(entrada))
+            Dim det = Filas("SELECT INV_CODIGO,ENT_CANTIDAD FROM ENT_DETALLE WHERE CIA_CODIGO='01' AND ENT_NUMERO=:n", "n", CInt(entrada))
             Assert.Equal({ArticuloA}, Codigos(det))
             Assert.Equal({7D}, Cantidades(det))
-            Assert.Equal("ENT", Dato("SELECT TIP_CODIGO FROM ENT_ENTRADAS WHERE CIA_CODIGO='01' AND ENT_NUMERO=:n", "n", CInt(entrada)))
+            Assert.Equal("ENT", Valor("SELECT TIP_CODIGO FROM ENT_ENTRADAS WHERE CIA_CODIGO='01' AND ENT_NUMERO=:n", "n", CInt(entrada)))
 
             Mensajes.Clear()
             Dim salida As String = Nothing
@@ -392,7 +355,7 @@ Public Class LogisticaTests
                                            End Sub)
             Pulsar(lista, "Salida de Almacen")
             Assert.Contains("Registro Guardado Exitosamente", Mensajes)
-            det = Tabla("SELECT INV_CODIGO,SAL_CANTIDAD FROM SAL_DETALLE WHERE CIA_CODIGO='01' AND SAL_NUMERO=:n", "n", CInt(salida))
+            det = Filas("SELECT INV_CODIGO,SAL_CANTIDAD FROM SAL_DETALLE WHERE CIA_CODIGO='01' AND SAL_NUMERO=:n", "n", CInt(salida))
             Assert.Equal({ArticuloA}, Codigos(det))
             Assert.Equal({3D}, Cantidades(det))
             Assert.Equal(antes + 4D, Stock(ArticuloA))
@@ -415,7 +378,7 @@ Public Class LogisticaTests
                                             End Sub)
             Pulsar(lista, "Entrada a Almacen")
             Assert.Contains("Debe Ingresar la Cantidad", Mensajes)
-            Assert.Null(Dato("SELECT ENT_NUMERO FROM ENT_ENTRADAS WHERE CIA_CODIGO='01' AND ENT_NUMERO=:n", "n", CInt(entrada)))
+            Assert.Null(Valor("SELECT ENT_NUMERO FROM ENT_ENTRADAS WHERE CIA_CODIGO='01' AND ENT_NUMERO=:n", "n", CInt(entrada)))
         Finally
             principal.Close()
         End Try
@@ -424,7 +387,7 @@ Public Class LogisticaTests
     <Fact>
     Public Sub Inventario_fisico_desde_Configuracion_guarda_la_cantidad_contada()
         ' Guardar writes every supply article: the others get back what they had.
-        Dim previo = Tabla("SELECT INV_CODIGO,INV_CANT_INICIAL FROM INV_INVENTARIO WHERE CIA_CODIGO='01' AND BOD_TIPO=0 AND INV_CODIGO<>:a", "a", ArticuloA)
+        Dim previo = Filas("SELECT INV_CODIGO,INV_CANT_INICIAL FROM INV_INVENTARIO WHERE CIA_CODIGO='01' AND BOD_TIPO=0 AND INV_CODIGO<>:a", "a", ArticuloA)
         Dim principal = Usuario.Principal()
         Try
             Dim contado = Stock(ArticuloA) + 40D
@@ -443,12 +406,12 @@ Public Class LogisticaTests
             Pulsar(principal, "Configuracion")
             Assert.True(encontrado)
             Assert.Contains("Datos Actualidados correctamente", Mensajes)
-            Assert.Equal(contado, CDec(Dato("SELECT INV_CANT_INICIAL FROM INV_INVENTARIO WHERE CIA_CODIGO='01' AND INV_CODIGO=:c", "c", ArticuloA)))
-            Assert.Equal(contado, CDec(Dato("SELECT INV_CANT_INICIAL FROM VIS_KARDEX_ALMACEN WHERE CIA_CODIGO='01' AND INV_CODIGO=:c", "c", ArticuloA)))
+            Assert.Equal(contado, CDec(Valor("SELECT INV_CANT_INICIAL FROM INV_INVENTARIO WHERE CIA_CODIGO='01' AND INV_CODIGO=:c", "c", ArticuloA)))
+            Assert.Equal(contado, CDec(Valor("SELECT INV_CANT_INICIAL FROM VIS_KARDEX_ALMACEN WHERE CIA_CODIGO='01' AND INV_CODIGO=:c", "c", ArticuloA)))
         Finally
             principal.Close()
             For Each r As DataRow In previo.Rows
-                Sql("UPDATE INV_INVENTARIO SET INV_CANT_INICIAL=:q WHERE CIA_CODIGO='01' AND INV_CODIGO=:c", "q", r(1), "c", r(0))
+                Ejecutar("UPDATE INV_INVENTARIO SET INV_CANT_INICIAL=:q WHERE CIA_CODIGO='01' AND INV_CODIGO=:c", "q", r(1), "c", r(0))
             Next
         End Try
     End Sub

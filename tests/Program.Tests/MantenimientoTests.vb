@@ -41,15 +41,6 @@ Public Class MantenimientoTests
     End Sub
 
     ''' <summary>Picks the row whose first column is the code in the search dialog (clsFind.frmBusqueda) and accepts it.</summary>
-    Private Shared Sub Elegir(ByVal codigo As String)
-        AlAbrir(Of clsFind.frmBusqueda)(Sub(b)
-                                            Dim tabla = Todos(Of DataGridView)(b).Single()
-                                            Dim fila = tabla.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(0).Value) = codigo)
-                                            tabla.CurrentCell = fila.Cells(0)
-                                            Pulsar(b, "Aceptar")
-                                        End Sub)
-    End Sub
-
     ''' <summary>Clicks Imprimir on the list, closes the grid's preview when it shows and tells whether it showed pages.</summary>
     Private Shared Function Imprimir(ByVal lista As Form) As Boolean
         Dim paginas = False

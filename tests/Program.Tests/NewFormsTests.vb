@@ -20,34 +20,6 @@ Public Class NewFormsTests
 
 #Region "Helpers"
 
-    Private Shared Function Abrir() As OracleConnection
-        Dim cnn As New OracleConnection(New Cdatos.CDatos().cadenaconexion())
-        cnn.Open()
-        Return cnn
-    End Function
-
-    Private Shared Sub Ejecutar(ByVal sql As String, ByVal ParamArray valores() As Object)
-        Using cnn = Abrir()
-            Dim cmd As New OracleCommand(sql, cnn)
-            For i As Integer = 0 To valores.Length - 1 Step 2
-                cmd.Parameters.AddWithValue(CStr(valores(i)), valores(i + 1))
-            Next
-            cmd.ExecuteNonQuery()
-        End Using
-    End Sub
-
-    Private Shared Function Consultar(ByVal sql As String, ByVal ParamArray valores() As Object) As DataTable
-        Using cnn = Abrir()
-            Dim da As New OracleDataAdapter(sql, cnn)
-            For i As Integer = 0 To valores.Length - 1 Step 2
-                da.SelectCommand.Parameters.AddWithValue(CStr(valores(i)), valores(i + 1))
-            Next
-            Dim t As New DataTable
-            da.Fill(t)
-            Return t
-        End Using
-    End Function
-
     Private Shared Function Ctl(ByVal f As Form, ByVal nombre As String) As Control
         Return f.Controls.Find(nombre, True).Single()
     End Function
@@ -124,7 +96,7 @@ Public Class NewFormsTests
                             Clic(f, "btnGuardar")
                         End Sub)
             Assert.True(abierto)
-            Dim t = Consultar("SELECT TCA_TIPOCAMBIO_COMPRA,TCA_TIPOCAMBIO_VENTA FROM TCA_TIPOS_CAMBIO WHERE TCA_FECHA=:F", "F", dia)
+            Dim t = Filas("SELECT TCA_TIPOCAMBIO_COMPRA,TCA_TIPOCAMBIO_VENTA FROM TCA_TIPOS_CAMBIO WHERE TCA_FECHA=:F", "F", dia)
             Assert.Equal(1, t.Rows.Count)
             Assert.Equal(3.512D, CDec(t.Rows(0)(0)))
             Assert.Equal(3.526D, CDec(t.Rows(0)(1)))
@@ -153,10 +125,10 @@ Public Class NewFormsTests
                             Clic(f, "btnGuardar")
                         End Sub)
             Assert.NotEqual(0, numero)
-            Dim cab = Consultar("SELECT SAL_FACTURA,TIP_CODIGO,BOD_BODEGA,USR_USUARIO_INCLUSION FROM SAL_SALIDAS WHERE CIA_CODIGO=:C AND SAL_NUMERO=:N", "C", Cia, "N", numero)
+            Dim cab = Filas("SELECT SAL_FACTURA,TIP_CODIGO,BOD_BODEGA,USR_USUARIO_INCLUSION FROM SAL_SALIDAS WHERE CIA_CODIGO=:C AND SAL_NUMERO=:N", "C", Cia, "N", numero)
             Assert.Equal(1, cab.Rows.Count)
             Assert.Equal("G-NF-01|SAL|01|ADMIN", String.Join("|", cab.Rows(0).ItemArray.Select(Function(v) v.ToString())))
-            Dim det = Consultar("SELECT INV_CODIGO,SAL_CANTIDAD FROM SAL_DETALLE WHERE CIA_CODIGO=:C AND SAL_NUMERO=:N ORDER BY INV_CODIGO", "C", Cia, "N", numero)
+            Dim det = Filas("SELECT INV_CODIGO,SAL_CANTIDAD FROM SAL_DETALLE WHERE CIA_CODIGO=:C AND SAL_NUMERO=:N ORDER BY INV_CODIGO", "C", Cia, "N", numero)
             Assert.Equal(New String() {"NF-ART-1:3", "NF-ART-2:5"}, det.Rows.Cast(Of DataRow)().Select(Function(r) r(0).ToString() & ":" & CDec(r(1)).ToString("0")).ToArray())
         Finally
             lista.Dispose()
@@ -178,7 +150,7 @@ Public Class NewFormsTests
         Dim lista As New frmListOrdenTrabajo
         Try
             lista.Show()
-            Dim filas As Integer = -1
+            Dim lineas As Integer = -1
             ConDialogos(Sub() Invocar(lista, "toolAdicionaSeguimiento_Click"),
                         Sub(f)
                             If TypeOf f Is frmAddSeguimientoProcesos Then
@@ -186,7 +158,7 @@ Public Class NewFormsTests
                                 Assert.Equal("CAJA NF", Ctl(f, "txtNomProducto").Text)
                                 DirectCast(Ctl(f, "cboProceso"), DevExpress.XtraEditors.LookUpEdit).EditValue = CDec(Proceso)
                                 Clic(f, "btnAdicionar")
-                                filas = DirectCast(DirectCast(Ctl(f, "grd"), DevExpress.XtraGrid.GridControl).DataSource, DataTable).Rows.Count
+                                lineas = DirectCast(DirectCast(Ctl(f, "grd"), DevExpress.XtraGrid.GridControl).DataSource, DataTable).Rows.Count
                                 Clic(f, "btnSalir")
                                 Assert.True(f.IsDisposed, "Salir no cierra el seguimiento tras adicionar")
                             ElseIf TypeOf f Is frmAddDatosProcesos Then
@@ -197,8 +169,8 @@ Public Class NewFormsTests
                                 Clic(f, "btnAceptarPan")
                             End If
                         End Sub)
-            Assert.Equal(1, filas)
-            Dim t = Consultar("SELECT BUENAS FROM PRO_SEGPROCESOS WHERE CIA_CODIGO=:C AND PRO_NUMERO=:N AND PRO_CODIGO=:P", "C", Cia, "N", Orden.ToString(), "P", Proceso)
+            Assert.Equal(1, lineas)
+            Dim t = Filas("SELECT BUENAS FROM PRO_SEGPROCESOS WHERE CIA_CODIGO=:C AND PRO_NUMERO=:N AND PRO_CODIGO=:P", "C", Cia, "N", Orden.ToString(), "P", Proceso)
             Assert.Equal(1, t.Rows.Count)
             Assert.Equal(120D, CDec(t.Rows(0)(0)))
         Finally

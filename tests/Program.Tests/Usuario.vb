@@ -23,23 +23,32 @@ Public Module Usuario
         Return cnn
     End Function
 
-    Public Function Valor(ByVal sql As String) As Object
+    ''' <summary>A command on the connection with the :NAME parameters given as name, value pairs.</summary>
+    Private Function Comando(ByVal cnn As OracleConnection, ByVal sql As String, ByVal valores() As Object) As OracleCommand
+        Dim cmd As New OracleCommand(sql, cnn)
+        For i = 0 To valores.Length - 1 Step 2
+            cmd.Parameters.AddWithValue(CStr(valores(i)), valores(i + 1))
+        Next
+        Return cmd
+    End Function
+
+    Public Function Valor(ByVal sql As String, ByVal ParamArray valores() As Object) As Object
         Using cnn = Conexion()
-            Return New OracleCommand(sql, cnn).ExecuteScalar()
+            Return Comando(cnn, sql, valores).ExecuteScalar()
         End Using
     End Function
 
-    Public Function Filas(ByVal sql As String) As DataTable
+    Public Function Filas(ByVal sql As String, ByVal ParamArray valores() As Object) As DataTable
         Dim tabla As New DataTable
         Using cnn = Conexion()
-            Call New OracleDataAdapter(sql, cnn).Fill(tabla)
+            Call New OracleDataAdapter(Comando(cnn, sql, valores)).Fill(tabla)
         End Using
         Return tabla
     End Function
 
-    Public Sub Ejecutar(ByVal sql As String)
+    Public Sub Ejecutar(ByVal sql As String, ByVal ParamArray valores() As Object)
         Using cnn = Conexion()
-            Call New OracleCommand(sql, cnn).ExecuteNonQuery()
+            Comando(cnn, sql, valores).ExecuteNonQuery()
         End Using
     End Sub
 
@@ -70,6 +79,19 @@ Public Module Usuario
             Reloj = New Timer With {.Interval = 50}
         End If
         Reloj.Start()
+    End Sub
+
+    ''' <summary>Answers the next search dialog (clsFind.frmBusqueda) as a user does: types the code in the filter,
+    ''' clicks the row whose first column is that code and accepts.</summary>
+    Public Sub Elegir(ByVal codigo As String)
+        AlAbrir(Of clsFind.frmBusqueda)(Sub(b)
+                                            Uno(Of TextBox)(b, "txtFiltro").Text = codigo
+                                            Dim tabla = Uno(Of DataGridView)(b, "grdDatos")
+                                            For Each fila As DataGridViewRow In tabla.Rows
+                                                If CStr(fila.Cells(0).Value) = codigo Then tabla.CurrentCell = fila.Cells(0)
+                                            Next
+                                            Pulsar(b, "Aceptar")
+                                        End Sub)
     End Sub
 
     Private Sub Reloj_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Reloj.Tick

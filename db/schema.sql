@@ -511,21 +511,15 @@ CREATE TABLE TMP_SALDOSXBOBINA (INV_ANCHO numeric);
 ------------------------------------------------------------------------------------------------
 -- Views
 ------------------------------------------------------------------------------------------------
--- Stock per article, from the opening quantity and the receipt and issue lines (frmConInventarios,
--- frmConInventariosPT: BOD_TIPO 0 supplies, 1 finished product).
+-- Stock per article as INV_INVENTARIO keeps it: the opening (or counted) quantity and the receipts and issues
+-- since (frmConInventarios, frmConInventariosPT: BOD_TIPO 0 supplies, 1 finished product).
 CREATE VIEW VIS_KARDEX_ALMACEN AS
 SELECT A.INV_CODIGO, A.INV_NOMBRE, B.UNI_NOMBRE, A.FAM_CODIGO,
        COALESCE(A.INV_CANT_INICIAL, 0) AS INV_CANT_INICIAL,
-       COALESCE(E.CANTIDAD, 0) AS INV_ENT_ACUM,
-       COALESCE(S.CANTIDAD, 0) AS INV_SAL_ACUM,
-       COALESCE(A.INV_CANT_INICIAL, 0) + COALESCE(E.CANTIDAD, 0) - COALESCE(S.CANTIDAD, 0) AS INV_DISPONIBLE,
+       A.INV_ENT_ACUM, A.INV_SAL_ACUM, A.INV_DISPONIBLE,
        M.MAR_NOMBRE, O.MOD_NOMBRE, R.OTR_NOMBRE, C.COL_NOMBRE, T.TAL_NOMBRE, A.INV_MODELO, A.INV_ANCHO, A.BOD_TIPO, A.CIA_CODIGO
   FROM INV_INVENTARIO A
   LEFT JOIN UNI_MEDIDA B ON A.CIA_CODIGO = B.CIA_CODIGO AND A.UNI_CODIGO = B.UNI_CODIGO
-  LEFT JOIN (SELECT CIA_CODIGO, INV_CODIGO, SUM(ENT_CANTIDAD) AS CANTIDAD FROM ENT_DETALLE GROUP BY CIA_CODIGO, INV_CODIGO) E
-         ON A.CIA_CODIGO = E.CIA_CODIGO AND A.INV_CODIGO = E.INV_CODIGO
-  LEFT JOIN (SELECT CIA_CODIGO, INV_CODIGO, SUM(SAL_CANTIDAD) AS CANTIDAD FROM SAL_DETALLE GROUP BY CIA_CODIGO, INV_CODIGO) S
-         ON A.CIA_CODIGO = S.CIA_CODIGO AND A.INV_CODIGO = S.INV_CODIGO
   LEFT JOIN TIP_MARCA M ON A.INV_MARCA = M.MAR_CODIGO
   LEFT JOIN TIP_MODELO O ON A.INV_MODELO = O.MOD_CODIGO
   LEFT JOIN TIP_OTROS1 R ON A.INV_OTROS1 = R.OTR_CODIGO

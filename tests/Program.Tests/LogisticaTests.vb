@@ -66,6 +66,12 @@ Public Class LogisticaTests
         Return CDec(Valor("SELECT INV_DISPONIBLE FROM INV_INVENTARIO WHERE CIA_CODIGO='01' AND INV_CODIGO=:c", "c", codigo))
     End Function
 
+    ''' <summary>The value a list shows in the column for the article's row.</summary>
+    Private Shared Function Celda(ByVal lista As Form, ByVal codigo As String, ByVal campo As String) As Decimal
+        Dim vista = DirectCast(Todos(Of DevExpress.XtraGrid.GridControl)(lista).First().MainView, DevExpress.XtraGrid.Views.Grid.GridView)
+        Return CDec(vista.GetRowCellValue(Fila(lista, "INV_CODIGO", codigo), campo))
+    End Function
+
     ''' <summary>Stock of the article as the stock consults read it (VIS_KARDEX_ALMACEN).</summary>
     Private Shared Function Kardex(ByVal codigo As String) As Decimal
         Return CDec(Valor("SELECT INV_DISPONIBLE FROM VIS_KARDEX_ALMACEN WHERE CIA_CODIGO='01' AND INV_CODIGO=:c", "c", codigo))
@@ -413,6 +419,41 @@ Public Class LogisticaTests
             For Each r As DataRow In previo.Rows
                 Ejecutar("UPDATE INV_INVENTARIO SET INV_CANT_INICIAL=:q WHERE CIA_CODIGO='01' AND INV_CODIGO=:c", "q", r(1), "c", r(0))
             Next
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Inventario_fisico_y_una_entrada_despues_dan_el_mismo_stock_en_Suministros_y_en_Consultas_Inventarios()
+        ' A receipt of 5 made before the count: the counted 19 takes it in.
+        Dim previa = CInt(Valor("SELECT COALESCE(MAX(ENT_NUMERO),0)+1 FROM ENT_ENTRADAS WHERE CIA_CODIGO='01'"))
+        Ejecutar("INSERT INTO ENT_ENTRADAS (CIA_CODIGO,ENT_NUMERO,TIP_CODIGO) VALUES ('01',:n,'ENT')", "n", previa)
+        Ejecutar("INSERT INTO ENT_DETALLE (CIA_CODIGO,ENT_NUMERO,INV_CODIGO,ENT_CANTIDAD,ENT_CONSECUTIVO) VALUES ('01',:n,:c,5,1)", "n", previa, "c", ArticuloA)
+        Dim principal = Usuario.Principal()
+        Try
+            AlAbrir(Of frmAddInventarioFisico)(Sub(f)
+                                                   For i = 0 To f.GridView2.RowCount - 1
+                                                       If CStr(f.GridView2.GetRowCellValue(i, "INV_CODIGO")) = ArticuloA Then
+                                                           f.GridView2.FocusedRowHandle = i
+                                                           f.GridView2.SetRowCellValue(i, "INV_DISPONIBLE", 19)
+                                                       End If
+                                                   Next
+                                                   Pulsar(f, "Guardar")
+                                                   Pulsar(f, "Salir")
+                                               End Sub)
+            Pulsar(principal, "Configuracion")
+            Dim lista = ListaProductos(principal)
+            AlAbrir(Of frmAddEntradaRapida)(Sub(f)
+                                                f.txtCantidad.Text = "7"
+                                                Pulsar(f, "Guardar")
+                                            End Sub)
+            Pulsar(lista, "Entrada a Almacen")
+            Pulsar(lista, "Refrescar")
+            Pulsar(principal, "Inventarios")
+            Dim consulta = Hija(principal, "Inventarios")
+            Assert.Equal(26D, Celda(lista, ArticuloA, "INV_DISPONIBLE"))
+            Assert.Equal(26D, Celda(consulta, ArticuloA, "INV_DISPONIBLE"))
+        Finally
+            principal.Close()
         End Try
     End Sub
 

@@ -457,4 +457,47 @@ Public Class LogisticaTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub Eliminar_en_las_listas_de_documentos_borra_sus_lineas_y_devuelve_el_stock()
+        Dim antes = Stock(ArticuloA)
+        Ejecutar("INSERT INTO CLI_CLIENTES (CIA_CODIGO,CLI_CLIENTE,CLI_NOMBRE) VALUES ('01','LOGC-CLI','CLIENTE LOGISTICA') ON CONFLICT DO NOTHING")
+        ' List title, header, lines, number column, quantity column of the two lines of article A.
+        Dim documentos = {
+            {"Orden de Compra", "ORD_ORDEN_COMPRA", "ORD_ORDEN_DETALLE", "ORD_NUMERO", "ORD_CANTIDAD"},
+            {"Entrada Suministros", "ENT_ENTRADAS", "ENT_DETALLE", "ENT_NUMERO", "ENT_CANTIDAD"},
+            {"Salidas", "SAL_SALIDAS", "SAL_DETALLE", "SAL_NUMERO", "SAL_CANTIDAD"},
+            {"Proforma", "FAC_COTIZACION_CABEZERA", "FAC_COTIZACION_DETALLE", "COT_CODIGO", "COT_CANTIDAD"},
+            {"Packing List", "FAC_PACKINGLIST", "FAC_PACKINGLIST_DETALLE", "PACK_CAB_CODIGO", "PACK_DET_PESO"}}
+        Dim numeros(4) As Integer
+        For d = 0 To 4
+            numeros(d) = CInt(Valor("SELECT COALESCE(MAX(" & documentos(d, 3) & "),0)+1 FROM " & documentos(d, 1) & " WHERE CIA_CODIGO='01'"))
+            Ejecutar("INSERT INTO " & documentos(d, 1) & " (CIA_CODIGO," & documentos(d, 3) & ") VALUES ('01',:n)", "n", numeros(d))
+            For Each cantidad In {d + 1, d + 2}
+                Ejecutar("INSERT INTO " & documentos(d, 2) & " (CIA_CODIGO," & documentos(d, 3) & ",INV_CODIGO," & documentos(d, 4) & ") VALUES ('01',:n,:c,:q)", "n", numeros(d), "c", ArticuloA, "q", cantidad)
+            Next
+        Next
+        Ejecutar("UPDATE FAC_PACKINGLIST SET CLI_CLIENTE='LOGC-CLI' WHERE CIA_CODIGO='01' AND PACK_CAB_CODIGO=:n", "n", numeros(4))
+        Assert.Equal(antes + 5D - 7D, Stock(ArticuloA))
+        Dim principal = Usuario.Principal()
+        Try
+            Respuesta = DialogResult.OK
+            For d = 0 To 4
+                Pulsar(principal, documentos(d, 0))
+                Dim lista = Hija(principal, documentos(d, 0))
+                Assert.True(Fila(lista, documentos(d, 3), numeros(d).ToString()) >= 0)
+                Pulsar(lista, "Eliminar")
+                Assert.Equal(0D, CDec(Valor("SELECT COUNT(*) FROM " & documentos(d, 2) & " WHERE CIA_CODIGO='01' AND " & documentos(d, 3) & "=:n", "n", numeros(d))))
+            Next
+            Assert.Equal(antes, Stock(ArticuloA))
+            Assert.Equal(antes, Kardex(ArticuloA))
+        Finally
+            principal.Close()
+            For d = 0 To 4
+                Ejecutar("DELETE FROM " & documentos(d, 2) & " WHERE CIA_CODIGO='01' AND " & documentos(d, 3) & "=:n", "n", numeros(d))
+                Ejecutar("DELETE FROM " & documentos(d, 1) & " WHERE CIA_CODIGO='01' AND " & documentos(d, 3) & "=:n", "n", numeros(d))
+            Next
+            Ejecutar("DELETE FROM CLI_CLIENTES WHERE CIA_CODIGO='01' AND CLI_CLIENTE='LOGC-CLI'")
+        End Try
+    End Sub
+
 End Class

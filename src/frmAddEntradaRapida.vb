@@ -181,6 +181,7 @@ Public Class frmAddEntradaRapida
                           SqlTexto(m_CompaniaNet.Codigo) & "','" & SqlTexto(NZ(txtNroEntrada.Text.Trim, 0)) & "','" & SqlTexto(txtCodProducto.Text.Trim) & "'," & NZ(txtCantidad.Text.Trim, 0) & ",0,0," & NZ(consecut, 0) & ")"
 
             objCdatos.Guardar(strDatosInsert, clsAltasBajas.EnumLaTabla.Comercializa)
+            GuardarDetalleLote(txtCodProducto.Text.Trim)
 
             Return True
         Catch ex As Exception

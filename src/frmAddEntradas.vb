@@ -299,14 +299,17 @@ Public Class frmAddEntradas
         Dim index As Integer = 0
 
         index = GridView1.FocusedRowHandle
-        If e.Column.Name = "colCantidad" Then
-            GridView1.SetRowCellValue(index, "Costo Unitario", NZ(GridView1.GetRowCellValue(index, "Total"), 0) / NZ(GridView1.GetRowCellValue(index, "Cantidad"), 0))
-            CalcularMontos()
-        End If
-        If e.Column.Name = "colTotal" Then
-            GridView1.SetRowCellValue(index, "Costo Unitario", NZ(GridView1.GetRowCellValue(index, "Total"), 0) / NZ(GridView1.GetRowCellValue(index, "Cantidad"), 0))
-            CalcularMontos()
-        End If
+        Try
+            If e.Column.Name = "GridColumn4" Then
+                GridView1.SetRowCellValue(index, "ENT_COSTO", NZ(GridView1.GetRowCellValue(index, "ENT_TOTAL"), 0) / NZ(GridView1.GetRowCellValue(index, "ENT_CANTIDAD"), 0))
+                CalcularMontos()
+            End If
+            If e.Column.Name = "GridColumn5" Then
+                GridView1.SetRowCellValue(index, "ENT_COSTO", NZ(GridView1.GetRowCellValue(index, "ENT_TOTAL"), 0) / NZ(GridView1.GetRowCellValue(index, "ENT_CANTIDAD"), 0))
+                CalcularMontos()
+            End If
+        Catch ex As Exception
+        End Try
     End Sub
     Private Sub CrearTemporal()
         TempoEnt = New DataTable

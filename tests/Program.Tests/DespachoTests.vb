@@ -249,6 +249,50 @@ Public Class DespachoTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub Entrada_rapida_con_lote_lo_ofrece_con_su_cantidad_en_Selecciona_Lote_de_la_guia()
+        Preparar()
+        ' A supply article, so that the Suministros list shows it.
+        Ejecutar("UPDATE INV_INVENTARIO SET BOD_TIPO=0 WHERE CIA_CODIGO='01' AND INV_CODIGO='9200001'")
+        Dim principal = Usuario.Principal()
+        Try
+            Pulsar(principal, "Suministros")
+            Dim productos = DirectCast(Hija(principal, "Suministros"), frmListProductos)
+            productos.opcOpciones.SelectedIndex = 2
+            Pulsar(productos, "Refrescar")
+            Enfocar(productos, "INV_CODIGO", "9200001")
+            AlAbrir(Of frmAddEntradaRapida)(Sub(f)
+                                                f.txtCantidad.Text = "6"
+                                                f.txtLote.Text = "L1"
+                                                f.txtRegSanitario.Text = "RS-JD"
+                                                Pulsar(f, "Guardar")
+                                            End Sub)
+            Pulsar(productos, "Entrada a Almacen")
+            Assert.Contains("Registro Guardado Exitosamente", Mensajes)
+
+            Pulsar(principal, "Guias")
+            Dim lotes As String = Nothing
+            AlAbrir(Of frmAddGuias)(Sub(f)
+                                        Elegir(Cliente)
+                                        f.btnCliente.PerformClick()
+                                        ElegirArticulos("9200001")
+                                        Pulsar(f, "Adicionar Fila")
+                                        f.GridView1.FocusedRowHandle = 0
+                                        AlAbrir(Of frmAddSeleccionarLote)(Sub(l)
+                                                                              lotes = l.GridView1.RowCount & "|" & CStr(l.GridView1.GetRowCellValue(0, "INV_CODINTERNO")) & "|" & l.txtCantidad.Text
+                                                                              Pulsar(l, "Salir")
+                                                                          End Sub)
+                                        Pulsar(f, "Selecciona Lote")
+                                        Pulsar(f, "Salir")
+                                    End Sub)
+            Pulsar(Hija(principal, "Guias"), "Nuevo")
+            Esperar()
+            Assert.Equal("1|L1|6", lotes)
+        Finally
+            principal.Close()
+        End Try
+    End Sub
+
     ''' <summary>Takes away an invoice a test made, with its stock movements: series 001 numbers are not padded, so the next number
     ''' (highest text + 1) would repeat once ten of them exist.</summary>
     Private Shared Sub BorrarFactura(ByVal numero As String)

@@ -29,6 +29,7 @@ Public Class LogisticaTests
         Ejecutar("DELETE FROM SAL_SALIDAS WHERE CIA_CODIGO='01' AND SAL_NUMERO IN (SELECT SAL_NUMERO FROM SAL_DETALLE WHERE CIA_CODIGO='01' AND INV_CODIGO IN (:a,:b))", "a", ArticuloA, "b", ArticuloB)
         Ejecutar("DELETE FROM ENT_DETALLE WHERE CIA_CODIGO='01' AND INV_CODIGO IN (:a,:b)", "a", ArticuloA, "b", ArticuloB)
         Ejecutar("DELETE FROM SAL_DETALLE WHERE CIA_CODIGO='01' AND INV_CODIGO IN (:a,:b)", "a", ArticuloA, "b", ArticuloB)
+        Ejecutar("DELETE FROM INV_LOTE_DETALLE WHERE CIA_CODIGO='01' AND INV_CODIGO IN (:a,:b)", "a", ArticuloA, "b", ArticuloB)
         Ejecutar("DELETE FROM INV_INVENTARIO WHERE CIA_CODIGO='01' AND INV_CODIGO IN (:a,:b)", "a", ArticuloA, "b", ArticuloB)
         Ejecutar("DELETE FROM PRO_PROVEEDOR WHERE CIA_CODIGO='01' AND PRO_CODIGO=:p", "p", Proveedor)
     End Sub
@@ -225,6 +226,46 @@ Public Class LogisticaTests
         Finally
             principal.Close()
             If numero IsNot Nothing Then Ejecutar("DELETE FROM ENT_DETALLE WHERE CIA_CODIGO='01' AND ENT_NUMERO=:n AND NOT EXISTS (SELECT 1 FROM ENT_ENTRADAS E WHERE E.CIA_CODIGO='01' AND E.ENT_NUMERO=:n2)", "n", CInt(numero), "n2", CInt(numero))
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Entrada_de_suministros_con_lineas_tecleadas_y_una_cantidad_cambiada_guarda_costos_y_totales_de_sus_lineas()
+        Dim principal = Usuario.Principal()
+        Try
+            Pulsar(principal, "Entrada Suministros")
+            Dim lista = Hija(principal, "Entrada Suministros")
+            Dim numero As String = Nothing, total As String = Nothing
+            AlAbrir(Of frmAddEntradas)(Sub(f)
+                                           numero = f.txtNroEntrada.Text
+                                           Elegir(Proveedor)
+                                           f.btnProveedor.PerformClick()
+                                           Elegir("01")
+                                           f.btnBodega.PerformClick()
+                                           Elegir("ECOMN")
+                                           f.btnTipoMovi.PerformClick()
+                                           For i = 0 To 1
+                                               Dim codigo = {ArticuloA, ArticuloB}(i)
+                                               Pulsar(f.grd, "Nueva Fila")
+                                               AlAbrir(Of frmBuscarArticulo)(Sub(b) ElegirArticulo(b, codigo))
+                                               BotonCelda(f.GridView1, f.Editor, i)
+                                               f.GridView1.SetRowCellValue(i, "ENT_CANTIDAD", 2 + 2 * i)
+                                               f.GridView1.SetRowCellValue(i, "ENT_TOTAL", 50 - 20 * i)
+                                           Next
+                                           f.GridView1.FocusedRowHandle = 0
+                                           f.GridView1.SetRowCellValue(0, "ENT_CANTIDAD", 1)
+                                           total = f.txtTotalMN.Text
+                                           Pulsar(f, "Guardar")
+                                       End Sub)
+            Pulsar(lista, "Nuevo")
+            Assert.Contains("Registro Guardado Exitosamente", Mensajes)
+            Dim det = Filas("SELECT ENT_CANTIDAD,ENT_COSTO,ENT_TOTAL FROM ENT_DETALLE WHERE CIA_CODIGO='01' AND ENT_NUMERO=:n ORDER BY INV_CODIGO", "n", CInt(numero))
+            Assert.Equal({1D, 50D, 50D, 4D, 7.5D, 30D}, det.Rows.Cast(Of DataRow)().SelectMany(Function(r) r.ItemArray.Select(Function(v) CDec(v))).ToArray())
+            Dim cab = Filas("SELECT ENT_COSTO,ENT_IMPUESTO FROM ENT_ENTRADAS WHERE CIA_CODIGO='01' AND ENT_NUMERO=:n", "n", CInt(numero))
+            Assert.Equal({80D, 14.4D}, cab.Rows(0).ItemArray.Select(Function(v) CDec(v)).ToArray())
+            Assert.Equal("94.40", total)
+        Finally
+            principal.Close()
         End Try
     End Sub
 

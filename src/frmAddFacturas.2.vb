@@ -201,7 +201,8 @@ Partial Public Class frmAddFacturas
 
             If e.Column.FieldName = "DET_CANTIDAD" Then
                 If Not (TempoFactura.Rows(GridView1.FocusedRowHandle)("DET_CANTIDAD") Is DBNull.Value Or TempoFactura.Rows(GridView1.FocusedRowHandle)("DET_CANTIDAD").ToString.Trim.Length = 0) Then
-                    If Val(TempoFactura.Rows(GridView1.FocusedRowHandle)("DET_CANTIDAD")) > Val(TempoFactura.Rows(GridView1.FocusedRowHandle)("INV_DISPONIBLE")) Then
+                    ' Lines loaded from a saved invoice or a delivery note carry no stock figure and are not checked.
+                    If Not IsDBNull(TempoFactura.Rows(GridView1.FocusedRowHandle)("INV_DISPONIBLE")) AndAlso Val(TempoFactura.Rows(GridView1.FocusedRowHandle)("DET_CANTIDAD")) > Val(TempoFactura.Rows(GridView1.FocusedRowHandle)("INV_DISPONIBLE")) Then
                         Msgx.Mensaje("La CANTIDAD de ser MENOR QUE EL STOCK DISPONIBLE")
                     End If
                 End If

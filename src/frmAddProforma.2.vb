@@ -204,8 +204,9 @@ Partial Public Class frmAddProforma
 
                 If Not (TempoFactura.Rows(GridView1.FocusedRowHandle)("DET_CANTIDAD") Is DBNull.Value Or TempoFactura.Rows(GridView1.FocusedRowHandle)("DET_CANTIDAD").ToString.Trim.Length = 0) Then
                     ' Val turns empty or non-numeric text into 0. The warning does not reject the
-                    ' quantity; the value stays in the row.
-                    If Val(TempoFactura.Rows(GridView1.FocusedRowHandle)("DET_CANTIDAD")) > Val(TempoFactura.Rows(GridView1.FocusedRowHandle)("INV_DISPONIBLE")) Then
+                    ' quantity; the value stays in the row. Lines loaded from a saved quotation
+                    ' carry no stock figure and are not checked.
+                    If Not IsDBNull(TempoFactura.Rows(GridView1.FocusedRowHandle)("INV_DISPONIBLE")) AndAlso Val(TempoFactura.Rows(GridView1.FocusedRowHandle)("DET_CANTIDAD")) > Val(TempoFactura.Rows(GridView1.FocusedRowHandle)("INV_DISPONIBLE")) Then
                         Msgx.Mensaje("La CANTIDAD de ser MENOR QUE EL STOCK DISPONIBLE")
                     End If
                 End If

@@ -43,8 +43,8 @@ Public Class frmAddPackList
 
     Private Sub frmAddPackList_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        ' Only "N" and "E" are handled. Only "N" builds the local DataTable that btnAdicionar adds
-        ' rows to. "E" binds the grid to the query result instead.
+        ' Only "N" and "E" are handled. Both build the local DataTable that btnAdicionar adds
+        ' rows to; "E" fills it with the saved lines.
         If m_NuevoModifica = "N" Then
             Dim sqlMcod As String
             sqlMcod = "SELECT MAX(PACK_CAB_CODIGO)+1 FROM FAC_PACKINGLIST WHERE CIA_CODIGO='" & m_CompaniaNet.Codigo & "'"
@@ -57,6 +57,8 @@ Public Class frmAddPackList
             InitGridColumns()
         ElseIf m_NuevoModifica = "E" Then
             Me.txtNroPackingList.Text = ModificaNro
+            InitData()
+            InitGridColumns()
             LoadDatos()
         End If
 
@@ -240,15 +242,15 @@ Public Class frmAddPackList
 
             dataSet = objCdatos.Consultar(sql_Con, 4)
 
-            ' Exactly one matching header means update. This path writes only the header fields,
-            ' not the grid lines.
+            ' Exactly one matching header means update. This path writes the header fields and,
+            ' as for a new list, the grid lines.
             If dataSet.Tables(0).Rows.Count = 1 Then
                 If ValidaObligatorio.Valida(Me) = 1 Then
                     Msgx.Mensaje("Verifique los Campos con X")
                     Exit Sub
                 End If
                 x = objCdatos.Actualizar(Sql_Act, 4)
-                If x = 1 Then
+                If x = 1 AndAlso GuardarDetalle() Then
                     Msgx.Mensaje("Registro Actualizado Exitosamente")
                     OBJ.LIMPIA(Me)
                 Else
@@ -296,6 +298,14 @@ Public Class frmAddPackList
         sRef = GridView1.GetDataRow(GridView1.FocusedRowHandle)
 
         Try
+            ' The saved lines are deleted first, so the list ends up holding exactly the grid's lines.
+            Using cnn As New OracleConnection(New Cdatos.CDatos().cadenaconexion)
+                Dim cmd As New OracleCommand("DELETE FAC_PACKINGLIST_DETALLE WHERE CIA_CODIGO=:CIA AND PACK_CAB_CODIGO=:CODIGO", cnn)
+                cmd.Parameters.AddWithValue("CIA", m_CompaniaNet.Codigo)
+                cmd.Parameters.AddWithValue("CODIGO", SqlNumero(Me.txtNroPackingList.Text.Trim))
+                cnn.Open()
+                cmd.ExecuteNonQuery()
+            End Using
             GridView1.MoveFirst()
             For x = 0 To GridView1.RowCount - 1
                 ' Index mapping: 0 is INV_CODIGO and 1 is INV_NOMBRE. 2 (Lote) goes to
@@ -339,7 +349,9 @@ Public Class frmAddPackList
             strSql = "SELECT B.INV_CODIGO as Codigo,B.INV_NOMBRE AS Nombre,B.PACK_DIAMETRO AS Lote,B.PACK_DET_TIPO_PAPEL AS Paq,B.PACK_DET_PESO as Total FROM FAC_PACKINGLIST A INNER JOIN FAC_PACKINGLIST_DETALLE B ON A.CIA_CODIGO=B.CIA_CODIGO AND A.PACK_CAB_CODIGO=B.PACK_CAB_CODIGO WHERE A.CIA_CODIGO='" & SqlTexto(m_CompaniaNet.Codigo) & "' AND A.PACK_CAB_CODIGO=" & SqlNumero(Me.txtNroPackingList.Text.Trim) & ""
             dataSet = New DataSet
             dataSet = objCdatos.Consultar(strSql, 4)
-            grd.DataSource = dataSet.Tables(0)
+            For Each fila As DataRow In dataSet.Tables(0).Rows
+                data.Rows.Add(fila.ItemArray)
+            Next
             ' Columns are set by position, so they depend on the SELECT order above.
             GridView1.Columns(0).Caption = "Codigo"
             GridView1.Columns(0).Width = 50

@@ -510,4 +510,97 @@ Public Class DespachoTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub Proforma_editada_guarda_la_cabecera_con_el_total_de_sus_lineas()
+        Preparar()
+        Ejecutar("INSERT INTO FAC_COTIZACION_CABEZERA (CIA_CODIGO,COT_CODIGO,COT_FECHA,CLI_CLIENTE,CLI_NOMBRE,COT_DIRECCION,COT_INCLUYEIGV,COT_DESCPOR,COT_ESTADO,COT_FORMAPAGO,COT_MONEDA,COT_SUBTOTAL,COT_DESCUENTO,COT_IMPUESTO,COT_TOTAL,COT_TIPOCAMBIO) " &
+                 "VALUES ('01',990201,CURRENT_DATE,'JD01','CLIENTE DESPACHO JD','AV. DESPACHO 1',1,0,'V','1','S',101.69,0,18.31,120,3.75)")
+        Ejecutar("INSERT INTO FAC_COTIZACION_DETALLE (CIA_CODIGO,COT_CODIGO,COT_NRO,INV_CODIGO,INV_NOMBRE,UNI_CODIGO,COT_CANTIDAD,COT_PRECIO,COT_TOTAL) VALUES " &
+                 "('01',990201,0,'9200001','CAJA DESPACHO JD A1','01',2,10,20),('01',990201,1,'9200002','CAJA DESPACHO JD A2','01',4,25,100)")
+        Dim principal = Usuario.Principal()
+        Try
+            Pulsar(principal, "Proforma")
+            Dim lista = Hija(principal, "Proforma")
+            Enfocar(lista, "COT_CODIGO", "990201")
+            AlAbrir(Of frmAddProforma)(Sub(f)
+                                           Cantidad(f.GridView1, "9200001", 3)
+                                           Pulsar(f, "Guardar")
+                                       End Sub)
+            Pulsar(lista, "Editar")
+            Esperar()
+            Assert.Contains("Registro Guardado Exitosamente", Mensajes)
+            Assert.Equal("110.17|19.83|130", Linea(Filas("SELECT COT_SUBTOTAL,COT_IMPUESTO,COT_TOTAL FROM FAC_COTIZACION_CABEZERA WHERE CIA_CODIGO='01' AND COT_CODIGO=990201").Rows(0)))
+            Assert.Equal(130D, Valor("SELECT SUM(COT_TOTAL) FROM FAC_COTIZACION_DETALLE WHERE CIA_CODIGO='01' AND COT_CODIGO=990201"))
+        Finally
+            principal.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Factura_editada_guarda_la_cabecera_con_el_total_de_sus_lineas()
+        Preparar()
+        ' A number below every invoice the program makes, so the next number it proposes stays as it is.
+        Const Numero As String = "0010000001"
+        Ejecutar("INSERT INTO FAC_FACTURAS (CIA_CODIGO,FAC_NUMERO,FAC_TIPO_DOCUMENTO,FAC_FECHA,FAC_FECHAVENCIMIENTO,BOD_BODEGA,CLI_CLIENTE,CLI_NOMBRE,FAC_INCLUYEIGV,FAC_NOAFECTAINV,FAC_DESCPOR,VEN_VENDEDOR,FAC_ESTADO,FAC_FORMAPAGO,FAC_MONEDA,FAC_SUBTOTAL,FAC_DESCUENTO,FAC_IMPUESTO,FAC_TOTAL,FAC_SALDO,FAC_TIPOCAMBIO) " &
+                 "VALUES ('01','" & Numero & "','FT',CURRENT_DATE,CURRENT_DATE,'01','JD01','CLIENTE DESPACHO JD',1,0,0,'01','V','1','S',101.69,0,18.31,120,120,3.75)")
+        Ejecutar("INSERT INTO FAC_DETALLE (CIA_CODIGO,FAC_NUMERO,DET_NROITEM,INV_CODIGO,INV_NOMBRE,UNI_CODIGO,DET_CANTIDAD,DET_PRECIO,FAC_DESCUENTO,DET_TOTAL) VALUES " &
+                 "('01','" & Numero & "',0,'9200001','CAJA DESPACHO JD A1','01',2,10,0,20),('01','" & Numero & "',1,'9200002','CAJA DESPACHO JD A2','01',4,25,0,100)")
+        Dim principal = Usuario.Principal()
+        Try
+            Pulsar(principal, "Facturas")
+            Dim lista = Hija(principal, "Facturas")
+            Enfocar(lista, "FAC_NUMERO", Numero)
+            AlAbrir(Of frmAddFacturas)(Sub(f)
+                                           Cantidad(f.GridView1, "9200001", 3)
+                                           Pulsar(f, "Guardar")
+                                       End Sub)
+            Pulsar(lista, "Editar")
+            Esperar()
+            Assert.Contains("Registro Guardado Exitosamente", Mensajes)
+            Assert.Equal("110.17|19.83|130|130", Linea(Filas("SELECT FAC_SUBTOTAL,FAC_IMPUESTO,FAC_TOTAL,FAC_SALDO FROM FAC_FACTURAS WHERE CIA_CODIGO='01' AND FAC_NUMERO='" & Numero & "'").Rows(0)))
+            Assert.Equal(130D, Valor("SELECT SUM(DET_TOTAL) FROM FAC_DETALLE WHERE CIA_CODIGO='01' AND FAC_NUMERO='" & Numero & "'"))
+        Finally
+            principal.Close()
+            BorrarFactura(Numero)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub PackingList_editado_Adicionar_suma_una_linea_a_las_mostradas_y_Guardar_guarda_esas_lineas()
+        Preparar()
+        Ejecutar("DELETE FROM PRO_PROFORMAS WHERE CIA_CODIGO='01' AND PRO_NUMERO IN (990401,990402)")
+        Ejecutar("INSERT INTO PRO_PROFORMAS (CIA_CODIGO,PRO_NUMERO,PRO_FECHA,PRO_ORDEN_COMPRA,CLI_CLIENTE,CLI_NOMBRE,INV_CODIGO,INV_NOMBRE,PRO_CANTIDAD,PRO_ESTADO) VALUES " &
+                 "('01',990401,LOCALTIMESTAMP(0),'OC-JD','JD01','CLIENTE DESPACHO JD','9200001','CAJA DESPACHO JD A1',60,'V')," &
+                 "('01',990402,LOCALTIMESTAMP(0),'OC-JD','JD01','CLIENTE DESPACHO JD','9200002','CAJA DESPACHO JD A2',30,'V')")
+        Ejecutar("INSERT INTO FAC_PACKINGLIST (CIA_CODIGO,PACK_CAB_CODIGO,PACK_CAB_FECHA,CLI_CLIENTE) VALUES ('01',9904,CURRENT_DATE,'JD01')")
+        Ejecutar("INSERT INTO FAC_PACKINGLIST_DETALLE (CIA_CODIGO,PACK_CAB_CODIGO,INV_CODIGO,INV_NOMBRE,PACK_DIAMETRO,PACK_DET_TIPO_PAPEL,PACK_DET_PESO) " &
+                 "VALUES ('01',9904,'9200001','CAJA DESPACHO JD A1',990401,'5 x 12',60)")
+        Dim principal = Usuario.Principal()
+        Try
+            Pulsar(principal, "Packing List")
+            Dim lista = Hija(principal, "Packing List")
+            Enfocar(lista, "PACK_CAB_CODIGO", "9904")
+            Dim lineas As Integer = -1
+            AlAbrir(Of frmAddPackList)(Sub(f)
+                                           Elegir("990402")
+                                           f.txtNroLote.PerformClick(f.txtNroLote.Properties.Buttons(0))
+                                           f.lueProducto.ItemIndex = 0
+                                           f.txtCantidadPaquetes.Text = "5"
+                                           f.ValidateChildren()
+                                           f.btnAdicionar.PerformClick()
+                                           lineas = f.GridView1.RowCount
+                                           Pulsar(f, "Guardar")
+                                       End Sub)
+            Pulsar(lista, "Editar")
+            Esperar()
+            Assert.Equal(2, lineas)
+            Assert.Contains("Registro Actualizado Exitosamente", Mensajes)
+            Dim det = Filas("SELECT INV_CODIGO,PACK_DIAMETRO,PACK_DET_TIPO_PAPEL,PACK_DET_PESO FROM FAC_PACKINGLIST_DETALLE WHERE CIA_CODIGO='01' AND PACK_CAB_CODIGO=9904 ORDER BY INV_CODIGO")
+            Assert.Equal({"9200001|990401|5 x 12|60", "9200002|990402|5 x 6|30"}, det.Rows.Cast(Of DataRow).Select(AddressOf Linea).ToArray())
+        Finally
+            principal.Close()
+            Ejecutar("DELETE FROM PRO_PROFORMAS WHERE CIA_CODIGO='01' AND PRO_NUMERO IN (990401,990402)")
+        End Try
+    End Sub
+
 End Class

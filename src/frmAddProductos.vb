@@ -93,7 +93,7 @@ Public Class frmAddProductos
         ' decides which one runs.
         sSQL = "UPDATE INV_INVENTARIO " & _
                 "SET INV_NOMBRE='" & SqlTexto(txtNombre.Text) & "',FAM_CODIGO='" & SqlTexto(txtCodFamilia.Text.Trim) & "',UNI_CODIGO='" & SqlTexto(txtCodUnidad.Text.Trim) & "'," & _
-                "INV_PRECIO=" & SqlNumero(txtPrecioVenta.Text) & ",BOD_TIPO=" & selector & ",INV_MODELO='" & SqlTexto(txtCodModelo.Text.Trim) & "',INV_INACTIVO=" & Inactivo & "," & _
+                "INV_PRECIO=" & SqlNumero(CStr(NZ(txtPrecioVenta.Text.Trim, 0))) & ",BOD_TIPO=" & selector & ",INV_MODELO='" & SqlTexto(txtCodModelo.Text.Trim) & "',INV_INACTIVO=" & Inactivo & "," & _
                 "INV_COSTO=" & SqlNumero(CStr(NZ(txtPrecio.Text.Trim, 0))) & ",INV_TALLA='" & SqlTexto(txtCodTalla.Text.Trim) & "',INV_COLOR='" & SqlTexto(txtCodColor.Text.Trim) & "'" & _
                 ",INV_OTROS1='" & SqlTexto(txtCodComprension.Text.Trim) & "',INV_MARCA='" & SqlTexto(txtCodMarca.Text.Trim) & "'" & _
                 ",USR_FECHA_MODIFICACION=SYSDATE,USR_USUARIO_MODIFICACION='" & clsOtros.ClassOtros.m_ConeccionNet.CodigoUsuario & "'" & _

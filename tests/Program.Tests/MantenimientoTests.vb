@@ -379,6 +379,35 @@ Public Class MantenimientoTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub Suministro_nuevo_sin_precio_de_venta_se_guarda_con_precio_cero()
+        Dim familia = Sufijo()
+        Dim codigo As String = Nothing
+        Ejecutar("INSERT INTO FAM_FAMILIAS (FAM_CODIGO,FAM_NOMBRE) VALUES ('" & familia & "','FAMILIA SIN PRECIO')")
+        Dim principal = Usuario.Principal()
+        Try
+            Dim lista = Abrir(Of frmListProductos)(principal, "Suministros")
+            AlAbrir(Of frmAddProductos)(Sub(f)
+                                            codigo = f.txtCodigo.Text
+                                            f.txtNombre.Text = "PAPEL SIN PRECIO"
+                                            Elegir("01")
+                                            f.btnBuscarUnidad.PerformClick()
+                                            Elegir(familia)
+                                            f.btnBuscarFamilia.PerformClick()
+                                            f.txtPrecioVenta.Text = ""
+                                            Pulsar(f, "Guardar")
+                                            If Not f.IsDisposed Then Pulsar(f, "Salir")
+                                        End Sub)
+            Pulsar(lista, "Nuevo")
+            Assert.Equal({"Registro Guardado Exitosamente"}, Mensajes.ToArray())
+            Assert.Equal(0D, Valor("SELECT INV_PRECIO FROM INV_INVENTARIO WHERE CIA_CODIGO='01' AND INV_CODIGO='" & codigo & "'"))
+        Finally
+            principal.Close()
+            If codigo IsNot Nothing Then Ejecutar("DELETE FROM INV_INVENTARIO WHERE CIA_CODIGO='01' AND INV_CODIGO='" & codigo & "'")
+            Ejecutar("DELETE FROM FAM_FAMILIAS WHERE FAM_CODIGO='" & familia & "'")
+        End Try
+    End Sub
+
     ' ---- J09: the supply list's own actions (its context items "Etiquetas" and "Generar Orden de Trabajo" are
     ' hidden in frmListProductos.Designer.vb, so the user is offered these two) ----
     <Fact>

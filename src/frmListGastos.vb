@@ -172,36 +172,21 @@ Partial Public Class frmListGastos
     End Sub
 
     ''' <summary>
-    ''' The detail delete and the header update are two separate commands, each opening and closing
-    ''' the connection on its own with no transaction; if the update fails, the deleted detail lines
-    ''' stay deleted.
+    ''' Voids the expense itself: its COM_COMPRAS row (key COM_SECUENCIA) takes state 'A', which
+    ''' Eliminar asks for.
     ''' </summary>
     Private Sub AnularDatos(ByVal strCodigo As String)
         Dim strSql As String
-        Dim strSql2 As String
         Dim cmm As OracleCommand
-        Dim cmm2 As OracleCommand
         Try
-            strSql = "DELETE FAC_DETALLE WHERE CIA_CODIGO=:pCia" _
-                & " AND FAC_NUMERO=:pNumero"
-
-            ' The header row is kept with state 'A' but its customer fields are blanked and every
-            ' amount is set to zero.
-            strSql2 = "UPDATE FAC_FACTURAS SET FAC_ESTADO = 'A', CLI_CLIENTE='',CLI_NOMBRE='',FAC_ORDEN_COMPRA='',FAC_FORMAPAGO='',FAC_SUBTOTAL=0,FAC_DESCUENTO=0,FAC_IMPUESTO=0,FAC_TOTAL=0,FAC_SALDO=0 WHERE CIA_CODIGO=:pCia" _
-                & " AND FAC_NUMERO=:pNumero"
+            strSql = "UPDATE COM_COMPRAS SET COM_ESTADO = 'A' WHERE CIA_CODIGO=:pCia" _
+                & " AND COM_SECUENCIA=:pNumero"
 
             cmm = New OracleCommand(strSql, cnn)
             cmm.Parameters.AddWithValue("pCia", ClassOtros.m_CompaniaNet.Codigo)
             cmm.Parameters.AddWithValue("pNumero", strCodigo.Trim)
             cnn.Open()
             cmm.ExecuteNonQuery()
-            cnn.Close()
-
-            cmm2 = New OracleCommand(strSql2, cnn)
-            cmm2.Parameters.AddWithValue("pCia", ClassOtros.m_CompaniaNet.Codigo)
-            cmm2.Parameters.AddWithValue("pNumero", strCodigo.Trim)
-            cnn.Open()
-            cmm2.ExecuteNonQuery()
             cnn.Close()
         Catch ex As Exception
             MsgBox(ex.Message)

@@ -433,8 +433,8 @@ Public Class TablasTests
         End Try
     End Sub
 
-    ''' <summary>An active expense is refused; a voided one (state A, set here in the table because the list's
-    ''' Anular does not write COM_COMPRAS) is asked about and deleted.</summary>
+    ''' <summary>An active expense is refused; a voided one (state A, set here in the table) is asked about and
+    ''' deleted.</summary>
     <Fact>
     Public Sub Gasto_activo_no_se_elimina_y_anulado_si()
         Dim principal = Usuario.Principal()

@@ -12,31 +12,34 @@ Public Class frmListEstadoCuenta
     Dim cnn As New OracleConnection(objCdatos.cadenaconexion)
     Private curFileName As String
     Private Sub toolAdiciona_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles toolAdiciona.Click
-        Dim row As DataRow = Me.GridView1.GetDataRow(Me.GridView1.FocusedRowHandle)
+        Dim row As DataRow = Me.GridView4.GetDataRow(Me.GridView4.FocusedRowHandle)
+        Dim cli As DataRow = Me.GridView1.GetDataRow(Me.GridView1.FocusedRowHandle)
         Dim strCodCliente As String = ""
 
-        ' GetDataRow returns Nothing when no row is focused; the catch turns the resulting error
-        ' into an empty code.
+        ' GetDataRow returns Nothing when no document is focused; the catch then leaves, as there
+        ' is no document to pay.
         Try
             strCodCliente = row.Item(0)
         Catch ex As Exception
             strCodCliente = ""
+            Exit Sub
         End Try
 
         ' frmAddControlPagos is used through its default instance, so values set here stay on it
         ' after the dialog closes until they are set again.
         frmAddControlPagos.m_NuevoModifica = "N"
         frmAddControlPagos.Text = "Adiciona " + frmPrincipal.btnControlPagos.Caption
-        ' Fields are read by position from the focused customer row, so each index depends on the
-        ' column order of the query bound to GridView1.
+        ' Fields are read by position: the document's from the focused row of the documents grid
+        ' (GridView4, columns of CargarDocumentos), its customer's from the customer grid (GridView1).
         frmAddControlPagos.m_ModificaNro = row.Item(1)
-        frmAddControlPagos.m_Fecha = row.Item(3)
-        frmAddControlPagos.m_CodCliente = row.Item(4)
-        frmAddControlPagos.m_Cliente = row.Item(5)
-        frmAddControlPagos.m_CodVendedor = row.Item(13)
-        frmAddControlPagos.m_Vendedor = row.Item(14)
-        frmAddControlPagos.m_Moneda = row.Item(7)
-        frmAddControlPagos.m_Total = row.Item(11)
+        frmAddControlPagos.m_Fecha = row.Item(2)
+        frmAddControlPagos.m_CodCliente = cli.Item(0)
+        frmAddControlPagos.m_Cliente = cli.Item(1)
+        frmAddControlPagos.m_CodVendedor = cli.Item(2)
+        frmAddControlPagos.m_Vendedor = cli.Item(3)
+        frmAddControlPagos.m_Moneda = row.Item(4)
+        frmAddControlPagos.m_Total = row.Item(5)
+        frmAddControlPagos.m_Saldo = row.Item(5)
         frmAddControlPagos.m_TipoDoc = row.Item(0)
         frmAddControlPagos.ShowDialog()
     End Sub
@@ -45,9 +48,6 @@ Public Class frmListEstadoCuenta
     ''' </summary>
     Private Sub CargarDatos()
         Dim cadena As String
-        ' Column order fixes the ordinals: 0 CXC_TIPO, 1 CXC_NUMERO, 4 CXC_CLIENTE, 5 CLI_NOMBRE,
-        ' 7 CXC_MONEDA, 11 CXC_SALDO, 13 VEN_VENDEDOR, 14 VEN_NOMBRE. Reordering the SELECT shifts
-        ' every read by index.
         cadena = "SELECT A.CXC_TIPO,A.CXC_NUMERO,A.CXC_FECHA,CXC_FECHAVENCE,A.CXC_CLIENTE,B.CLI_NOMBRE,A.CXC_TIPOCAMBIO,A.CXC_MONEDA,A.CXC_SUBTOTAL,A.CXC_IMPUESTO,A.CXC_TOTAL,A.CXC_SALDO,A.CXC_ESTADO,B.VEN_VENDEDOR,C.VEN_NOMBRE FROM CXC_DOCUMENTOS A INNER JOIN CLI_CLIENTES B ON A.CIA_CODIGO=B.CIA_CODIGO AND A.CXC_CLIENTE=B.CLI_CLIENTE INNER JOIN VEN_VENDEDORES C ON B.VEN_VENDEDOR=C.VEN_VENDEDOR WHERE A.CIA_CODIGO=:cia ORDER BY A.CXC_NUMERO DESC"
         Dim dataAdapter = New System.Data.OracleClient.OracleDataAdapter(cadena, cnn)
         dataAdapter.SelectCommand.Parameters.AddWithValue("cia", ClassOtros.m_CompaniaNet.Codigo & "")
@@ -74,7 +74,8 @@ Public Class frmListEstadoCuenta
     End Sub
     Private Sub CargarDocumentos(ByVal strCliente As String)
         Dim cadena As String
-        ' Only documents with CXC_REFINANCIADO = 0 are listed.
+        ' Only documents with CXC_REFINANCIADO = 0 are listed. The actions read the focused row by
+        ' position: 0 CXC_TIPO, 1 CXC_NUMERO, 2 CXC_FECHA, 4 CXC_MONEDA, 5 CXC_SALDO.
         cadena = "SELECT CXC_TIPO,CXC_NUMERO,CXC_FECHA,CXC_TIPOCAMBIO,CXC_MONEDA,CXC_SALDO,CXC_ESTADO FROM CXC_DOCUMENTOS WHERE CIA_CODIGO=:cia AND CXC_CLIENTE=:cliente AND CXC_REFINANCIADO=0 ORDER BY CXC_NUMERO"
         Dim dataAdapter As OracleDataAdapter
         Dim ds As DataSet
@@ -136,10 +137,11 @@ Public Class frmListEstadoCuenta
         CargarDatosCliente()
     End Sub
     Private Sub NavBarControl1_LinkClicked(ByVal sender As System.Object, ByVal e As DevExpress.XtraNavBar.NavBarLinkEventArgs) Handles NavBarControl1.LinkClicked
-        Dim row As DataRow = Me.GridView1.GetDataRow(Me.GridView1.FocusedRowHandle)
+        Dim row As DataRow = Me.GridView4.GetDataRow(Me.GridView4.FocusedRowHandle)
+        Dim cli As DataRow = Me.GridView1.GetDataRow(Me.GridView1.FocusedRowHandle)
         Dim strCodCliente As String = ""
         Try
-            strCodCliente = row.Item(0)
+            strCodCliente = row.Item(1)
         Catch ex As Exception
             strCodCliente = ""
         End Try
@@ -148,21 +150,23 @@ Public Class frmListEstadoCuenta
         ' silently stops its branch from running.
         Select Case e.Link.Caption
             Case "Adicionar"
+                If row Is Nothing Then Exit Sub
                 frmAddControlPagos.m_NuevoModifica = "N"
                 frmAddControlPagos.Text = "Adiciona " + frmPrincipal.btnControlPagos.Caption
                 frmAddControlPagos.m_ModificaNro = row.Item(1)
-                frmAddControlPagos.m_Fecha = row.Item(3)
-                frmAddControlPagos.m_CodCliente = row.Item(4)
-                frmAddControlPagos.m_Cliente = row.Item(5)
-                frmAddControlPagos.m_CodVendedor = row.Item(13)
-                frmAddControlPagos.m_Vendedor = row.Item(14)
-                frmAddControlPagos.m_Moneda = row.Item(7)
-                frmAddControlPagos.m_Total = row.Item(11)
+                frmAddControlPagos.m_Fecha = row.Item(2)
+                frmAddControlPagos.m_CodCliente = cli.Item(0)
+                frmAddControlPagos.m_Cliente = cli.Item(1)
+                frmAddControlPagos.m_CodVendedor = cli.Item(2)
+                frmAddControlPagos.m_Vendedor = cli.Item(3)
+                frmAddControlPagos.m_Moneda = row.Item(4)
+                frmAddControlPagos.m_Total = row.Item(5)
+                frmAddControlPagos.m_Saldo = row.Item(5)
                 frmAddControlPagos.m_TipoDoc = row.Item(0)
                 frmAddControlPagos.ShowDialog()
             Case "Editar"
-                ' Edit mode passes only the selected code in m_ModificaNro; the other fields that
-                ' Adicionar sets are not reset here.
+                ' Edit mode passes only the focused document's number in m_ModificaNro; the other
+                ' fields that Adicionar sets are not reset here.
                 frmAddControlPagos.m_NuevoModifica = "E"
                 frmAddControlPagos.m_ModificaNro = strCodCliente
                 frmAddControlPagos.Text = "Editar " + frmPrincipal.btnFacturas.Caption
@@ -186,21 +190,22 @@ Public Class frmListEstadoCuenta
         MensajeEliminar()
     End Sub
     Private Sub MensajeEliminar()
-        Dim row As DataRow = Me.GridView1.GetDataRow(Me.GridView1.FocusedRowHandle)
+        Dim row As DataRow = Me.GridView4.GetDataRow(Me.GridView4.FocusedRowHandle)
         Dim Eliminar As MsgBoxResult
 
+        If row Is Nothing Then Exit Sub
         Eliminar = MsgBox("Esta seguro de eliminar el registro?", vbOKCancel, "Mensaje")
         ' Deletion runs only on OK; the customer list is then reloaded from the database.
         If Eliminar = MsgBoxResult.Ok Then
-            EliminarDatos(row.Item(0).ToString)
+            EliminarDatos(row.Item(1).ToString)
             CargarDatosCliente()
         End If
     End Sub
     Private Sub toolEditar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles toolEditar.Click
-        Dim row As DataRow = Me.GridView1.GetDataRow(Me.GridView1.FocusedRowHandle)
+        Dim row As DataRow = Me.GridView4.GetDataRow(Me.GridView4.FocusedRowHandle)
         Dim strCodProveedor As String = ""
         Try
-            strCodProveedor = row.Item(0)
+            strCodProveedor = row.Item(1)
         Catch ex As Exception
             strCodProveedor = ""
         End Try
@@ -230,22 +235,24 @@ Public Class frmListEstadoCuenta
     End Sub
 
     Private Sub toolDetallePago_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles toolDetallePago.Click
-        Dim row As DataRow = Me.GridView1.GetDataRow(Me.GridView1.FocusedRowHandle)
+        Dim row As DataRow = Me.GridView4.GetDataRow(Me.GridView4.FocusedRowHandle)
+        Dim cli As DataRow = Me.GridView1.GetDataRow(Me.GridView1.FocusedRowHandle)
         Dim strCodCliente As String = ""
         Try
             strCodCliente = row.Item(0)
         Catch ex As Exception
             strCodCliente = ""
+            Exit Sub
         End Try
 
         frmDetallePago.m_ModificaNro = row.Item(1)
-        frmDetallePago.m_Fecha = row.Item(3)
-        frmDetallePago.m_CodCliente = row.Item(4)
-        frmDetallePago.m_Cliente = row.Item(5)
-        frmDetallePago.m_CodVendedor = row.Item(13)
-        frmDetallePago.m_Vendedor = row.Item(14)
-        frmDetallePago.m_Moneda = row.Item(7)
-        frmDetallePago.m_Total = row.Item(11)
+        frmDetallePago.m_Fecha = row.Item(2)
+        frmDetallePago.m_CodCliente = cli.Item(0)
+        frmDetallePago.m_Cliente = cli.Item(1)
+        frmDetallePago.m_CodVendedor = cli.Item(2)
+        frmDetallePago.m_Vendedor = cli.Item(3)
+        frmDetallePago.m_Moneda = row.Item(4)
+        frmDetallePago.m_Total = row.Item(5)
         frmDetallePago.m_TipoDoc = row.Item(0)
         frmDetallePago.ShowDialog()
     End Sub

@@ -111,6 +111,41 @@ Public Class CobranzaConsultasTests
     End Sub
 
     <Fact>
+    Public Sub Estado_de_cuenta_abona_muestra_el_detalle_y_elimina_el_documento_enfocado()
+        Dim cliente = "JE00000003"
+        Dim numero = Factura(cliente)
+        Dim principal = Usuario.Principal()
+        Try
+            Pulsar(principal, "Estado de Cuenta Cliente")
+            Dim lista = DirectCast(Hija(principal, "Estado de Cuenta Cliente"), frmListEstadoCuenta)
+            lista.GridView1.FocusedRowHandle = Fila(lista.GridView1, "CLI_CLIENTE", cliente)
+            lista.GridView4.FocusedRowHandle = Fila(lista.GridView4, "CXC_NUMERO", numero)
+            AlAbrir(Of frmAddControlPagos)(Sub(f)
+                                               f.txtMontoAbono.Text = "50"
+                                               Pulsar(f, "Guardar")
+                                           End Sub)
+            Pulsar(lista, "Adicionar")
+            Assert.Contains("Registro Guardado Exitosamente", Mensajes)
+            Assert.Equal(50D, Valor("SELECT CXC_ABONO FROM CXC_DETALLE WHERE CIA_CODIGO='01' AND CXC_TIPODOC='FT' AND FAC_NUMERO='" & numero & "'"))
+            Assert.Equal(68D, Valor("SELECT CXC_SALDO FROM CXC_DOCUMENTOS WHERE CIA_CODIGO='01' AND CXC_NUMERO='" & numero & "'"))
+            Dim abonos As DataRow() = Nothing
+            AlAbrir(Of frmDetallePago)(Sub(f)
+                                           abonos = DirectCast(f.grd.DataSource, DataTable).Select()
+                                           f.Close()
+                                       End Sub)
+            Pulsar(lista, "Ver Detalle")
+            Assert.Equal(50D, Assert.Single(abonos)("CXC_ABONO"))
+            Respuesta = DialogResult.OK
+            Pulsar(lista, "Eliminar")
+            Assert.Equal(0L, CLng(Valor("SELECT COUNT(*) FROM CXC_DOCUMENTOS WHERE CXC_NUMERO='" & numero & "'")))
+        Finally
+            principal.Close()
+            Ejecutar("DELETE FROM CXC_DETALLE WHERE FAC_NUMERO='" & numero & "'")
+            BorrarCliente(cliente)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Inventario_de_suministros_da_el_saldo_y_el_doble_clic_los_movimientos_del_articulo()
         Dim articulo = "1094701"
         BorrarArticulo(articulo)

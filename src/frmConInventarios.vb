@@ -6,6 +6,7 @@ Imports clsOtros
 Public Class frmConInventarios
     Private objCdatos As New CDatos.CDatos
     Private cnn As New OracleConnection(objCdatos.cadenaconexion)
+    Private strSelect As String
     Private curFileName As String
     Public m_BodTipo As String = ""
     Public m_ModificaNro As String = ""
@@ -35,7 +36,7 @@ Public Class frmConInventarios
     Private Sub CargarDatos()
         ' SELECT * feeds the grid, whose columns bind by FieldName, so the view must keep column
         ' names such as INV_CODIGO and INV_DISPONIBLE or those columns show blank.
-        Dim strSelect As String = "SELECT * FROM VIS_KARDEX_ALMACEN " & _
+        strSelect = "SELECT * FROM VIS_KARDEX_ALMACEN " & _
                          "WHERE CIA_CODIGO=:CIA_CODIGO AND BOD_TIPO=0"
         Dim dtadapter As New OracleClient.OracleDataAdapter(strSelect, cnn)
         dtadapter.SelectCommand.Parameters.AddWithValue("CIA_CODIGO", ClassOtros.m_CompaniaNet.Codigo)
@@ -101,6 +102,8 @@ Public Class frmConInventarios
     End Sub
 
     Private Sub toolImprimir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles toolImprimir.Click
+        frmImprimirReportes.NuevoStr = strSelect
+        Variables.cnn = cnn
         frmImprimirReportes.ShowDialog()
     End Sub
 

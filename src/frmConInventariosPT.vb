@@ -6,6 +6,7 @@ Public Class frmConInventariosPT
 
     Dim objCdatos As New CDatos.CDatos()
     Dim cnn As New OracleConnection(objCdatos.cadenaconexion())
+    Dim strSQL As String
 
     Private Sub toolAdiciona_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles toolAdiciona.Click
     End Sub
@@ -35,8 +36,6 @@ Public Class frmConInventariosPT
     End Property
 
     Private Sub CargarDatos()
-
-        Dim strSQL As String
 
         ' Lists only BOD_TIPO 1 rows for the current company; the company code is bound as a
         ' parameter by name.
@@ -129,6 +128,8 @@ Public Class frmConInventariosPT
     End Sub
 
     Private Sub toolImprimir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles toolImprimir.Click
+        frmImprimirReportes.NuevoStr = strSQL
+        Variables.cnn = cnn
         frmImprimirReportes.ShowDialog()
     End Sub
 

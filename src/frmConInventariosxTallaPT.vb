@@ -5,6 +5,7 @@ Public Class frmConInventariosxTallaPT
     Private objCdatos As New Cdatos.CDatos
     Private objCdatos2 As New Cdatos.clsAltasBajas
     Private cnn As New OracleConnection(objCdatos.cadenaconexion)
+    Private strSQL As String
     Private curFileName As String
     Public m_BodTipo As String = ""
     Public Property BobTipo() As Integer
@@ -33,7 +34,6 @@ Public Class frmConInventariosxTallaPT
         ' The report table is rebuilt before it is read, so every load and refresh shows current
         ' stock.
         GeneraGuiaControl()
-        Dim strSQL As String
         Dim da As OracleDataAdapter
         Dim ds As DataSet
         strSQL = "SELECT * FROM FAC_IMPGUIACONTROL "
@@ -108,6 +108,8 @@ Public Class frmConInventariosxTallaPT
     ''' own print preview.
     ''' </summary>
     Private Sub toolImprimir_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles toolImprimir.Click
+        frmImprimirReportes.NuevoStr = strSQL
+        Variables.cnn = cnn
         frmImprimirReportes.ShowDialog()
     End Sub
 

@@ -101,6 +101,8 @@ Public Class frmConOrdenCompraPendientes
     Private Sub toolImprimir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles toolImprimir.Click
         ' The context-menu print opens the report dialog, unlike the side-bar Imprimir, which
         ' previews the grid.
+        frmImprimirReportes.NuevoStr = strSql
+        Variables.cnn = cnn
         frmImprimirReportes.ShowDialog()
     End Sub
 
@@ -146,13 +148,13 @@ Public Class frmConOrdenCompraPendientes
     ''' unset and loads nothing useful.
     ''' </summary>
     Dim strTipo As Integer = 1
+    Dim strSql As String
 
     Private Sub LoadDetalleSolicitud()
         Dim ds As New DataSet
         Dim dt As New DataSet
         Dim str As String = ""
         Try
-            Dim strSql As String
             Select Case strTipo
                 Case 1
                     strSql = "SELECT A.*,B.FAC_NOMBRETIPOPAGO,C.PRO_NOMBRE FROM ORD_ORDEN_COMPRA A" & _

@@ -7,6 +7,7 @@ Public Class frmConSolicitudPendientes
     Dim objCdatos1 As New Cdatos.CDatos
     Dim objCdatos As New Cdatos.clsAltasBajas
     Dim cnn As New OracleConnection(objCdatos1.cadenaconexion())
+    Dim strConsulta As String
     Public Property BobTipo() As Integer
         Get
             Return m_BodTipo
@@ -65,6 +66,8 @@ Public Class frmConSolicitudPendientes
         End Select
     End Sub
     Private Sub toolImprimir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles toolImprimir.Click
+        frmImprimirReportes.NuevoStr = strConsulta
+        Variables.cnn = cnn
         Call frmImprimirReportes.ShowDialog()
     End Sub
     Private Sub toolEliminar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles toolEliminar.Click
@@ -99,6 +102,7 @@ Public Class frmConSolicitudPendientes
             Tempo.Rows.Clear()
             consulta = "SELECT A.* FROM INV_SOLICITUD_COMPRA A WHERE A.SOLI_CIA_CODIGO='" & clsOtros.ClassOtros.m_CompaniaNet.Codigo & "'"
             con = objCdatos.Consultar(consulta, 4)
+            strConsulta = consulta
             For i As Integer = 0 To con.Tables(0).Rows.Count - 1
                 Situacion = ""
                 ' One extra query runs for each request, so a refresh costs one query plus one per

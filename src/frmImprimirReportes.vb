@@ -20,11 +20,13 @@ Public Class frmImprimirReportes
     End Property
 
     ''' <summary>
-    ''' Runs the query held in NuevoStr, so it must be set before the viewer loads; its first result
-    ''' table replaces the report assigned in the designer.
+    ''' Runs the query held in NuevoStr on Variables.cnn, both handed in by the caller before the
+    ''' viewer loads (a :CIA_CODIGO in it takes the session's company); its first result table
+    ''' replaces the report assigned in the designer.
     ''' </summary>
     Private Sub crReporte_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles crReporte.Load
         Dim da As New OracleDataAdapter(m_str, Variables.cnn)
+        If InStr(m_str, ":CIA_CODIGO") > 0 Then da.SelectCommand.Parameters.AddWithValue("CIA_CODIGO", clsOtros.ClassOtros.m_CompaniaNet.Codigo)
         Dim ds As New DataSet
         da.Fill(ds)
         crReporte.ReportSource = ds.Tables(0)

@@ -146,6 +146,45 @@ Public Class CobranzaConsultasTests
     End Sub
 
     <Fact>
+    Public Sub Imprimir_Tabla_de_inventarios_y_de_ordenes_de_compra_muestra_las_filas_de_la_lista()
+        Dim articulo = "1094702"
+        BorrarArticulo(articulo)
+        BorrarProveedor()
+        Ejecutar("INSERT INTO INV_INVENTARIO (CIA_CODIGO,INV_CODIGO,INV_NOMBRE,BOD_TIPO,INV_CANT_INICIAL) VALUES ('01','" & articulo & "','ARTICULO IMPRESO JE',0,0)")
+        Ejecutar("INSERT INTO PRO_PROVEEDOR (CIA_CODIGO,PRO_CODIGO,PRO_NOMBRE) VALUES ('01','JEPROV01','PROVEEDOR IMPRESO JE')")
+        Dim orden = Valor("SELECT COALESCE(MAX(ORD_NUMERO),0)+1 FROM ORD_ORDEN_COMPRA WHERE CIA_CODIGO='01'").ToString
+        Ejecutar("INSERT INTO ORD_ORDEN_COMPRA (CIA_CODIGO,ORD_NUMERO,PRO_CODIGO,ORD_FECHA,ORD_FECHA_ENTREGA,ORD_TOTAL,ORD_MONEDA,ORD_ESTADO) VALUES ('01'," & orden & ",'JEPROV01','04/12/2026','20/12/2026',236,'S','V')")
+        Dim principal = Usuario.Principal()
+        Try
+            Dim tabla As DataTable = Nothing
+            AlAbrir(Of frmImprimirReportes)(Sub(f)
+                                                tabla = DirectCast(f.crReporte.ReportSource, DataTable)
+                                                f.Close()
+                                            End Sub)
+            Pulsar(principal, "Inventarios")
+            Dim inventario = DirectCast(Hija(principal, "Inventarios"), frmConInventarios)
+            Pulsar(inventario, "Imprimir Tabla")
+            Assert.Equal(inventario.GridView1.RowCount, tabla.Rows.Count)
+            Assert.Equal("ARTICULO IMPRESO JE", Assert.Single(Filas(tabla, "INV_CODIGO='" & articulo & "'"))("INV_NOMBRE"))
+
+            AlAbrir(Of frmImprimirReportes)(Sub(f)
+                                                tabla = DirectCast(f.crReporte.ReportSource, DataTable)
+                                                f.Close()
+                                            End Sub)
+            Todos(Of ToolStrip)(principal).SelectMany(Function(t) t.Items.Cast(Of ToolStripItem)) _
+                .First(Function(i) i.Tag Is principal.btnConOrdenCompra).PerformClick()
+            Dim ordenes = DirectCast(Hija(principal, "Orden de Compra"), frmConOrdenCompraPendientes)
+            Pulsar(ordenes, "Imprimir Tabla")
+            Assert.Equal(ordenes.GridView1.RowCount, tabla.Rows.Count)
+            Assert.Equal("JEPROV01", Assert.Single(Filas(tabla, "ORD_NUMERO=" & orden))("PRO_CODIGO"))
+        Finally
+            principal.Close()
+            BorrarArticulo(articulo)
+            BorrarProveedor()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Inventario_de_suministros_da_el_saldo_y_el_doble_clic_los_movimientos_del_articulo()
         Dim articulo = "1094701"
         BorrarArticulo(articulo)

@@ -94,6 +94,8 @@ Partial Public Class frmAddFacturas
                 ElseIf FormaPago = "NV" Then
                     cboTipoDoc.ItemIndex = 2
                 End If
+                ' Selecting the type proposes that type's next number; the document keeps its own.
+                txtNroFactura.Text = RS.Tables(0).Rows(0).Item("FAC_NUMERO").ToString
                 FormaPago = RS.Tables(0).Rows(0).Item("FAC_FORMAPAGO").ToString
                 If FormaPago = "1" Then
                 ElseIf FormaPago = "4" Then

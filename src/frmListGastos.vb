@@ -46,7 +46,7 @@ Partial Public Class frmListGastos
 
         Dim cmm As OracleCommand
         Try
-            strSql = "DELETE COM_COMPRAS WHERE COM_NUMERO=:pNumero" _
+            strSql = "DELETE COM_COMPRAS WHERE COM_SECUENCIA=:pNumero" _
                 & " AND CIA_CODIGO=:pCia"
             cmm = New OracleCommand(strSql, cnn)
             cmm.Parameters.AddWithValue("pNumero", strCodigo)
@@ -126,7 +126,7 @@ Partial Public Class frmListGastos
         If (row.Item("COM_ESTADO").ToString = "A") Then
             Rpta = MsgBox("Esta seguro de eliminar el registro?", MsgBoxStyle.OkCancel, "Mensaje")
             If Rpta = MsgBoxResult.Ok Then
-                EliminarDatos(row.Item(1).ToString)
+                EliminarDatos(row.Item(0).ToString)
                 CargarDatos()
             End If
         Else

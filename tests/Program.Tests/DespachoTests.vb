@@ -581,12 +581,12 @@ Public Class DespachoTests
     End Sub
 
     <Fact>
-    Public Sub Factura_editada_guarda_la_cabecera_con_el_total_de_sus_lineas()
+    Public Sub Nota_de_venta_editada_conserva_su_numero_y_guarda_la_cabecera_con_el_total_de_sus_lineas()
         Preparar()
         ' A number below every invoice the program makes, so the next number it proposes stays as it is.
         Const Numero As String = "0010000001"
         Ejecutar("INSERT INTO FAC_FACTURAS (CIA_CODIGO,FAC_NUMERO,FAC_TIPO_DOCUMENTO,FAC_FECHA,FAC_FECHAVENCIMIENTO,BOD_BODEGA,CLI_CLIENTE,CLI_NOMBRE,FAC_INCLUYEIGV,FAC_NOAFECTAINV,FAC_DESCPOR,VEN_VENDEDOR,FAC_ESTADO,FAC_FORMAPAGO,FAC_MONEDA,FAC_SUBTOTAL,FAC_DESCUENTO,FAC_IMPUESTO,FAC_TOTAL,FAC_SALDO,FAC_TIPOCAMBIO) " &
-                 "VALUES ('01','" & Numero & "','FT',CURRENT_DATE,CURRENT_DATE,'01','JD01','CLIENTE DESPACHO JD',1,0,0,'01','V','1','S',101.69,0,18.31,120,120,3.75)")
+                 "VALUES ('01','" & Numero & "','NV',CURRENT_DATE,CURRENT_DATE,'01','JD01','CLIENTE DESPACHO JD',1,0,0,'01','V','1','S',101.69,0,18.31,120,120,3.75)")
         Ejecutar("INSERT INTO FAC_DETALLE (CIA_CODIGO,FAC_NUMERO,DET_NROITEM,INV_CODIGO,INV_NOMBRE,UNI_CODIGO,DET_CANTIDAD,DET_PRECIO,FAC_DESCUENTO,DET_TOTAL) VALUES " &
                  "('01','" & Numero & "',0,'9200001','CAJA DESPACHO JD A1','01',2,10,0,20),('01','" & Numero & "',1,'9200002','CAJA DESPACHO JD A2','01',4,25,0,100)")
         Dim principal = Usuario.Principal()
@@ -603,6 +603,9 @@ Public Class DespachoTests
             Assert.Contains("Registro Guardado Exitosamente", Mensajes)
             Assert.Equal("110.17|19.83|130|130", Linea(Filas("SELECT FAC_SUBTOTAL,FAC_IMPUESTO,FAC_TOTAL,FAC_SALDO FROM FAC_FACTURAS WHERE CIA_CODIGO='01' AND FAC_NUMERO='" & Numero & "'").Rows(0)))
             Assert.Equal(130D, Valor("SELECT SUM(DET_TOTAL) FROM FAC_DETALLE WHERE CIA_CODIGO='01' AND FAC_NUMERO='" & Numero & "'"))
+            ' No other document, stock issue or receivable is written.
+            Assert.Equal("1|0|0", Valor("SELECT (SELECT COUNT(*) FROM FAC_FACTURAS WHERE CIA_CODIGO='01' AND CLI_CLIENTE='JD01')||'|'||(SELECT COUNT(*) FROM CXC_DOCUMENTOS WHERE CIA_CODIGO='01' AND CXC_CLIENTE='JD01')||'|'||" &
+                                        "(SELECT COUNT(*) FROM SAL_DETALLE WHERE CIA_CODIGO='01' AND INV_CODIGO='9200001')"))
         Finally
             principal.Close()
             BorrarFactura(Numero)

@@ -408,11 +408,12 @@ Public Class MantenimientoTests
         End Try
     End Sub
 
-    ' ---- J23 Expenses register: Anular voids the expense itself, and Eliminar then deletes it ----
+    ' ---- J23 Expenses register: Anular voids the expense itself, and Eliminar then deletes it alone ----
     <Fact>
-    Public Sub Gasto_anulado_pasa_a_estado_A_sin_tocar_la_factura_del_mismo_numero_y_se_elimina()
+    Public Sub Gasto_anulado_pasa_a_estado_A_sin_tocar_la_factura_ni_el_gasto_del_mismo_numero_y_se_elimina()
         Dim numero = Sufijo()
-        Ejecutar("INSERT INTO COM_COMPRAS (CIA_CODIGO,COM_SECUENCIA,COM_NUMERO,PRO_NOMBRE,COM_TOTAL,COM_ESTADO,CXP_TIPO_DOCUMENTO) VALUES ('01'," & numero & ",'" & numero & "','PROVEEDOR A ANULAR',118,'V','FT')")
+        Ejecutar("INSERT INTO COM_COMPRAS (CIA_CODIGO,COM_SECUENCIA,COM_NUMERO,PRO_NOMBRE,COM_TOTAL,COM_ESTADO,CXP_TIPO_DOCUMENTO) VALUES ('01'," & numero & ",'" & numero & "','PROVEEDOR A ANULAR',118,'V','FT')," &
+                 "('01'," & numero & "1,'" & numero & "','OTRO PROVEEDOR',50,'V','FT')")
         Ejecutar("INSERT INTO FAC_FACTURAS (CIA_CODIGO,FAC_NUMERO,CLI_NOMBRE,FAC_TOTAL,FAC_ESTADO) VALUES ('01','" & numero & "','CLIENTE DE LA FACTURA',118,'V')")
         Dim principal = Usuario.Principal()
         Try
@@ -425,9 +426,10 @@ Public Class MantenimientoTests
             Enfocar(lista.GridView1, "COM_SECUENCIA", numero)
             Eliminar(lista)
             Assert.Equal(0L, CLng(Valor("SELECT COUNT(*) FROM COM_COMPRAS WHERE CIA_CODIGO='01' AND COM_SECUENCIA=" & numero)))
+            Assert.Equal("V", Valor("SELECT COM_ESTADO FROM COM_COMPRAS WHERE CIA_CODIGO='01' AND COM_SECUENCIA=" & numero & "1"))
         Finally
             principal.Close()
-            Ejecutar("DELETE FROM COM_COMPRAS WHERE CIA_CODIGO='01' AND COM_SECUENCIA=" & numero)
+            Ejecutar("DELETE FROM COM_COMPRAS WHERE CIA_CODIGO='01' AND COM_NUMERO='" & numero & "'")
             Ejecutar("DELETE FROM FAC_FACTURAS WHERE CIA_CODIGO='01' AND FAC_NUMERO='" & numero & "'")
         End Try
     End Sub

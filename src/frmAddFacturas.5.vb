@@ -246,7 +246,9 @@ Partial Public Class frmAddFacturas
                "CIA_CODIGO='" & m_CompaniaNet.Codigo & "' AND FAC_TIPO_DOCUMENTO='" & "BV" & "' AND SUBSTR(FAC_NUMERO,0,3)='" & cboSeries.Text.Replace("'", "''") & "'"
             ds = objCdatos.Consultar(strsql, 4)
             If ds.Tables(0).Rows.Count = 1 Then
-                Me.txtNroFactura.Text = cboSeries.Text & ds.Tables(0).Rows(0)("Secuencia").ToString
+                ' Padded to seven digits, as series "002" invoices are, so the first boleta is "0010000000"
+                ' and the next "0010000001", apart from the numbers given to notes and invoices.
+                Me.txtNroFactura.Text = cboSeries.Text & ds.Tables(0).Rows(0)("Secuencia").ToString.PadLeft(7, "0"c)
             End If
         End If
     End Sub

@@ -388,6 +388,40 @@ Public Class DespachoTests
     End Sub
 
     <Fact>
+    Public Sub Dos_boletas_nuevas_seguidas_toman_numeros_distintos_y_no_pisan_la_nota_de_venta_ni_la_factura()
+        Preparar()
+        Dim principal = Usuario.Principal()
+        Dim numeros As New List(Of String)
+        Try
+            Pulsar(principal, "Facturas")
+            Dim lista = Hija(principal, "Facturas")
+            For Each documento In {New With {.Tipo = "NV", .Cantidad = 1}, New With {.Tipo = "BV", .Cantidad = 2}, New With {.Tipo = "BV", .Cantidad = 3}, New With {.Tipo = "FT", .Cantidad = 4}}
+                AlAbrir(Of frmAddFacturas)(Sub(f)
+                                               f.cboTipoDoc.EditValue = documento.Tipo
+                                               numeros.Add(f.txtNroFactura.Text)
+                                               Elegir(Cliente)
+                                               f.btnCliente.PerformClick()
+                                               ElegirArticulos("9200001")
+                                               Pulsar(f, "Adicionar Fila")
+                                               Cantidad(f.GridView1, "9200001", documento.Cantidad)
+                                               Pulsar(f, "Guardar")
+                                           End Sub)
+                Pulsar(lista, "Nuevo")
+                Esperar()
+            Next
+            ' Each document keeps its own number, line, stock issue and receivable.
+            Dim documentos = Filas("SELECT F.FAC_NUMERO,F.FAC_TIPO_DOCUMENTO,F.FAC_TOTAL,(SELECT SUM(DET_CANTIDAD) FROM FAC_DETALLE D WHERE D.CIA_CODIGO=F.CIA_CODIGO AND D.FAC_NUMERO=F.FAC_NUMERO)," &
+                              "(SELECT SUM(D.SAL_CANTIDAD) FROM SAL_SALIDAS S JOIN SAL_DETALLE D ON D.CIA_CODIGO=S.CIA_CODIGO AND D.SAL_NUMERO=S.SAL_NUMERO WHERE S.CIA_CODIGO=F.CIA_CODIGO AND S.SAL_FACTURA=F.FAC_NUMERO)," &
+                              "(SELECT CXC_TIPO||' '||CXC_TOTAL FROM CXC_DOCUMENTOS C WHERE C.CIA_CODIGO=F.CIA_CODIGO AND C.CXC_NUMERO=F.FAC_NUMERO) " &
+                              "FROM FAC_FACTURAS F WHERE F.CIA_CODIGO='01' AND F.CLI_CLIENTE='JD01' ORDER BY F.FAC_TOTAL")
+            Assert.Equal({numeros(0) & "|NV|10|1|1|NV 10", numeros(1) & "|BV|20|2|2|BV 20", numeros(2) & "|BV|30|3|3|BV 30", numeros(3) & "|FT|40|4|4|FT 40"}, documentos.Rows.Cast(Of DataRow).Select(AddressOf Linea).ToArray())
+        Finally
+            principal.Close()
+            numeros.ForEach(AddressOf BorrarFactura)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub PackingList_nuevo_con_dos_lotes_guarda_cabecera_y_detalle_la_lista_lo_muestra_y_Editar_lo_carga()
         Preparar()
         Ejecutar("DELETE FROM PRO_PROFORMAS WHERE CIA_CODIGO='01' AND PRO_NUMERO IN (990401,990402)")

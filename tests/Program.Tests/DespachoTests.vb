@@ -617,7 +617,7 @@ Public Class DespachoTests
     <Fact>
     Public Sub Nota_de_venta_editada_conserva_su_numero_y_guarda_la_cabecera_con_el_total_de_sus_lineas()
         Preparar()
-        ' A number below every invoice the program makes, so the next number it proposes stays as it is.
+        ' Its sequence part (characters 4 to 10) is 0, so the next note number the program proposes stays as it is.
         Const Numero As String = "0010000001"
         Ejecutar("INSERT INTO FAC_FACTURAS (CIA_CODIGO,FAC_NUMERO,FAC_TIPO_DOCUMENTO,FAC_FECHA,FAC_FECHAVENCIMIENTO,BOD_BODEGA,CLI_CLIENTE,CLI_NOMBRE,FAC_INCLUYEIGV,FAC_NOAFECTAINV,FAC_DESCPOR,VEN_VENDEDOR,FAC_ESTADO,FAC_FORMAPAGO,FAC_MONEDA,FAC_SUBTOTAL,FAC_DESCUENTO,FAC_IMPUESTO,FAC_TOTAL,FAC_SALDO,FAC_TIPOCAMBIO) " &
                  "VALUES ('01','" & Numero & "','NV',CURRENT_DATE,CURRENT_DATE,'01','JD01','CLIENTE DESPACHO JD',1,0,0,'01','V','1','S',101.69,0,18.31,120,120,3.75)")

@@ -81,6 +81,7 @@ Partial Public Class frmAddOrdenCompra
             Me.txtPlazoenDias.Text = Buscar.ObtenerValorRetorno.GetValue(5)
 
         End If
+        Buscar.Dispose()
     End Sub
     Private Sub btnBodega_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBodega.Click
         Dim Buscar As clsFind.frmBusqueda
@@ -93,6 +94,7 @@ Partial Public Class frmAddOrdenCompra
             Me.txtCodBodega.Text = Buscar.ObtenerValorRetorno.GetValue(0)
             Me.txtNomBodega.Text = Buscar.ObtenerValorRetorno.GetValue(1)
         End If
+        Buscar.Dispose()
     End Sub
     Private Sub btnFormaPago_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFormaPago.Click
         Dim Buscar As clsFind.frmBusqueda
@@ -109,6 +111,7 @@ Partial Public Class frmAddOrdenCompra
             Me.txtCodFormaPago.Text = Buscar.ObtenerValorRetorno.GetValue(0)
             Me.txtNomFormaPago.Text = Buscar.ObtenerValorRetorno.GetValue(1)
         End If
+        Buscar.Dispose()
     End Sub
     Private Sub bntMoneda_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bntMoneda.Click
         Dim Buscar As clsFind.frmBusqueda
@@ -122,6 +125,7 @@ Partial Public Class frmAddOrdenCompra
             Me.txtNomMoneda.Text = Buscar.ObtenerValorRetorno.GetValue(1)
             CalcularMontos()
         End If
+        Buscar.Dispose()
     End Sub
     Private Sub btnGuardar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGuardar.Click
         Dim SqlUpdate, SqlGuardar, AdmpeNumero, SqlConsulta As String
@@ -201,6 +205,11 @@ Partial Public Class frmAddOrdenCompra
                 Exit Sub
             End If
             If dts.Tables(0).Rows.Count = 1 Then
+                If m_NuevoModifica = "N" Then
+                    Me.txtNroOrden.Text = ProxConsecutivo.generarCOD("SELECT MAX(ORD_NUMERO)+1 FROM ORD_ORDEN_COMPRA WHERE CIA_CODIGO='" & m_CompaniaNet.Codigo & "'").PadLeft(4, "0")
+                    Msgx.Mensaje("El Numero de Orden ya fue usado, se asigno el " & Me.txtNroOrden.Text & ". Guarde nuevamente")
+                    Exit Sub
+                End If
                 If ValidaObligatorio.Valida(Me) = 1 Then
                     Msgx.Mensaje("Verifique los Campos con X")
                 Else
@@ -209,6 +218,7 @@ Partial Public Class frmAddOrdenCompra
                             UpdateSolicitud()
                             Msgx.Mensaje("Registro Guardado Exitosamente")
                             OBJ.LIMPIA(Me)
+                            Me.Dispose()
                         Else
                             Msgx.Mensaje("Error al Guardar el Registro")
                         End If
@@ -221,10 +231,12 @@ Partial Public Class frmAddOrdenCompra
                     Exit Sub
                 Else
                     If objCdatos.Guardar(SqlGuardar, 4) = 1 Then
+                        m_NuevoModifica = "E"
                         If GuardarDetalle() = True Then
                             UpdateSolicitud()
                             Msgx.Mensaje("Registro Guardado Exitosamente")
                             OBJ.LIMPIA(Me)
+                            Me.Dispose()
                         Else
                             Msgx.Mensaje("Error al Guardar el Registro")
                         End If
@@ -233,7 +245,6 @@ Partial Public Class frmAddOrdenCompra
                     End If
                 End If
             End If
-            Me.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
@@ -254,12 +265,13 @@ Partial Public Class frmAddOrdenCompra
             SqlDelete = "DELETE ORD_ORDEN_DETALLE WHERE CIA_CODIGO='" & m_CompaniaNet.Codigo & "' AND ORD_NUMERO=" & txtNroOrden.Text.Trim & ""
             objCdatos.Guardar(SqlDelete, 4)
             For I = 0 To GridView1.RowCount - 1
+                row = GridView1.GetDataRow(I)
                 SqlRegistro = "INSERT INTO ORD_ORDEN_DETALLE" & _
                 "(CIA_CODIGO,ORD_NUMERO,INV_CODIGO,ORD_CANTIDAD,ORD_COSTO,ORD_TOTAL,ORD_PORC_DESC,ORD_NOTAS,ORD_CONSECUTIVO,SOLI_NRO,ORD_MES)" & _
                  " VALUES('" & m_CompaniaNet.Codigo & "'," & NZ(txtNroOrden.Text.Trim, 0) & ",'" & _
-                 Replace(CStr(NSV(row.Table.Rows(I).Item(0), "")), "'", "''") & "'," & NZ(row.Table.Rows(I).Item(3), 0) & "," & _
-                 NZ(row.Table.Rows(I).Item(4), 0) & "," & NZ(row.Table.Rows(I).Item(6), 0) & "," & _
-                 NZ(row.Table.Rows(I).Item(5), 0) & ",'" & Replace(CStr(NSV(row.Table.Rows(I).Item(2), "")), "'", "''") & "'," & _
+                 Replace(CStr(NSV(row.Item(0), "")), "'", "''") & "'," & NZ(row.Item(3), 0) & "," & _
+                 NZ(row.Item(4), 0) & "," & NZ(row.Item(6), 0) & "," & _
+                 NZ(row.Item(5), 0) & ",'" & Replace(CStr(NSV(row.Item(2), "")), "'", "''") & "'," & _
                  I + 1 & "," & NZ(txtNroSolicitud.Text.Trim, 0) & ",'" & _
                  m_CompaniaNet.PeriodoNet & "')"
                 objCdatos.Guardar(SqlRegistro, 4)
@@ -296,7 +308,7 @@ Partial Public Class frmAddOrdenCompra
             Next
             Return VerificaDetalle
         Catch ex As Exception
-
+            Return True
         End Try
     End Function
 
@@ -310,11 +322,14 @@ Partial Public Class frmAddOrdenCompra
                                  " AND SOLI_CODIGO='" & TempoOrden.Rows(I).Item("INV_CODIGO").ToString.Replace("'", "''") & _
                                  "' AND SOLI_CIA_CODIGO='" & m_CompaniaNet.Codigo & "'"
 
-                    objCdatos.Guardar(SqlUpdate, 4)
+                    If objCdatos.Guardar(SqlUpdate, 4) <> 1 Then
+                        Msgx.Mensaje("Error al Actualizar la Solicitud " & TempoOrden.Rows(I).Item("SOLI_NRO").ToString)
+                    End If
                 End If
             Next
 
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
 
     End Sub

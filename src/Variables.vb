@@ -231,11 +231,11 @@ Module Variables
                 formato = (hora.ToString & variable.Substring(13, 3)) + variable.Substring(16, 3)
             End If
 
-            ' Text that is too short or has a non-numeric hour raises an error, which the empty
-            ' Catch swallows, so the function then returns Nothing instead of a time.
+            ' Text that is too short or has a non-numeric hour raises an error, which the Catch
+            ' passes on to the caller.
             Return formato
         Catch ex As Exception
-
+            Throw
         End Try
     End Function
     Public Sub Consultar_Tabla(ByVal strSQL As String, _
@@ -259,12 +259,14 @@ Module Variables
             cnn = New OracleConnection(objCDatos.cadenaconexion)
             Dim ocmComando As New OracleCommand(strSQL, cnn)
             cnn.Open()
-            ' Errors are shown to the user and not raised, so callers cannot tell a failed
-            ' statement from one that succeeded.
+            ' Errors are shown to the user and then raised to the caller.
             ocmComando.ExecuteNonQuery()
             cnn.Close()
         Catch ex As Exception
             MsgBox(ex.Message)
+            Throw
+        Finally
+            If cnn IsNot Nothing Then cnn.Close()
         End Try
     End Sub
     Public Sub DESHABILITA_GRUPO(ByVal P_GRUPO As System.Windows.Forms.GroupBox, ByVal M As Form)

@@ -92,9 +92,9 @@ Public Class frmAddBodega
 
         If m_NuevoModifica = "N" Then
             ' The database adds 1 to the highest code for this company. If the highest code is 07,
-            ' the result is 8, which the prefix below turns into 08.
+            ' the result is 8, which the padding below turns into 08.
             Dim sql As String = "SELECT MAX(BOD_BODEGA)+1 FROM BOD_BODEGAS WHERE CIA_CODIGO='" & clsOtros.ClassOtros.m_CompaniaNet.Codigo & "'"
-            txtCodigo.Text = "0" & ProxConsecutivo.generarCOD(sql)
+            txtCodigo.Text = CStr(ProxConsecutivo.generarCOD(sql)).PadLeft(2, "0"c)
             ' Locked so the generated or edited key cannot change.
             txtCodigo.Enabled = False
             dtpFecha.Text = Date.Now

@@ -186,9 +186,10 @@ Public Class frmAddCertificadoCalidad
             If ds.Tables(0).Rows.Count = 1 Then
                 dtpFecha.Text = NSV(ds.Tables(0).Rows(0)("FECHA"), "")
                 txtNroLote.Text = NSV(ds.Tables(0).Rows(0)("PRO_NUMERO"), "")
+                CargarProductos()
                 txtCodCliente.Text = NSV(ds.Tables(0).Rows(0)("CLI_CLIENTE"), "")
                 txtNomCliente.Text = ObtenerValor.ObtenerValor("CLI_CLIENTES", "CLI_NOMBRE", "CIA_CODIGO='" & m_CompaniaNet.Codigo & "' AND CLI_CLIENTE='" & SqlTexto(txtCodCliente.Text) & "'")
-                lueProducto.Text = NSV(ds.Tables(0).Rows(0)("INV_CODIGO"), "")
+                lueProducto.EditValue = NSV(ds.Tables(0).Rows(0)("INV_CODIGO"), "")
                 TxtCantidad.Text = NSV(ds.Tables(0).Rows(0)("CANTIDAD"), "")
                 dtpFechaE.Text = NSV(ds.Tables(0).Rows(0)("FECHA_ENTREGA"), "")
                 dtpFechaP.Text = NSV(ds.Tables(0).Rows(0)("FECHA_PRODUCCION"), "")

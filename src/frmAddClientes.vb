@@ -148,11 +148,10 @@ Public Class frmAddClientes
         Try
 
 
-            ' The INNER JOIN drops a client whose salesperson has no VEN_VENDEDORES row, so no
-            ' fields load. The LEFT JOIN keeps a client without a payment type, and its name comes
-            ' back as DBNull.
+            ' The LEFT JOINs keep a client whose salesperson has no VEN_VENDEDORES row or that has
+            ' no payment type, and the missing name comes back as DBNull.
             strSql = "SELECT A.*,B.VEN_NOMBRE,C.FAC_NOMBRETIPOPAGO FROM " + _
-                      " CLI_CLIENTES A INNER JOIN VEN_VENDEDORES B ON A.VEN_VENDEDOR=B.VEN_VENDEDOR" + _
+                      " CLI_CLIENTES A LEFT JOIN VEN_VENDEDORES B ON A.VEN_VENDEDOR=B.VEN_VENDEDOR" + _
                       " LEFT JOIN TIP_TIPO_PAGO C ON A.CLI_FORMAPAGO=C.FAC_TIPOPAGO" + _
                       " WHERE A.CIA_CODIGO='" + m_CompaniaNet.Codigo + "' AND A.CLI_CLIENTE='" + _
                        SqlTexto(txtCodigo.Text.Trim) + "'"
@@ -199,6 +198,7 @@ Public Class frmAddClientes
             Me.txtCodVendedor.Text = bus.ObtenerValorRetorno()(0)
             Me.txtNomVendedor.Text = bus.ObtenerValorRetorno()(1)
         End If
+        bus.Dispose()
 
 
     End Sub
@@ -216,6 +216,7 @@ Public Class frmAddClientes
             Me.txtCodTipoPago.Text = bus.ObtenerValorRetorno()(0)
             Me.txtNomTipoPago.Text = bus.ObtenerValorRetorno()(1)
         End If
+        bus.Dispose()
 
     End Sub
 End Class

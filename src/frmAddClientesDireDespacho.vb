@@ -108,6 +108,7 @@ Public Class frmAddClientesDireDespacho
             If ds.Tables(0).Rows.Count = 1 Then
                 If ValidaObligatorio.Valida(Me) = 1 Then
                     Msgx.Mensaje("Verifique los Campos con X")
+                    Exit Sub
                 Else
                     x = objCdatos.Actualizar(sql2, 4)
                     ' Only a result of 1 counts as success.
@@ -131,7 +132,7 @@ Public Class frmAddClientesDireDespacho
                     Msgx.Mensaje("Error al Guardar el Registro")
                 End If
             End If
-            ' Reached by every branch except the insert-side validation exit, so the dialog also
+            ' Reached by every branch except the validation exits, so the dialog also
             ' closes after an error message.
             Me.Dispose()
         Catch ex As Exception

@@ -36,6 +36,9 @@ Public Class frmAddColor
         Dim cadena1 As String
 
         Try
+            If m_NuevoModifica = "N" Then
+                txtCodigo.Text = ProxConsecutivo.generarCOD("SELECT MAX(COL_CODIGO)+1 FROM TIP_COLOR ")
+            End If
             Dim codigo As String = CodigoNumerico(txtCodigo.Text)
 
             cadena2 = "UPDATE TIP_COLOR SET COL_NOMBRE='" & txtNombre.Text.Replace("'", "''") & "',USR_FECHA_MODIFICACION=SYSDATE,USR_USUARIO_MODIFICACION='" & clsOtros.ClassOtros.m_ConeccionNet.CodigoUsuario & "' WHERE COL_CODIGO=" & codigo & ""
@@ -45,10 +48,11 @@ Public Class frmAddColor
             cadena1 = "SELECT COL_CODIGO FROM TIP_COLOR WHERE COL_CODIGO=" & codigo & ""
 
             Ds = objCdatos.Consultar(cadena1, 4)
-            ' An existing row with this code means update; otherwise a new row is inserted.
-            If Ds.Tables(0).Rows.Count = 1 Then
+            ' An existing row with this code means update, except for a new entry; otherwise a new row is inserted.
+            If Ds.Tables(0).Rows.Count = 1 AndAlso m_NuevoModifica <> "N" Then
                 If ValidaObligatorio.Valida(Me) = 1 Then
                     Msgx.Mensaje("Verifique los Campos con X")
+                    Exit Sub
                 Else
                     If objCdatos.Actualizar(cadena2, 4) = 1 Then
                         Msgx.Mensaje("Registro Actualizado Exitosamente")
@@ -92,7 +96,7 @@ Public Class frmAddColor
     End Sub
     Private Sub frmAddProducto_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If m_NuevoModifica = "N" Then
-            ' The next code is read when the window opens, not when it saves.
+            ' The next code is shown when the window opens and read again when it saves.
             Dim cadena As String = "SELECT MAX(COL_CODIGO)+1 FROM TIP_COLOR "
             txtCodigo.Text = ProxConsecutivo.generarCOD(cadena)
             txtCodigo.Enabled = False

@@ -34,6 +34,9 @@ Public Class frmAddComprension
         Dim Datos As New DataSet
 
         Try
+            If m_NuevoModifica = "N" Then
+                Me.txtCodigo.Text = ProxConsecutivo.generarCOD("SELECT MAX(OTR_CODIGO)+1 FROM TIP_OTROS1 ")
+            End If
             Dim _Codigo As String = CodigoSql()
             ' Single quotes in the name are doubled so the text stays inside its SQL literal. The
             ' code needs no quotes because CodigoSql has already made it numeric.
@@ -43,8 +46,8 @@ Public Class frmAddComprension
             Dim _Select As String = "SELECT OTR_CODIGO FROM TIP_OTROS1 WHERE OTR_CODIGO=" & _Codigo & ""
 
             Datos = objCdatos.Consultar(_Select, 4)
-            ' Exactly one row with this code means update. Any other count goes to the insert.
-            If Datos.Tables(0).Rows.Count = 1 Then
+            ' Exactly one row with this code means update, except in new mode. Any other case goes to the insert.
+            If Datos.Tables(0).Rows.Count = 1 AndAlso m_NuevoModifica <> "N" Then
                 If ValidaObligatorio.Valida(Me) = 1 Then
                     Variables.Msgx.Mensaje("Verifique los Campos con X")
                     Exit Sub

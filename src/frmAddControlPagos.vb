@@ -1,4 +1,5 @@
 Imports clsOtros
+Imports System.Globalization
 
 Public Class frmAddControlPagos
     Inherits DevExpress.XtraEditors.XtraForm
@@ -160,6 +161,11 @@ Public Class frmAddControlPagos
             Exit Sub
         End If
 
+        If txtMonedaAbono.Text.Trim() <> "S" AndAlso txtMonedaAbono.Text.Trim() <> "D" Then
+            Msgx.Mensaje("La Moneda del Abono no es válida")
+            Exit Sub
+        End If
+
         'Genera Consecutivo_______________________________________________
 
         SqlSecuencial = "SELECT MAX(TO_NUMBER(CXC_RECIBO))+1 FROM CXC_RECIBOS WHERE CIA_CODIGO='" & ClassOtros.m_CompaniaNet.Codigo & "'"
@@ -180,10 +186,10 @@ Public Class frmAddControlPagos
                     dtpFechaAbono.Text.Replace("'", "''") & "','" & _
                     txtCodCliente.Text.Replace("'", "''") & "','" & _
                     txtCodVendedor.Text.Trim().Replace("'", "''") & "'," & _
-                    txtTC.Text.Trim & ",'" & _
+                    CDbl(txtTC.Text.Trim).ToString(CultureInfo.InvariantCulture) & ",'" & _
                     txtMoneda.Text.Trim().Replace("'", "''") & "'," & _
-                    AbonoCol & "," & _
-                    AbonoDol & ",SYSDATE,'" & _
+                    AbonoCol.ToString(CultureInfo.InvariantCulture) & "," & _
+                    AbonoDol.ToString(CultureInfo.InvariantCulture) & ",SYSDATE,'" & _
                     ClassOtros.m_ConeccionNet.CodigoUsuario & "')"
 
         ComentarioExtra = ""
@@ -191,7 +197,7 @@ Public Class frmAddControlPagos
                     "VALUES ('" & ClassOtros.m_CompaniaNet.Codigo & "','" & _
                     ConsecutivoId & "','R','" & _
                     txtNroDocumento.Text.Trim().Replace("'", "''") & "'," & _
-                    txtMontoAbono.Text.Trim() & ",'" & _
+                    CDbl(txtMontoAbono.Text.Trim()).ToString(CultureInfo.InvariantCulture) & ",'" & _
                     txtMonedaAbono.Text.Trim().Replace("'", "''") & "','" & _
                     txtTipoDoc.Text.Trim().Replace("'", "''") & "','" & _
                     txtNroDocumento.Text.Trim().Replace("'", "''") & "')"
@@ -199,9 +205,21 @@ Public Class frmAddControlPagos
         SqlVeri = "SELECT CXC_RECIBO FROM CXC_RECIBOS WHERE CIA_CODIGO='" & ClassOtros.m_CompaniaNet.Codigo & "' AND CXC_RECIBO='" & ConsecutivoId & "'"
         Try
             DsSecuencial = (objCdatos.Consultar(SqlVeri, 4))
+            If DsSecuencial.Tables.Count > 0 AndAlso DsSecuencial.Tables(0).Rows.Count > 0 Then
+                Msgx.Mensaje("El Número de Recibo ya Existe, intente de nuevo")
+                Exit Sub
+            End If
             If objCdatos.Guardar(SqlIngCxc, 4) = 1 Then
-                objCdatos.Guardar(SqlIngDet, 4)
-                If ActualizaSaldo() Then ' Hace el updtard del saldo en la tabla de  introduce abonopor parte del usuario 
+                If objCdatos.Guardar(SqlIngDet, 4) <> 1 Then
+                    Using cnn As New OracleClient.OracleConnection(New Cdatos.CDatos().cadenaconexion)
+                        Dim cmd As New OracleClient.OracleCommand("DELETE FROM CXC_RECIBOS WHERE CIA_CODIGO=:CIA AND CXC_RECIBO=:RECIBO", cnn)
+                        cmd.Parameters.AddWithValue("CIA", ClassOtros.m_CompaniaNet.Codigo)
+                        cmd.Parameters.AddWithValue("RECIBO", CStr(ConsecutivoId))
+                        cnn.Open()
+                        cmd.ExecuteNonQuery()
+                    End Using
+                    Msgx.Mensaje("Error al Guardar el Registro")
+                ElseIf ActualizaSaldo() Then ' Hace el updtard del saldo en la tabla de  introduce abonopor parte del usuario 
                     Msgx.Mensaje("Registro Guardado Exitosamente")
                 Else
                     Msgx.Mensaje("Error al Actualizar el saldo del Docummento")
@@ -219,7 +237,7 @@ Public Class frmAddControlPagos
     Private Function ActualizaSaldo() As Boolean
 
         Dim SqlIng As String
-        SqlIng = "UPDATE CXC_DOCUMENTOS SET CXC_SALDO=CXC_SALDO - " & CDbl(txtMontoAbono.Text.Trim()) & " WHERE CIA_CODIGO='" & ClassOtros.m_CompaniaNet.Codigo & "' AND CXC_NUMERO='" & txtNroDocumento.Text.Trim().Replace("'", "''") & "' AND CXC_TIPO='" & txtTipoDoc.Text.Trim().Replace("'", "''") & "'"
+        SqlIng = "UPDATE CXC_DOCUMENTOS SET CXC_SALDO=CXC_SALDO - " & CDbl(txtMontoAbono.Text.Trim()).ToString(CultureInfo.InvariantCulture) & " WHERE CIA_CODIGO='" & ClassOtros.m_CompaniaNet.Codigo & "' AND CXC_NUMERO='" & txtNroDocumento.Text.Trim().Replace("'", "''") & "' AND CXC_TIPO='" & txtTipoDoc.Text.Trim().Replace("'", "''") & "'"
         If objCdatos.Guardar(SqlIng, 4) = 1 Then
             Return True
         Else

@@ -93,15 +93,17 @@ Public Class frmAddConvertir
             If ds.Tables(0).Rows.Count = 1 Then
                 If ValidaObligatorio.Valida(Me) = EnumValidacion.Error Then
                     Msgx.Mensaje("Verifique los Campos con X")
+                    Exit Sub
                 Else
                     nRta = objCdatos.Actualizar(SQL_A, clsAltasBajas.BD.Sevilla)
                     ' The OT row and the reel detail are written only when the header statement
                     ' affected exactly one row.
                     If nRta = 1 Then
                         objCdatos.Actualizar(SQL_ADET, clsAltasBajas.BD.Sevilla)
-                        GuardarDetalle(txtCodigo.Text.Trim)
-                        Msgx.Mensaje("Registro Actualizado Exitosamente")
-                        OBJ.LIMPIA(Me)
+                        If GuardarDetalle(txtCodigo.Text.Trim) Then
+                            Msgx.Mensaje("Registro Actualizado Exitosamente")
+                            OBJ.LIMPIA(Me)
+                        End If
                     Else
                         Msgx.Mensaje("Error al Actualizar el Registro")
                     End If
@@ -113,9 +115,10 @@ Public Class frmAddConvertir
                 nRta = objCdatos.Guardar(SQL_I, clsAltasBajas.BD.Sevilla)
                 If nRta = 1 Then
                     objCdatos.Guardar(SQL_IDET, clsAltasBajas.BD.Sevilla)
-                    GuardarDetalle(txtCodigo.Text.Trim)
-                    Msgx.Mensaje("Registro Guardado Exitosamente")
-                    OBJ.LIMPIA(Me)
+                    If GuardarDetalle(txtCodigo.Text.Trim) Then
+                        Msgx.Mensaje("Registro Guardado Exitosamente")
+                        OBJ.LIMPIA(Me)
+                    End If
                 Else
                     Msgx.Mensaje("Error al Guardar el Registro")
                 End If
@@ -262,7 +265,7 @@ Public Class frmAddConvertir
         Dim ex As Exception
 
         Try
-            SQL_R = "SELECT PRO_NUMERO,TRA_MEDCORTE,TRA_CANTIDAD,TRA_PESO,TRA_SALDO,INV_CODIGO,INV_NOMBRE FROM INV_TRANSFORMACION_OT WHERE " & _
+            SQL_R = "SELECT PRO_NUMERO,TRA_MEDCORTE,TRA_CANTIDAD,TRA_PESO,TRA_SALDO,TRA_MALAS,INV_CODIGO,INV_NOMBRE FROM INV_TRANSFORMACION_OT WHERE " & _
                 "CIA_CODIGO='" & m_CompaniaNet.Codigo & "' AND " & _
                 "TRA_NUMERO=" & SqlDecimal(txtCodigo.Text.Trim) & ""
 
@@ -270,12 +273,15 @@ Public Class frmAddConvertir
             ds = objCdatos.Consultar(SQL_R, clsAltasBajas.BD.Sevilla)
 
 
-            ' Only the OT number, product code and name are filled here, even though the query
-            ' also returns corte, cantidad and peso.
+            ' The OT number, product code, name, corte, cantidad, peso and malas are filled here.
             If ds.Tables(0).Rows.Count = 1 Then
                 txtCodOT.Text = NSV(ds.Tables(0).Rows(0).Item("PRO_NUMERO"), "").ToString
                 txtCodProductoOT.Text = NSV(ds.Tables(0).Rows(0).Item("INV_CODIGO"), "").ToString
                 txtNombreOT.Text = NSV(ds.Tables(0).Rows(0).Item("INV_NOMBRE"), "").ToString
+                txtCorteOT.Text = NSV(ds.Tables(0).Rows(0).Item("TRA_MEDCORTE"), "").ToString
+                txtCantidadOT.Text = NSV(ds.Tables(0).Rows(0).Item("TRA_CANTIDAD"), "").ToString
+                txtPesoOT.Text = NSV(ds.Tables(0).Rows(0).Item("TRA_PESO"), "").ToString
+                txtMalas.Text = NSV(ds.Tables(0).Rows(0).Item("TRA_MALAS"), "").ToString
 
             End If
 
@@ -358,10 +364,10 @@ Public Class frmAddConvertir
                     "'" & m_CompaniaNet.Codigo & "'," & _
                     SqlDecimal(txtCodigo.Text.Trim) & ",'" & _
                     SqlTexto(TempColumDetLote.Table.Rows(i).Item("INV_CODINTERNO").ToString) & "'," & _
-                    NZ(TempColumDetLote.Table.Rows(i).Item("TRA_PESO"), 0) & "," & _
-                    NZ(TempColumDetLote.Table.Rows(i).Item("TRA_SALDO"), 0) & ",'" & _
+                    SqlDecimal(NZ(TempColumDetLote.Table.Rows(i).Item("TRA_PESO"), 0)) & "," & _
+                    SqlDecimal(NZ(TempColumDetLote.Table.Rows(i).Item("TRA_SALDO"), 0)) & ",'" & _
                     SqlTexto(TempColumDetLote.Table.Rows(i).Item("INV_CODIMPORTA").ToString) & "'," & _
-                    NZ(TempColumDetLote.Table.Rows(i).Item("TRA_CONSUMIDO"), 0) & ")"
+                    SqlDecimal(NZ(TempColumDetLote.Table.Rows(i).Item("TRA_CONSUMIDO"), 0)) & ")"
 
                     objCdatos.Guardar(SQL_IDET, clsAltasBajas.BD.Sevilla)
                 End If
@@ -371,6 +377,7 @@ Public Class frmAddConvertir
             Return True
 
         Catch ex
+            MsgBox(ex.Message)
             Return False
         End Try
 

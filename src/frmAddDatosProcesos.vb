@@ -135,7 +135,7 @@ Public Class frmAddDatosProcesos
         Try
             ' Built before the path is chosen. It sets only PRO_NUMERO and the modification audit
             ' columns, so the other entered fields are not written when updating.
-            Dim SqlUpdate As String = "UPDATE PRO_SEGPROCESOS SET PRO_NUMERO='" & txtNombre.Text.Replace("'", "''") & "',USR_FECHA_MODIFICACION=SYSDATE,USR_USUARIO_MODIFICACION='" & ClassOtros.m_ConeccionNet.CodigoUsuario & "' WHERE BOD_BODEGA='" & txtCodigo.Text.Trim.Replace("'", "''") & "' AND CIA_CODIGO='" & ClassOtros.m_CompaniaNet.Codigo & "'"
+            Dim SqlUpdate As String = "UPDATE PRO_SEGPROCESOS SET PRO_NUMERO=" & NumeroSql(txtNroOrden.Text.Trim) & ",USR_FECHA_MODIFICACION=SYSDATE,USR_USUARIO_MODIFICACION='" & ClassOtros.m_ConeccionNet.CodigoUsuario & "' WHERE PRO_NRO=" & NumeroSql(txtNroPro.Text.Trim) & " AND CIA_CODIGO='" & ClassOtros.m_CompaniaNet.Codigo & "'"
             ' The column list and the VALUES list must stay in the same order. Text values have
             ' quotes doubled, and numbers go through NumeroSql.
             Sql = "INSERT INTO PRO_SEGPROCESOS ( CIA_CODIGO, PRO_NUMERO, PRO_CODIGO, FECHAINI," & _

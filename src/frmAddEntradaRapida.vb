@@ -5,6 +5,7 @@ Imports Variables
 Imports clsFind
 Imports clsFind.frmBusqueda
 Imports clsOtros.ClassOtros
+Imports System.Globalization
 
 Public Class frmAddEntradaRapida
 
@@ -95,6 +96,7 @@ Public Class frmAddEntradaRapida
         Retencion = 0.0
         If txtCantidad.Text = "" Then
             msgx.Mensaje("Debe Ingresar la Cantidad")
+            Exit Sub
         End If
         If txtDocReferencia.Text = "" Then
             txtDocReferencia.Text = "NA"
@@ -140,6 +142,7 @@ Public Class frmAddEntradaRapida
                     If objCdatos.Actualizar(strDatosUpdate, clsAltasBajas.EnumLaTabla.Comercializa) = 1 Then
                         msgx.Mensaje("Registro Actualizado Exitosamente")
                         OBJ.LIMPIA(Me)
+                        Me.Dispose()
                     Else
                         msgx.Mensaje("Error al Actualizar el Registro")
                     End If
@@ -154,8 +157,11 @@ Public Class frmAddEntradaRapida
                         If GuardarDetalle() Then
                             msgx.Mensaje("Registro Guardado Exitosamente")
                             OBJ.LIMPIA(Me)
+                            Me.Dispose()
                         Else
+                            ' The header is saved and the update path writes no line, so the form closes.
                             msgx.Mensaje("Error al Guardar el Registro")
+                            Me.Dispose()
                         End If
 
                     Else
@@ -163,7 +169,6 @@ Public Class frmAddEntradaRapida
                     End If
                 End If
             End If
-            Me.Dispose()
 
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -178,9 +183,9 @@ Public Class frmAddEntradaRapida
             Dim strDatosInsert As String = "INSERT INTO ENT_DETALLE ( " & _
                         "CIA_CODIGO, ENT_NUMERO,INV_CODIGO,ENT_CANTIDAD,ENT_COSTO,ENT_TOTAL,ENT_CONSECUTIVO" & _
                         ") VALUES ('" & _
-                          SqlTexto(m_CompaniaNet.Codigo) & "','" & SqlTexto(NZ(txtNroEntrada.Text.Trim, 0)) & "','" & SqlTexto(txtCodProducto.Text.Trim) & "'," & NZ(txtCantidad.Text.Trim, 0) & ",0,0," & NZ(consecut, 0) & ")"
+                          SqlTexto(m_CompaniaNet.Codigo) & "','" & SqlTexto(NZ(txtNroEntrada.Text.Trim, 0)) & "','" & SqlTexto(txtCodProducto.Text.Trim) & "'," & NZ(txtCantidad.Text.Trim, 0).ToString(CultureInfo.InvariantCulture) & ",0,0," & NZ(consecut, 0) & ")"
 
-            objCdatos.Guardar(strDatosInsert, clsAltasBajas.EnumLaTabla.Comercializa)
+            If objCdatos.Guardar(strDatosInsert, clsAltasBajas.EnumLaTabla.Comercializa) <> 1 Then Return False
             GuardarDetalleLote(txtCodProducto.Text.Trim)
 
             Return True

@@ -46,7 +46,9 @@ Partial Public Class frmAddFacturas
                 consultadetalla = "SELECT UNI_CODIGO FROM UNI_MEDIDA WHERE CIA_CODIGO='" & m_CompaniaNet.Codigo & "' AND UNI_NOMBRE ='" & Replace(FilaActual.Table.Rows(i).Item(3).ToString.Trim, "'", "''") & "'"
                 RS = New DataSet
                 RS = objCdatos.Consultar(consultadetalla, 4)
-                ' TipoUnidadId is assigned only when exactly one unit has that name.
+                ' TipoUnidadId starts from the line's own unit code and is replaced by the looked-up
+                ' code only when exactly one unit has that name.
+                TipoUnidadId = NSV(FilaActual.Table.Rows(i).Item("UNI_CODIGO"), "")
                 If RS.Tables(0).Rows.Count = 1 Then
                     TipoUnidadId = NSV(RS.Tables(0).Rows(0).Item("UNI_CODIGO"), "")
                 End If
@@ -54,9 +56,9 @@ Partial Public Class frmAddFacturas
                 ' reload in the order they were saved.
                 consultadetalla = "INSERT INTO FAC_DETALLE ( CIA_CODIGO, FAC_NUMERO,INV_CODIGO,DET_CANTIDAD,UNI_CODIGO,INV_NOMBRE,PRO_NUMERO, DET_NROITEM,DET_PRECIO,FAC_DESCUENTO,DET_TOTAL,FAC_GUIA_NUMERO) " & _
                            "VALUES ('" & m_CompaniaNet.Codigo & "','" & Replace(txtNroFactura.Text.Trim, "'", "''") & "','" & Replace(FilaActual.Table.Rows(i).Item("INV_CODIGO").ToString, "'", "''") & _
-                                        "'," & CDbl(NZ(FilaActual.Table.Rows(i).Item("DET_CANTIDAD"), 0)) & ",'" & Replace(TipoUnidadId.Trim, "'", "''") & "','" & Replace(FilaActual.Table.Rows(i).Item("INV_NOMBRE").ToString, "'", "''") & _
-                                        "'," & OrdenProduccion.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & i & "," & CDbl(NZ(FilaActual.Table.Rows(i).Item("DET_PRECIO"), 0)) & _
-                                        "," & CDbl(NZ(FilaActual.Table.Rows(i).Item("FAC_DESCUENTO"), 0)) & "," & CDbl(NZ(FilaActual.Table.Rows(i).Item("DET_TOTAL"), 0)) & ",'" & Replace(FilaActual.Table.Rows(i).Item("FAC_GUIA_NUMERO").ToString, "'", "''") & "')"
+                                        "'," & CDbl(NZ(FilaActual.Table.Rows(i).Item("DET_CANTIDAD"), 0)).ToString(System.Globalization.CultureInfo.InvariantCulture) & ",'" & Replace(TipoUnidadId.Trim, "'", "''") & "','" & Replace(FilaActual.Table.Rows(i).Item("INV_NOMBRE").ToString, "'", "''") & _
+                                        "'," & OrdenProduccion.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & i & "," & CDbl(NZ(FilaActual.Table.Rows(i).Item("DET_PRECIO"), 0)).ToString(System.Globalization.CultureInfo.InvariantCulture) & _
+                                        "," & CDbl(NZ(FilaActual.Table.Rows(i).Item("FAC_DESCUENTO"), 0)).ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & CDbl(NZ(FilaActual.Table.Rows(i).Item("DET_TOTAL"), 0)).ToString(System.Globalization.CultureInfo.InvariantCulture) & ",'" & Replace(FilaActual.Table.Rows(i).Item("FAC_GUIA_NUMERO").ToString, "'", "''") & "')"
                 objCdatos.Guardar(consultadetalla, 4)
             Next
             GuardarDetalle = True
@@ -172,7 +174,7 @@ Partial Public Class frmAddFacturas
             ' The inner join drops any line whose UNI_CODIGO has no UNI_MEDIDA row. The invoice
             ' number comes from ModificaNro, not from the text box.
             consular = "SELECT A.DET_NROITEM,A.INV_CODIGO,A.DET_CANTIDAD,A.UNI_CODIGO,A.INV_NOMBRE,A.DET_PRECIO,A.FAC_DESCUENTO,A.DET_TOTAL,B.UNI_NOMBRE,A.FAC_GUIA_NUMERO FROM FAC_DETALLE A " & _
-            "INNER JOIN UNI_MEDIDA B ON A.UNI_CODIGO=B.UNI_CODIGO WHERE A.CIA_CODIGO='" & m_CompaniaNet.Codigo & "' AND A.FAC_NUMERO='" & Replace(ModificaNro, "'", "''") & "' ORDER BY A.DET_NROITEM"
+            "INNER JOIN UNI_MEDIDA B ON A.CIA_CODIGO=B.CIA_CODIGO AND A.UNI_CODIGO=B.UNI_CODIGO WHERE A.CIA_CODIGO='" & m_CompaniaNet.Codigo & "' AND A.FAC_NUMERO='" & Replace(ModificaNro, "'", "''") & "' ORDER BY A.DET_NROITEM"
             RS = New DataSet
             RS = objCdatos.Consultar(consular, 4)
 
@@ -263,7 +265,7 @@ Partial Public Class frmAddFacturas
         Dim i As Integer
         Try
             consular = "SELECT A.INV_CODIGO,A.INV_NOMBRE,A.UNI_CODIGO,B.UNI_NOMBRE,A.DET_CANTIDAD,C.INV_PRECIO FROM FAC_DETALLE_GUIA A " & _
-            "INNER JOIN UNI_MEDIDA B ON A.UNI_CODIGO=B.UNI_CODIGO INNER JOIN INV_INVENTARIO C ON A.CIA_CODIGO=C.CIA_CODIGO AND A.INV_CODIGO=C.INV_CODIGO WHERE A.CIA_CODIGO='" & m_CompaniaNet.Codigo & "' AND A.FAC_GUIA_NUMERO='" & Replace(txtNroGuia.Text.Trim, "'", "''") & "'"
+            "INNER JOIN UNI_MEDIDA B ON A.CIA_CODIGO=B.CIA_CODIGO AND A.UNI_CODIGO=B.UNI_CODIGO INNER JOIN INV_INVENTARIO C ON A.CIA_CODIGO=C.CIA_CODIGO AND A.INV_CODIGO=C.INV_CODIGO WHERE A.CIA_CODIGO='" & m_CompaniaNet.Codigo & "' AND A.FAC_GUIA_NUMERO='" & Replace(txtNroGuia.Text.Trim, "'", "''") & "'"
             RS = New DataSet
             RS = objCdatos.Consultar(consular, 4)
             ' Guide lines are appended to the existing lines, so loading the same guide twice

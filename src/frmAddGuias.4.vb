@@ -26,7 +26,8 @@ Partial Public Class frmAddGuias
                 StrSql1 = "SELECT UNI_CODIGO FROM UNI_MEDIDA WHERE CIA_CODIGO='" & TextoSql(m_CompaniaNet.Codigo) & "' AND UNI_NOMBRE ='" & TextoSql(TempoGuia.Rows(i)("UNI_NOMBRE").ToString.Trim) & "'"
                 tablamedida = New System.Data.DataSet
                 tablamedida = objCdatos.Consultar(StrSql1, 4)
-                ' strUNOM is replaced only when the unit name matches exactly one UNI_MEDIDA row.
+                ' strUNOM keeps the line's own unit code unless the unit name matches exactly one UNI_MEDIDA row.
+                strUNOM = NSV(TempoGuia.Rows(i)("UNI_CODIGO"), "")
                 If tablamedida.Tables(0).Rows.Count = 1 Then
                     strUNOM = NSV(tablamedida.Tables(0).Rows(0)("UNI_CODIGO"), "")
                 End If
@@ -133,21 +134,22 @@ Partial Public Class frmAddGuias
         Dim strSqlA As String
         Dim MyRow As DataRow
         Dim l_consecutivo As Integer
-        strSqlA = "SELECT MAX(SAL_COSECUTIVO)+1 FROM SAL_DETALLE WHERE CIA_CODIGO='" & m_CompaniaNet.Codigo & "'"
+        strSqlA = "SELECT MAX(SAL_CONSECUTIVO)+1 FROM SAL_DETALLE WHERE CIA_CODIGO='" & m_CompaniaNet.Codigo & "'"
 
         ' Every detail line of this exit gets the same l_consecutivo value.
         l_consecutivo = ProxConsecutivo.generarCOD(strSqlA).PadLeft(3, "0")
         MyRow = GridView1.GetDataRow(GridView1.FocusedRowHandle)
         GridView1.MoveFirst()
 
-        ' Rows are read by position from the table behind the focused row. This relies on the
-        ' grid's row count and order matching that table.
+        ' Rows are read through the grid's row handles, so each one is the data row shown at
+        ' that position.
         For i = 0 To GridView1.RowCount - 1
+            MyRow = GridView1.GetDataRow(i)
 
             SqlB = "INSERT INTO SAL_DETALLE ( CIA_CODIGO, SAL_NUMERO,INV_CODIGO,SAL_CANTIDAD,SAL_COSTO,SAL_TOTAL,SAL_CONSECUTIVO,SAL_CCOSTO) VALUES " & _
                 "('" & TextoSql(m_CompaniaNet.Codigo) & "'," & _
-                intCosecutivoSal & ",'" & TextoSql(MyRow.Table.Rows(i)("INV_CODIGO")) & "'," & _
-                NZ(MyRow.Table.Rows(i)("DET_CANTIDAD"), 0) & ",0,0," & l_consecutivo & ",'NA')"
+                intCosecutivoSal & ",'" & TextoSql(MyRow("INV_CODIGO")) & "'," & _
+                NZ(MyRow("DET_CANTIDAD"), 0) & ",0,0," & l_consecutivo & ",'NA')"
 
             objCdatos.Guardar(SqlB, 4)
         Next
@@ -188,7 +190,7 @@ Partial Public Class frmAddGuias
                 ' A new number is generated only for new documents, so editing keeps the existing
                 ' number.
                 If m_NuevoModifica = "N" Then
-                    StrSql = "SELECT substr(MAX(FAC_GUIA_NUMERO),4,7)+1 FROM FAC_GUIAS WHERE CIA_CODIGO='" & m_CompaniaNet.Codigo & "' AND FAC_GUIACONTROL=1"
+                    StrSql = "SELECT MAX(FAC_GUIA_NUMERO)+1 FROM FAC_GUIAS WHERE CIA_CODIGO='" & m_CompaniaNet.Codigo & "' AND FAC_GUIACONTROL=1"
                     txtNroGuia.Text = ProxConsecutivo.generarCOD(StrSql).PadLeft(7, "0")
                 End If
                 ' A control guide uses its own guide number as the invoice number.
@@ -204,20 +206,21 @@ Partial Public Class frmAddGuias
 
     Private Sub GridView1_CellValueChanged(ByVal sender As System.Object, ByVal e As DevExpress.XtraGrid.Views.Base.CellValueChangedEventArgs) Handles GridView1.CellValueChanged
         Try
+            Dim fila As DataRow = GridView1.GetDataRow(e.RowHandle)
             If e.Column.FieldName = "DET_CANTIDAD" Then
                 ' The line total is recomputed only when the other factor is present, and it is
                 ' rounded to two decimals. For example, 3 × 12.5 gives "37.50".
-                If TempoGuia.Rows(GridView1.FocusedRowHandle)("DET_PRECIO") Is System.DBNull.Value Or TempoGuia.Rows(GridView1.FocusedRowHandle)("DET_PRECIO").ToString().Trim().Length = 0 Then
+                If fila("DET_PRECIO") Is System.DBNull.Value Or fila("DET_PRECIO").ToString().Trim().Length = 0 Then
                 Else
-                    ' FocusedRowHandle is used as a TempoGuia index, which assumes grid handles
-                    ' equal table positions.
-                    TempoGuia.Rows(GridView1.FocusedRowHandle)("DET_TOTAL") = Format(TempoGuia.Rows(GridView1.FocusedRowHandle)("DET_CANTIDAD") * TempoGuia.Rows(GridView1.FocusedRowHandle)("DET_PRECIO"), "###0.00")
+                    ' The edited row is taken from the grid's row handle, so sorting does not
+                    ' change which table row is used.
+                    fila("DET_TOTAL") = Format(fila("DET_CANTIDAD") * fila("DET_PRECIO"), "###0.00")
                 End If
             End If
             If e.Column.FieldName = "DET_PRECIO" Then
-                If TempoGuia.Rows(GridView1.FocusedRowHandle)("DET_CANTIDAD") Is System.DBNull.Value Or TempoGuia.Rows(GridView1.FocusedRowHandle)("DET_CANTIDAD").ToString().Trim().Length = 0 Then
+                If fila("DET_CANTIDAD") Is System.DBNull.Value Or fila("DET_CANTIDAD").ToString().Trim().Length = 0 Then
                 Else
-                    TempoGuia.Rows(GridView1.FocusedRowHandle)("DET_TOTAL") = Format(TempoGuia.Rows(GridView1.FocusedRowHandle)("DET_CANTIDAD") * TempoGuia.Rows(GridView1.FocusedRowHandle)("DET_PRECIO"), "###0.00")
+                    fila("DET_TOTAL") = Format(fila("DET_CANTIDAD") * fila("DET_PRECIO"), "###0.00")
                 End If
             End If
             ' Totals are refreshed after every cell edit. Any error leaves the row and totals as
@@ -229,12 +232,13 @@ Partial Public Class frmAddGuias
     End Sub
 
     Private Sub CalcularMontos()
-        Dim l_subtotal As Single = 0
+        Dim l_subtotal As Double = 0
         Try
             For i = 0 To TempoGuia.Rows.Count - 1
-                ' A blank DET_TOTAL makes CDec throw, and the catch then leaves all total fields
-                ' unchanged.
-                l_subtotal = l_subtotal + Format(CDec(TempoGuia.Rows(i)("DET_TOTAL").ToString), "###0.00")
+                ' A line with a blank DET_TOTAL adds nothing to the subtotal.
+                If TempoGuia.Rows(i)("DET_TOTAL") IsNot System.DBNull.Value AndAlso TempoGuia.Rows(i)("DET_TOTAL").ToString().Trim().Length > 0 Then
+                    l_subtotal = l_subtotal + Format(CDec(TempoGuia.Rows(i)("DET_TOTAL").ToString), "###0.00")
+                End If
             Next
             ' "S" means the line prices are in local currency. Any other code treats them as
             ' dollars and converts with the exchange rate.

@@ -71,7 +71,9 @@ Public Class frmAddImgProductos
         If OpenFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
             txtRuta.Text = OpenFileDialog1.FileName
             ' GDI+ keeps the file locked while this Bitmap is alive.
+            Dim imagenAnterior As Image = picImagen.Image
             picImagen.Image = New Bitmap(OpenFileDialog1.FileName)
+            If imagenAnterior IsNot Nothing Then imagenAnterior.Dispose()
         End If
     End Sub
 
@@ -97,6 +99,7 @@ Public Class frmAddImgProductos
                 ' A result of 1 stops the save and asks the user to check the marked fields.
                 If ValidaObligatorio.Valida(Me) = 1 Then
                     Msgx.Mensaje("Verifique los Campos con X")
+                    Exit Sub
                 Else
                     msg = objCdatos.Actualizar(strSql, 4)
                     If msg = 1 Then

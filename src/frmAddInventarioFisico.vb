@@ -83,7 +83,7 @@ Public Class frmAddInventarioFisico
             ' This loops over the whole table rather than the filtered view, so rows hidden by a
             ' filter are saved too.
             For R = 0 To TempoDetLote.Rows.Count - 1
-                strsql = "UPDATE INV_INVENTARIO SET INV_CANT_INICIAL=" & NZ(TempoDetLote.Rows(R)("INV_DISPONIBLE"), 0) & " WHERE CIA_CODIGO='" & Replace(m_CompaniaNet.Codigo, "'", "''") & "' AND INV_CODIGO='" & _
+                strsql = "UPDATE INV_INVENTARIO SET INV_CANT_INICIAL=" & Convert.ToDouble(NZ(TempoDetLote.Rows(R)("INV_DISPONIBLE"), 0)).ToString(System.Globalization.CultureInfo.InvariantCulture) & " WHERE CIA_CODIGO='" & Replace(m_CompaniaNet.Codigo, "'", "''") & "' AND INV_CODIGO='" & _
                 Replace(TempoDetLote.Rows(R)("INV_CODIGO").ToString, "'", "''") & "'"
 
                 ' Each UPDATE is sent on its own, so a failure part way leaves earlier rows

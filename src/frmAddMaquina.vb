@@ -59,6 +59,7 @@ Public Class frmAddMaquina
                 ' A result of 1 means a required field (Obligatorio) is empty.
                 If ValidaObligatorio.Valida(Me) = 1 Then
                     Msgx.Mensaje("Verifique los Campos con X")
+                    Exit Sub
                 Else
                     LnError = objCdatos.Actualizar(strModificar, 4)
                     ' Only 1 counts as success; any other value is reported as an error.
@@ -67,6 +68,7 @@ Public Class frmAddMaquina
                         OBJ.LIMPIA(Me)
                     Else
                         Msgx.Mensaje("Error al Actualizar el Registro")
+                        Exit Sub
                     End If
                 End If
             Else
@@ -79,11 +81,11 @@ Public Class frmAddMaquina
                     OBJ.LIMPIA(Me)
                 Else
                     Msgx.Mensaje("Error al Guardar el Registro")
+                    Exit Sub
                 End If
             End If
-            ' Reached after either branch, so the form also closes when the update branch fails
-            ' validation; the insert branch returns early and stays open, and an exception skips
-            ' this too.
+            ' Reached after a save that succeeded; a branch that fails validation or its statement
+            ' returns early and stays open, and an exception skips this too.
             Me.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message)

@@ -51,6 +51,7 @@ Public Class frmAddModelo
                     OBJ.LIMPIA(Me)
                 Else
                     MsgX.Mensaje("Error al Actualizar el Registro")
+                    Exit Sub
                 End If
             Else
 
@@ -64,6 +65,7 @@ Public Class frmAddModelo
                     OBJ.LIMPIA(Me)
                 Else
                     MsgX.Mensaje("Error al Guardar el Registro")
+                    Exit Sub
                 End If
             End If
 

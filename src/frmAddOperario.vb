@@ -70,6 +70,7 @@ Public Class frmAddOperario
                     If objCdatos.Actualizar(updateRegistro, 4) = 1 Then
                         Msgx.Mensaje("Registro Actualizado Exitosamente")
                         OBJ.LIMPIA(Me)
+                        Me.Dispose()
                     Else
                         Msgx.Mensaje("Error al Actualizar el Registro")
                     End If
@@ -81,13 +82,13 @@ Public Class frmAddOperario
                     If objCdatos.Guardar(insertRegistro, 4) = 1 Then
                         Msgx.Mensaje("Registro Guardado Exitosamente")
                         OBJ.LIMPIA(Me)
+                        Me.Dispose()
                     Else
                         Msgx.Mensaje("Error al Guardar el Registro")
                     End If
                 End If
             End If
-            ' Runs after every save attempt, whether it succeeded or failed.
-            Me.Dispose()
+
 
         Catch ex As Exception
             MsgBox(ex.Message)

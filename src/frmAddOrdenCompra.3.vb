@@ -102,7 +102,8 @@ Partial Public Class frmAddOrdenCompra
     End Sub
 
     Private Sub toolEliminarFila_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles toolEliminarFila.Click
-        TempoOrden.Rows.RemoveAt(GridView1.FocusedRowHandle)
+        Dim fila As DataRow = GridView1.GetDataRow(GridView1.FocusedRowHandle)
+        If fila IsNot Nothing Then TempoOrden.Rows.Remove(fila)
     End Sub
 
     Private Sub dtpFechaFac_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtpFechaEntrega.ValueChanged
@@ -127,28 +128,29 @@ Partial Public Class frmAddOrdenCompra
 
     Private Sub GridView1_CellValueChanged(ByVal sender As System.Object, ByVal e As DevExpress.XtraGrid.Views.Base.CellValueChangedEventArgs) Handles GridView1.CellValueChanged
         Try
+            Dim fila As DataRow = GridView1.GetDataRow(e.RowHandle)
             Select Case e.Column.FieldName
                 Case Is = "ORD_CANTIDAD"
-                    If Not (IsDBNull(TempoOrden.Rows(GridView1.FocusedRowHandle).Item("ORD_COSTO")) Or TempoOrden.Rows(GridView1.FocusedRowHandle).Item("ORD_COSTO").ToString.Trim.Length = 0) Then
-                        TempoOrden.Rows(GridView1.FocusedRowHandle).Item("ORD_TOTAL") = Format(TempoOrden.Rows(GridView1.FocusedRowHandle).Item("ORD_CANTIDAD") * (TempoOrden.Rows(GridView1.FocusedRowHandle).Item("ORD_COSTO")), "###0.00")
+                    If Not (IsDBNull(fila.Item("ORD_COSTO")) Or fila.Item("ORD_COSTO").ToString.Trim.Length = 0) Then
+                        fila.Item("ORD_TOTAL") = Format(fila.Item("ORD_CANTIDAD") * (fila.Item("ORD_COSTO")), "###0.00")
                     End If
                 Case Is = "ORD_COSTO"
-                    If Not (IsDBNull(TempoOrden.Rows(GridView1.FocusedRowHandle).Item("ORD_CANTIDAD")) Or TempoOrden.Rows(GridView1.FocusedRowHandle).Item("ORD_CANTIDAD").ToString.Trim.Length = 0) Then
-                        TempoOrden.Rows(GridView1.FocusedRowHandle).Item("ORD_TOTAL") = Format(TempoOrden.Rows(GridView1.FocusedRowHandle).Item("ORD_CANTIDAD") * (TempoOrden.Rows(GridView1.FocusedRowHandle).Item("ORD_COSTO")), "###0.00")
+                    If Not (IsDBNull(fila.Item("ORD_CANTIDAD")) Or fila.Item("ORD_CANTIDAD").ToString.Trim.Length = 0) Then
+                        fila.Item("ORD_TOTAL") = Format(fila.Item("ORD_CANTIDAD") * (fila.Item("ORD_COSTO")), "###0.00")
                     End If
             End Select
             CalcularMontos()
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub CalcularMontos()
-
-        Dim SumaSub As Single = 0
+        If TempoOrden Is Nothing Then Exit Sub
+        Dim SumaSub As Decimal = 0
         Dim i As Integer
         Try
             For i = 0 To TempoOrden.Rows.Count - 1
-                SumaSub = SumaSub + Format(CDec(TempoOrden.Rows(i).Item("ORD_TOTAL").ToString), "###0.00")
+                If TempoOrden.Rows(i).Item("ORD_TOTAL").ToString.Trim.Length > 0 Then SumaSub = SumaSub + CDec(Format(CDec(TempoOrden.Rows(i).Item("ORD_TOTAL").ToString), "###0.00"))
             Next
 
             If txtCodMoneda.Text = "S" Then
@@ -196,7 +198,7 @@ Partial Public Class frmAddOrdenCompra
 
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
 
     End Sub

@@ -82,6 +82,8 @@ Partial Public Class frmAddOrdenCompra
             GridView1.SetRowCellValue(ldrFilaSeleccionada, "INV_CODIGO", frmBusqueda.ObtenerValorRetorno()(0))
             GridView1.SetRowCellValue(ldrFilaSeleccionada, "INV_NOMBRE", frmBusqueda.ObtenerValorRetorno()(1))
         End If
+
+        frmBusqueda.Dispose()
     End Sub
 
     Private Function BuscarPrecioAnterior(ByVal strCodigo As String) As Double

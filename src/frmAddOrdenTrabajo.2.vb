@@ -79,7 +79,7 @@ Partial Public Class frmAddOrdenTrabajo
             txtTC.Text = clsOtros.ClassOtros.m_CompaniaNet.TC_Venta
 
             ' The preset customer, executive and product are used only for new orders. In edit
-            ' mode LoadDatos fills these from the saved row and never sets txtNomEjecutivo.
+            ' mode LoadDatos fills these from the saved row and looks up txtNomEjecutivo.
             txtCodCliente.Text = Me.m_ModiCodCliente
             txtNomCliente.Text = Me.m_ModiNomCliente
             txtCodEjecutivo.Text = Me.m_ModiCodVen
@@ -114,22 +114,28 @@ Partial Public Class frmAddOrdenTrabajo
             DsCab = objCdatos.Consultar(StrSql, 4)
 
             'Cabecera
-            txtOC.Text = DsCab.Tables(0).Rows(0).Item("PRO_ORDEN_COMPRA")
+            txtOC.Text = Variables.NSV(DsCab.Tables(0).Rows(0).Item("PRO_ORDEN_COMPRA"), "")
             txtCodCliente.Text = Variables.NSV(DsCab.Tables(0).Rows(0).Item("CLI_CLIENTE"), "")
             txtNomCliente.Text = Variables.NSV(DsCab.Tables(0).Rows(0).Item("CLI_NOMBRE"), "")
             txtCodEjecutivo.Text = Variables.NSV(DsCab.Tables(0).Rows(0).Item("VEN_VENDEDOR"), "")
+            Using cnn As New OracleClient.OracleConnection(New Cdatos.CDatos().cadenaconexion)
+                Dim cmd As New OracleClient.OracleCommand("SELECT VEN_NOMBRE FROM VEN_VENDEDORES WHERE VEN_VENDEDOR=:VEN", cnn)
+                cmd.Parameters.AddWithValue("VEN", txtCodEjecutivo.Text)
+                cnn.Open()
+                txtNomEjecutivo.Text = Variables.NSV(cmd.ExecuteScalar(), "")
+            End Using
             txtCodProducto.Text = Variables.NSV(DsCab.Tables(0).Rows(0).Item("INV_CODIGO"), "")
             txtNomProducto.Text = Variables.NSV(DsCab.Tables(0).Rows(0).Item("INV_NOMBRE"), "")
-            ' PRO_FECHA, PRO_FECHAOC, PRO_FENTREGA and PRO_ORDEN_COMPRA are assigned without
-            ' NSV/NZ. A NULL in any of them throws, and the fields after it are left unloaded.
-            dtpFecha.Text = DsCab.Tables(0).Rows(0).Item("PRO_FECHA")
-            dtpFechaOC.Text = DsCab.Tables(0).Rows(0).Item("PRO_FECHAOC")
+            ' PRO_FECHA, PRO_FECHAOC, PRO_FENTREGA and PRO_ORDEN_COMPRA are assigned through
+            ' NSV, so a NULL in any of them gives an empty text.
+            dtpFecha.Text = Variables.NSV(DsCab.Tables(0).Rows(0).Item("PRO_FECHA"), "")
+            dtpFechaOC.Text = Variables.NSV(DsCab.Tables(0).Rows(0).Item("PRO_FECHAOC"), "")
             txtCantidad.Text = Variables.NZ(DsCab.Tables(0).Rows(0).Item("PRO_CANTIDAD"), 0)
             txtTamanoFinal_L.Text = Variables.NSV(DsCab.Tables(0).Rows(0).Item("PRO_TAMANOFINAL_L"), "")
             txtTamanoFinal_A.Text = Variables.NSV(DsCab.Tables(0).Rows(0).Item("PRO_TAMANOFINAL_A"), "")
             txtTamanoFinal_AL.Text = Variables.NSV(DsCab.Tables(0).Rows(0).Item("PRO_TAMANOFINAL_AL"), "")
             txtTC.Text = Variables.NZ(DsCab.Tables(0).Rows(0).Item("PRO_TIPOCAMBIO"), 0)
-            dtpFEntrega.Text = DsCab.Tables(0).Rows(0).Item("PRO_FENTREGA")
+            dtpFEntrega.Text = Variables.NSV(DsCab.Tables(0).Rows(0).Item("PRO_FENTREGA"), "")
             txtObs.Text = Variables.NSV(DsCab.Tables(0).Rows(0).Item("PRO_OBSERVACION"), "")
             txtPliegoLargo.Text = Variables.NZ(DsCab.Tables(0).Rows(0).Item("PRO_PLIE_LARGO"), 0)
             txtPliegoAncho.Text = Variables.NZ(DsCab.Tables(0).Rows(0).Item("PRO_PLIE_ANCHO"), 0)
@@ -216,10 +222,10 @@ Partial Public Class frmAddOrdenTrabajo
                 txtNomProducto.Text = frmBusqueda.ObtenerValorRetorno(1)
                 ' The photo is loaded only when a product is actually chosen.
                 LoadImagen(txtCodProducto.Text.Trim)
+                ' This runs only when a product is chosen. It reads that product,
+                ' overwrites edited sizes and paper data, and re-checks Tira and Tiraje neto.
+                CargarDatosTecnicos()
             End If
-            ' This runs even when the lookup is cancelled. It re-reads the current product,
-            ' overwrites edited sizes and paper data, and re-checks Tira and Tiraje neto.
-            CargarDatosTecnicos()
         Else
             Variables.Msgx.Mensaje("Debe Ingresar al Cliente")
         End If
@@ -238,7 +244,9 @@ Partial Public Class frmAddOrdenTrabajo
                 If DsDatos.Tables(0).Rows(0).Item("INV_RUTAFOTO").ToString <> "" Then
                     ' A Bitmap built from a file path keeps that file open until the image is
                     ' disposed.
+                    Dim imgAnterior As Image = Me.picImagen.Image
                     Me.picImagen.Image = New Bitmap(DsDatos.Tables(0).Rows(0).Item("INV_RUTAFOTO").ToString)
+                    If imgAnterior IsNot Nothing Then imgAnterior.Dispose()
                 End If
             End If
         Catch ex As Exception

@@ -57,7 +57,7 @@ Partial Public Class frmAddOrdenTrabajo
                                     "VEN_VENDEDOR='" & SqlTexto(txtCodEjecutivo.Text) & "'," & _
                                     "PRO_ORDEN_COMPRA='" & SqlTexto(txtOC.Text) & "'," & _
                                     "PRO_FECHA='" & dtpFecha.Text.Substring(0, 10) & "',PRO_OBSERVACION='" & SqlTexto(txtObs.Text) & "'," & _
-                                    "PRO_TIPCCAMBIO=" & SqlNumero(txtTC.Text) & "," & _
+                                    "PRO_TIPOCAMBIO=" & SqlNumero(txtTC.Text) & "," & _
                                     "USR_FECHA_MODIFICACION=SYSDATE," & _
                                     "USR_USUARIO_MODIFICACION='" & m_ConeccionNet.CodigoUsuario & "' " & _
                                     "WHERE CIA_CODIGO='" & m_CompaniaNet.Codigo & "' AND " & _
@@ -155,12 +155,14 @@ Partial Public Class frmAddOrdenTrabajo
             If dsDatos.Tables(0).Rows.Count = 1 Then
                 If ValidaObligatorio.Valida(Me) = 1 Then
                     Msgx.Mensaje("Verifique los Campos con X")
+                    Exit Sub
                 Else
                     If objCdatos.Actualizar(sqlUpdate, 4) = 1 Then
                         Msgx.Mensaje("Registro Actualizado Exitosamente")
                         OBJ.LIMPIA(Me)
                     Else
                         Msgx.Mensaje("Error al Actualizar el Registro")
+                        Exit Sub
                     End If
                 End If
             Else
@@ -173,9 +175,10 @@ Partial Public Class frmAddOrdenTrabajo
                     OBJ.LIMPIA(Me)
                 Else
                     Msgx.Mensaje("Error al Guardar el Registro")
+                    Exit Sub
                 End If
             End If
-            ' Runs after any save attempt, whether it succeeded or failed. An exception skips it,
+            ' Runs only after a successful save. An exception skips it,
             ' so the form stays open.
             Me.Dispose()
         Catch ex As System.Exception

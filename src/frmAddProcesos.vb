@@ -50,6 +50,7 @@ Public Class frmAddProcesos
                 iresultado = ValidaObligatorio.Valida(CType(Me, Form))
                 If iresultado = 1 Then
                     Msgx.Mensaje("Verifique los Campos con X")
+                    Exit Sub
                 Else
                     If objCdatos.Actualizar(ssql_modificar, 4) = 1 Then
                         Msgx.Mensaje("Registro Actualizado Exitosamente")

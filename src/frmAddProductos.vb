@@ -109,9 +109,15 @@ Public Class frmAddProductos
 
             Ds2 = objCdatos.Consultar(sSQL3, 4)
 
-            ' Exactly one row means the item exists and is updated. Zero rows, or any other count,
-            ' goes to the insert.
+            ' Exactly one row means the item exists and is updated, unless the form was opened for
+            ' a new item, where the save stops. Zero rows, or any other count, goes to the insert.
             If Ds2.Tables(0).Rows.Count = 1 Then
+
+                If m_NuevoModifica = "N" Then
+                    Me.txtCodigo.Text = ProxConsecutivo.generarCOD("SELECT MAX(INV_CODIGO)+1 FROM INV_INVENTARIO WHERE CIA_CODIGO='" & clsOtros.ClassOtros.m_CompaniaNet.Codigo & "'")
+                    Variables.Msgx.Mensaje("El Codigo ya Existe, se asigno el Codigo " & Me.txtCodigo.Text & ". Vuelva a Guardar")
+                    Exit Sub
+                End If
 
                 If ValidaObligatorio.Valida(Me) = 1 Then
 

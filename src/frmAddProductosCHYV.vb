@@ -204,9 +204,9 @@ Public Class frmAddProductosCHYV
                     End If
                 End If
             End If
-            ' Reached whether the write returned 1 or not, so the form closes either way. Only an
-            ' exception keeps it open.
-            Dispose()
+            ' Reached only after a write. The form closes when the write returned 1 and stays
+            ' open otherwise, as it does on an exception.
+            If Resultado = 1 Then Dispose()
         Catch ex As Exception
             err = ex
             MsgBox(err.Message)
@@ -369,6 +369,7 @@ Public Class frmAddProductosCHYV
             txtCodUnidad.Text = objfrmHelp.ObtenerValorRetorno(0)
             txtNomUnidad.Text = objfrmHelp.ObtenerValorRetorno(1)
         End If
+        objfrmHelp.Dispose()
     End Sub
 
     Private Sub btnBuscarFamilia_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscarFamilia.Click
@@ -388,6 +389,7 @@ Public Class frmAddProductosCHYV
                     txtCodigo.Focus()
             End Select
         End If
+        objfrmHelp.Dispose()
     End Sub
 
     Private Sub txtCodSubFamilia_ButtonClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles txtCodSubFamilia.ButtonClick
@@ -400,6 +402,7 @@ Public Class frmAddProductosCHYV
             txtCodSubFamilia.Text = objfrmHelp.ObtenerValorRetorno(0)
             txtNomSubFamilia.Text = objfrmHelp.ObtenerValorRetorno(1)
         End If
+        objfrmHelp.Dispose()
     End Sub
 
     ''' <summary>
@@ -412,9 +415,9 @@ Public Class frmAddProductosCHYV
         Try
             ' SUBSTR from position 5 skips a 3-character family and its dash. Oracle converts the
             ' remainder to a number for +1. For example, with ABC-0007 as the highest code, the
-            ' result is 8. LIKE '%family%' matches the family text anywhere in the code.
+            ' result is 8. LIKE 'family-%' matches only codes that start with the family and its dash.
             sSQL = "SELECT MAX(SUBSTR(INV_CODIGO,5, LENGTH(INV_CODIGO))) + 1 AS xultimo FROM INV_INVENTARIO " & _
-                " Where CIA_CODIGO='" & m_CompaniaNet.Codigo & "' AND INV_CODIGO LIKE '%" & EscaparSql(strFamilia) & "%'"
+                " Where CIA_CODIGO='" & m_CompaniaNet.Codigo & "' AND INV_CODIGO LIKE '" & EscaparSql(strFamilia) & "-%'"
 
             dtsDatos = objCdatos.Consultar(sSQL, 4)
             If dtsDatos.Tables(0).Rows.Count = 1 Then
@@ -438,6 +441,7 @@ Public Class frmAddProductosCHYV
             txtCodTipoProducto.Text = objfrmHelp.ObtenerValorRetorno(0)
             txtNomTipoProducto.Text = objfrmHelp.ObtenerValorRetorno(1)
         End If
+        objfrmHelp.Dispose()
     End Sub
 
     Private Sub txtCodCliente_ButtonClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles txtCodCliente.ButtonClick
@@ -452,6 +456,7 @@ Public Class frmAddProductosCHYV
             txtCodCliente.Text = objfrmHelp.ObtenerValorRetorno(0)
             txtNomCliente.Text = objfrmHelp.ObtenerValorRetorno(1)
         End If
+        objfrmHelp.Dispose()
     End Sub
 
 End Class

@@ -117,21 +117,26 @@ Partial Public Class frmAddProductosInformacion
                 ' told to check the fields marked with X.
                 If ValidaObligatorio.Valida(Me) = 1 Then
                     Msgx.Mensaje("Verifique los Campos con X")
-
+                    Exit Sub
                 Else
 
                     ' The first statement must report 1 before the second runs. Otherwise neither
                     ' half is applied.
                     If objCdatos.Actualizar(strSqlU, 4) = 1 Then
-                        ' The result of this second statement is not checked, so the success
-                        ' message depends only on the first.
-                        objCdatos.Actualizar(strSqlU1, 4)
-                        Msgx.Mensaje("Registro Actualizado Exitosamente")
-                        ' The form is cleared only after a reported success, so a failed save
-                        ' keeps the user's input.
-                        OBJ.LIMPIA(Me)
+                        ' The second statement must also report 1 for the success message to be
+                        ' shown.
+                        If objCdatos.Actualizar(strSqlU1, 4) = 1 Then
+                            Msgx.Mensaje("Registro Actualizado Exitosamente")
+                            ' The form is cleared only after a reported success, so a failed save
+                            ' keeps the user's input.
+                            OBJ.LIMPIA(Me)
+                        Else
+                            Msgx.Mensaje("Error al Actualizar el Registro")
+                            Exit Sub
+                        End If
                     Else
                         Msgx.Mensaje("Error al Actualizar el Registro")
+                        Exit Sub
                     End If
                 End If
             Else

@@ -172,18 +172,20 @@ Partial Public Class frmAddProforma
 
     Private Sub toolEliminarFila_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles toolEliminarFila.Click
         Try
-            ' This assumes the grid row handle equals the DataTable row index, which holds only
-            ' while the view is neither sorted nor filtered. With no focused row the handle is
-            ' negative, RemoveAt throws, and the message is shown.
-            TempoFactura.Rows.RemoveAt(GridView1.FocusedRowHandle)
+            ' The focused grid row is mapped to its DataRow, so sorting or filtering does not change
+            ' which row is removed. With no focused row there is no DataRow, Remove throws, and the
+            ' message is shown.
+            TempoFactura.Rows.Remove(GridView1.GetDataRow(GridView1.FocusedRowHandle))
+            CalcularMontos()
         Catch ex As Exception
             Msgx.Mensaje(ex.Message)
         End Try
     End Sub
 
     Private Sub dtpFecha_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtpFechaFac.ValueChanged
-        ' A new date reloads the exchange rate. The totals are not recomputed here.
+        ' A new date reloads the exchange rate, and the totals are recomputed with it.
         txtTipoCambio.Text = BuscarFechaTC()
+        CalcularMontos()
     End Sub
 
     Private Sub GridView1_CellValueChanged(ByVal sender As System.Object, ByVal e As DevExpress.XtraGrid.Views.Base.CellValueChangedEventArgs) Handles GridView1.CellValueChanged
@@ -240,7 +242,7 @@ Partial Public Class frmAddProforma
     End Function
 
     Private Sub CalcularMontos()
-        Dim RowX As Integer, TotalGeneral As Single = 0
+        Dim RowX As Integer, TotalGeneral As Double = 0
         Try
             For RowX = 0 To TempoFactura.Rows.Count - 1
                 ' Each line is rounded to 2 decimals before it is added. An empty or non-numeric
@@ -261,8 +263,8 @@ Partial Public Class frmAddProforma
                         txtSubTotalME.Text = Format(Math.Round(TotalGeneral / CDbl(txtTipoCambio.Text) / 1.18, 2), "###0.00#")
 
                     Case CheckState.Unchecked
-                        txtSubTotalMN.Text = Format(Math.Round(TotalGeneral, 2), "###0.00#")
-                        txtSubTotalME.Text = Format(Math.Round(TotalGeneral / CDbl(txtTipoCambio.Text), 2), "###0.00#")
+                        txtSubTotalMN.Text = Format(Math.Round(TotalGeneral - Val(txtDescuentoMN.Text), 2), "###0.00#")
+                        txtSubTotalME.Text = Format(Math.Round((TotalGeneral - Val(txtDescuentoMN.Text)) / CDbl(txtTipoCambio.Text), 2), "###0.00#")
                 End Select
 
                 'Calculamos el Impuesto en Soles si esta con el check sin IGV
@@ -283,7 +285,7 @@ Partial Public Class frmAddProforma
 
                 Select Case chkIncluyeIGV.CheckState
                     Case CheckState.Checked
-                        txtTotalME.Text = Format(TotalGeneral - Val(txtDescuentoMN.Text), "###0.00#")
+                        txtTotalME.Text = Format(Math.Round((TotalGeneral - Val(txtDescuentoMN.Text)) / CDbl(txtTipoCambio.Text), 2), "###0.00#")
                     Case CheckState.Unchecked
                         txtTotalME.Text = Format(Math.Round((CDbl(txtSubTotalME.Text) + CDbl(txtImpuestoME.Text)), 2), "###0.00#")
                 End Select

@@ -45,10 +45,10 @@ Partial Public Class frmAddProforma
              "COT_OBSERVACION='" & SqlTexto(txtObservacion.Text) & "'," & _
              "COT_DIRECCION='" & SqlTexto(txtDireOficina.Text.Trim) & "'," & _
              "COT_MONTOLETRAS='" & SqlTexto(txtMontoEnLetras.Text.Trim) & "'," & _
-             "COT_SUBTOTAL=" & Subtotal & "," & _
-             "COT_DESCUENTO=" & MontoDescuento & "," & _
-             "COT_IMPUESTO=" & MontoImpuesto & "," & _
-             "COT_TOTAL=" & MontoTotal & "," & _
+             "COT_SUBTOTAL=" & Subtotal.ToString(CultureInfo.InvariantCulture) & "," & _
+             "COT_DESCUENTO=" & MontoDescuento.ToString(CultureInfo.InvariantCulture) & "," & _
+             "COT_IMPUESTO=" & MontoImpuesto.ToString(CultureInfo.InvariantCulture) & "," & _
+             "COT_TOTAL=" & MontoTotal.ToString(CultureInfo.InvariantCulture) & "," & _
              "COT_TIPOCAMBIO=" & SqlNumero(txtTipoCambio.Text) & "," & _
              "USR_FECHA_MODIFICACION=SYSDATE," & _
              "USR_USUARIO_MODIFICACION='" & clsOtros.ClassOtros.m_ConeccionNet.CodigoUsuario & "' " & _
@@ -73,10 +73,10 @@ Partial Public Class frmAddProforma
                    "V" & "','" & _
                    SqlTexto(txtCodFormaPago.Text.Trim) & "','" & _
                    SqlTexto(txtCodMoneda.Text.Trim) & "'," & _
-                   Subtotal & "," & _
-                   MontoDescuento & "," & _
-                   MontoImpuesto & "," & _
-                   MontoTotal & "," & _
+                   Subtotal.ToString(CultureInfo.InvariantCulture) & "," & _
+                   MontoDescuento.ToString(CultureInfo.InvariantCulture) & "," & _
+                   MontoImpuesto.ToString(CultureInfo.InvariantCulture) & "," & _
+                   MontoTotal.ToString(CultureInfo.InvariantCulture) & "," & _
                    SqlNumero(txtTipoCambio.Text) & "," & _
                    "SYSDATE" & ",'" & _
                    clsOtros.ClassOtros.m_ConeccionNet.CodigoUsuario & "')")
@@ -86,11 +86,12 @@ Partial Public Class frmAddProforma
             ' A quote counts as existing only when exactly one header row matches company and
             ' number. In that case it is updated; otherwise a new header is inserted.
             If DATASET.Tables(0).Rows.Count = 1 Then
-                ' On this path a failed validation only shows a message and then reaches Dispose.
+                ' On this path a failed validation shows a message and returns before Dispose.
                 ' On the insert path it returns before Dispose.
                 valida = ValidaObligatorio.Valida(Me)
                 If valida = 1 Then
                     Msgx.Mensaje("Verifique los Campos con X")
+                    Exit Sub
                 Else
                     salidaDevolucion = objCdatos.Actualizar(strUpdate, 4)
                     If salidaDevolucion = 1 Then
@@ -123,8 +124,8 @@ Partial Public Class frmAddProforma
                     Msgx.Mensaje("Error al Guardar el Registro")
                 End If
             End If
-            ' The form is disposed after either path once the lookup query has run, whether or not
-            ' the save worked.
+            ' The form is disposed after either path once the lookup query has run and validation
+            ' passed, whether or not the save worked.
             Dispose()
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -153,6 +154,7 @@ Partial Public Class frmAddProforma
             ' whatever they were before.
             strSQL = "DELETE FAC_COTIZACION_DETALLE WHERE CIA_CODIGO='" & clsOtros.ClassOtros.m_CompaniaNet.Codigo & "' AND COT_CODIGO=" & SqlNumero(txtNroFactura.Text) & ""
             salidaDevolucion = objCdatos.Guardar(strSQL, 4)
+            If salidaDevolucion <> 1 Then Return False
             For i As Integer = 0 To GridView1.RowCount - 1
                 ' Column index 3 must stay UNI_NOMBRE as laid out in CrearTemporalFactura. The
                 ' unit code is looked up again from that name, because rows added from the article
@@ -160,6 +162,7 @@ Partial Public Class frmAddProforma
                 strconsulta = "SELECT UNI_CODIGO FROM UNI_MEDIDA WHERE CIA_CODIGO='" & clsOtros.ClassOtros.m_CompaniaNet.Codigo & "' AND UNI_NOMBRE ='" & SqlTexto(dr.Table.Rows(i).Item(3).ToString.Trim) & "'"
                 DATASET = New DataSet
                 DATASET = objCdatos.Consultar(strconsulta, 4)
+                codigo = dr.Table.Rows(i).Item("UNI_CODIGO").ToString
                 If DATASET.Tables(0).Rows.Count = 1 Then
                     codigo = NSV(DATASET.Tables(0).Rows(0).Item("UNI_CODIGO"), "")
                 End If
@@ -168,13 +171,14 @@ Partial Public Class frmAddProforma
                       " VALUES ('" & clsOtros.ClassOtros.m_CompaniaNet.Codigo & "'," & _
                        SqlNumero(txtNroFactura.Text) & ",'" & _
                        SqlTexto(dr.Table.Rows(i).Item("INV_CODIGO").ToString) & "'," & _
-                       NZ(dr.Table.Rows(i).Item("DET_CANTIDAD"), 0) & ",'" & _
+                       Convert.ToDouble(NZ(dr.Table.Rows(i).Item("DET_CANTIDAD"), 0)).ToString(CultureInfo.InvariantCulture) & ",'" & _
                        SqlTexto(codigo.Trim) & "','" & _
                        SqlTexto(dr.Table.Rows(i).Item("INV_NOMBRE").ToString) & "'," & _
                        i & "," & _
-                       NZ(dr.Table.Rows(i).Item("DET_PRECIO"), 0) & "," & _
-                       NZ(dr.Table.Rows(i).Item("DET_TOTAL"), 0) & ")")
+                       Convert.ToDouble(NZ(dr.Table.Rows(i).Item("DET_PRECIO"), 0)).ToString(CultureInfo.InvariantCulture) & "," & _
+                       Convert.ToDouble(NZ(dr.Table.Rows(i).Item("DET_TOTAL"), 0)).ToString(CultureInfo.InvariantCulture) & ")")
                 salidaDevolucion = objCdatos.Guardar(strSQL, 4)
+                If salidaDevolucion <> 1 Then Return False
             Next
             Return True
         Catch ex As Exception
@@ -247,7 +251,7 @@ Partial Public Class frmAddProforma
         Try
             ' Lines are filtered by ModificaNro, not by txtNroFactura. The inner join drops any
             ' line whose UNI_CODIGO has no row in UNI_MEDIDA.
-            strSQL = "SELECT A.COT_NRO,A.INV_CODIGO,A.COT_CANTIDAD,A.UNI_CODIGO,A.INV_NOMBRE,A.COT_PRECIO,A.COT_TOTAL,B.UNI_NOMBRE FROM FAC_COTIZACION_DETALLE A INNER JOIN UNI_MEDIDA B ON A.UNI_CODIGO=B.UNI_CODIGO WHERE A.CIA_CODIGO='" & clsOtros.ClassOtros.m_CompaniaNet.Codigo & "' AND A.COT_CODIGO=" & SqlNumero(ModificaNro) & " ORDER BY A.COT_NRO"
+            strSQL = "SELECT A.COT_NRO,A.INV_CODIGO,A.COT_CANTIDAD,A.UNI_CODIGO,A.INV_NOMBRE,A.COT_PRECIO,A.COT_TOTAL,B.UNI_NOMBRE FROM FAC_COTIZACION_DETALLE A INNER JOIN UNI_MEDIDA B ON A.UNI_CODIGO=B.UNI_CODIGO AND A.CIA_CODIGO=B.CIA_CODIGO WHERE A.CIA_CODIGO='" & clsOtros.ClassOtros.m_CompaniaNet.Codigo & "' AND A.COT_CODIGO=" & SqlNumero(ModificaNro) & " ORDER BY A.COT_NRO"
             DATASET = New DataSet
             DATASET = objCdatos.Consultar(strSQL, 4)
             ' This creates a new table and rebinds the grid, so lines shown before are discarded

@@ -97,6 +97,7 @@ Public Class frmAddProveedor
                 'Validamos los Campos Obligatorios
                 If ValidaObligatorio.Valida(Me) = 1 Then
                     Msgx.Mensaje("Verifique los Campos con X")
+                    Exit Sub
                 ElseIf objCdatos.Actualizar(SqlUpdate, 4) = 1 Then
                     Msgx.Mensaje("Registro Actualizado Exitosamente")
                     OBJ.LIMPIA(Me)
@@ -194,6 +195,7 @@ Public Class frmAddProveedor
             txtCodTipoPago.Text = CStr(f.ObtenerValorRetorno(0))
             txtNomTipoPago.Text = CStr(f.ObtenerValorRetorno(1))
         End If
+        f.Dispose()
 
     End Sub
 

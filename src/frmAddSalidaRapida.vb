@@ -112,6 +112,7 @@ Public Class frmAddSalidaRapida
 
         If txtCantidad.Text = "" Then
             Msgx.Mensaje("Debe Ingresar la Cantidad")
+            Exit Sub
         End If
 
         ' "NA" fills both SAL_FACTURA and SAL_GUIA when no reference is given.
@@ -122,7 +123,7 @@ Public Class frmAddSalidaRapida
         Try
             Dim SQL As String = "UPDATE SAL_SALIDAS SET SAL_FACTURA='" & txtDocReferencia.Text.Trim.Replace("'", "''") & "',ORD_NUMERO='NA',PRO_CODIGO='NA',BOD_BODEGA='" & SqlTexto(txtCodBodega.Text.Trim) & "',SAL_FECHA='" & SqlTexto(dtpFecha.Text.Trim) & _
                "',SAL_COSTO=" & Costo & ",SAL_OBSERVACION='" & SqlTexto(txtNomMovi.Text.Trim) & "',SAL_TIPOCAMBIO=" & SqlNumero(NZ(txtTipoCambio.Text.Trim, 0)) & "" & _
-               ",SAL_TIPCODIGO='" & SqlTexto(txtCodTipoMovi.Text) & "',SAL_IMPUESTO=" & Impuesto & _
+               ",TIP_CODIGO='" & SqlTexto(txtCodTipoMovi.Text) & "',SAL_IMPUESTO=" & Impuesto & _
                ",SAL_DESCUENTO=" & Descuento & ",SAL_GUIA='" & txtDocReferencia.Text.Trim.Replace("'", "''") & "',USR_FECHA_MODIFICACION=SYSDATE" & _
                ",USR_USUARIO_MODIFICACION='" & clsOtros.ClassOtros.m_ConeccionNet.CodigoUsuario & "' WHERE CIA_CODIGO='" & clsOtros.ClassOtros.m_CompaniaNet.Codigo & "' AND SAL_NUMERO=" & SqlNumero(txtNroEntrada.Text.Trim) & ""
 
@@ -139,6 +140,7 @@ Public Class frmAddSalidaRapida
             If dsDataSet.Tables(0).Rows.Count = 1 Then
                 If ValidaObligatorio.Valida(Me) = 1 Then
                     Msgx.Mensaje("Verifique los Campos con X")
+                    Exit Sub
                 Else
                     ' This path rewrites only the header; SAL_DETALLE is not touched.
                     Resultado = objCdatos.Actualizar(SQL, 4)
@@ -147,6 +149,7 @@ Public Class frmAddSalidaRapida
                         OBJ.LIMPIA(Me)
                     Else
                         Msgx.Mensaje("Error al Actualizar el Registro")
+                        Exit Sub
                     End If
                 End If
             Else
@@ -166,8 +169,8 @@ Public Class frmAddSalidaRapida
                     Msgx.Mensaje("Error al Guardar el Registro")
                 End If
             End If
-            ' Reached after success, failure or a failed check on the update path; only an
-            ' exception keeps the form open.
+            ' Reached after success, or after a failed save on the insert path; a failed check
+            ' or update on the update path also keeps the form open, as does an exception.
             Me.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -188,11 +191,9 @@ Public Class frmAddSalidaRapida
                 ","
             ' Cost and total are stored as 0 for the quick withdrawal.
             SQLDetallesCom = SQLDetallesCom & SqlNumero(NZ(txtCantidad.Text.Trim, 0)) & ",0,0," & NZ(Consecutivo, 0) & ")"
-            ' The row count from Guardar is not checked, so True only means no exception was
+            ' True only when Guardar reports exactly one row inserted and no exception was
             ' raised.
-            objCdatos.Guardar(SQLDetallesCom, 4)
-
-            GuardarDetalle = True
+            GuardarDetalle = (objCdatos.Guardar(SQLDetallesCom, 4) = 1)
         Catch ex As Exception
             GuardarDetalle = False
         End Try
@@ -205,7 +206,7 @@ Public Class frmAddSalidaRapida
     End Function
 
     Private Function SqlNumero(ByVal valor As Object) As String
-        Dim texto As String = Convert.ToString(valor).Trim
+        Dim texto As String = Convert.ToString(valor, System.Globalization.CultureInfo.InvariantCulture).Trim
         Dim numero As Decimal
         ' Only an optional sign and a decimal point are accepted, in invariant culture, so "1,5",
         ' "1e3" or an empty string throw FormatException. The trimmed text is returned, not the

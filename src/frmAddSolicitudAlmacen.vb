@@ -119,6 +119,7 @@ Public Class frmAddSolicitudAlmacen
                     If GuardarDetalle() = True Then
                         Msgx.Mensaje("Registro Guardado Exitosamente")
                         OBJ.LIMPIA(Me)
+                        Me.Dispose()
                     Else
                         Msgx.Mensaje("Error al Guardar el Registro")
 
@@ -142,6 +143,7 @@ Public Class frmAddSolicitudAlmacen
                     If GuardarDetalle() = True Then
                         Msgx.Mensaje("Registro Guardado Exitosamente")
                         OBJ.LIMPIA(Me)
+                        Me.Dispose()
                     Else
                         Msgx.Mensaje("Error al Guardar el Registro")
                     End If
@@ -151,8 +153,7 @@ Public Class frmAddSolicitudAlmacen
                 End If
 
             End If
-            ' The form is disposed after every other path, whether the save succeeded or failed.
-            Me.Dispose()
+            ' The form is disposed only after a successful save, so entered data stays for correction.
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
@@ -183,7 +184,7 @@ Public Class frmAddSolicitudAlmacen
 
             ' The detail lines are replaced as a whole: all lines for this request are deleted,
             ' then every grid row is inserted again.
-            objCdatos.Guardar(cadSql, 4)
+            If objCdatos.Guardar(cadSql, 4) <> 1 Then Return False
 
             ' This loop assumes the grid's row count equals the table's row count, which holds
             ' only when nothing is filtered or grouped.
@@ -191,10 +192,10 @@ Public Class frmAddSolicitudAlmacen
                 cadSql1 = "INSERT INTO INV_SOLIALMACEN_DETALLE(CIA_CODIGO,SOLIAL_CODIGO,SOLIAL_CANTIDAD,SOLIAL_TARJETA,OBS) " & _
                     "VALUES('" & clsOtros.ClassOtros.m_CompaniaNet.Codigo & _
                     "','" & SqlTexto(txtNroSolicitud.Text.Trim) & _
-                    "'," & NZ(FilaDato.Table.Rows.Item(X)("SOLIAL_CANTIDAD"), 0) & _
+                    "'," & CDbl(NZ(FilaDato.Table.Rows.Item(X)("SOLIAL_CANTIDAD"), 0)).ToString(System.Globalization.CultureInfo.InvariantCulture) & _
                     ",'" & SqlTexto(FilaDato.Table.Rows.Item(X)("SOLIAL_TARJETA")) & _
                     "','" & SqlTexto(NSV(FilaDato.Table.Rows.Item(X)("OBS"), "")) & "')"
-                objCdatos.Guardar(cadSql1, 4)
+                If objCdatos.Guardar(cadSql1, 4) <> 1 Then Return False
 
             Next
             Return True
@@ -240,13 +241,13 @@ Public Class frmAddSolicitudAlmacen
         Dim dts As New DataSet
         Dim i As Integer
         Try
-            ' The inner join on units uses inventory columns, so a line whose item has no
-            ' inventory row drops out of the result.
+            ' The join on units is also a left join, so a line whose item has no inventory row
+            ' still loads with empty item fields.
             Cadsql = "SELECT B.SOLIAL_TARJETA,B.SOLIAL_CODIGO,C.INV_NOMBRE,C.UNI_CODIGO,D.UNI_NOMBRE,C.INV_DISPONIBLE,B.SOLIAL_CANTIDAD,B.OBS " & _
                      "FROM INV_SOLIALMACEN A INNER JOIN INV_SOLIALMACEN_DETALLE B ON A.CIA_CODIGO=B.CIA_CODIGO AND A.SOLIAL_CODIGO=B.SOLIAL_CODIGO " & _
                      "LEFT JOIN INV_INVENTARIO C " & _
                      "ON B.CIA_CODIGO=C.CIA_CODIGO AND B.SOLIAL_TARJETA=C.INV_CODIGO " & _
-                     "INNER JOIN UNI_MEDIDA D ON C.CIA_CODIGO=D.CIA_CODIGO AND C.UNI_CODIGO=D.UNI_CODIGO " & _
+                     "LEFT JOIN UNI_MEDIDA D ON C.CIA_CODIGO=D.CIA_CODIGO AND C.UNI_CODIGO=D.UNI_CODIGO " & _
                      "WHERE A.CIA_CODIGO='" & clsOtros.ClassOtros.m_CompaniaNet.Codigo & _
                      "' AND A.SOLIAL_CODIGO='" & SqlTexto(txtNroSolicitud.Text.Trim) & "'"
 
@@ -259,7 +260,7 @@ Public Class frmAddSolicitudAlmacen
                 TempColumOrden("INV_NOMBRE") = dts.Tables(0).Rows(i)("INV_NOMBRE").ToString
                 TempColumOrden("UNI_CODIGO") = dts.Tables(0).Rows(i)("UNI_CODIGO").ToString
                 TempColumOrden("UNI_NOMBRE") = dts.Tables(0).Rows(i)("UNI_NOMBRE").ToString
-                TempColumOrden("INV_DISPONIBLE") = dts.Tables(0).Rows(i)("INV_DISPONIBLE").ToString
+                TempColumOrden("INV_DISPONIBLE") = dts.Tables(0).Rows(i)("INV_DISPONIBLE")
                 TempColumOrden("SOLIAL_CANTIDAD") = dts.Tables(0).Rows(i)("SOLIAL_CANTIDAD").ToString
                 TempColumOrden("OBS") = dts.Tables(0).Rows(i)("OBS").ToString
                 TempoOrden.Rows.Add(TempColumOrden)

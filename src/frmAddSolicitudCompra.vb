@@ -224,6 +224,7 @@ Public Class frmAddSolicitudCompra
                 'UTILIZA EL VALIDAOBLIGATORIO PARA VERIFICAR LOS CAMPOS QUE SON OBLIGATORIOS SEGUN LA CONFIGURACION EN CADA CONTROL
                 If ValidaObligatorio.Valida(Me) = 1 Then
                     Variables.Msgx.Mensaje("Verifique los Campos con X")
+                    Exit Sub
                 Else
 
                     If objCdatos.Actualizar(strSQLSolicitud, 4) = Variables.Sentencia.Correcta Then
@@ -234,9 +235,11 @@ Public Class frmAddSolicitudCompra
                             Variables.OBJ.LIMPIA(Me)
                         Else
                             Variables.Msgx.Mensaje("Error al Guardar el Registro")
+                            Exit Sub
                         End If
                     Else
                         Variables.Msgx.Mensaje("Error al Actualizar el Registro")
+                        Exit Sub
                     End If
 
                 End If
@@ -287,7 +290,7 @@ Public Class frmAddSolicitudCompra
         If GridView1.RowCount = 0 Then
             Variables.Msgx.Mensaje("No hay ningun registro en el detalle")
         Else
-            fila = GridView1.GetDataRow(GridView1.FocusedRowHandle)
+            fila = CType(grd.DataSource, DataTable).NewRow()
 
             Try
 
@@ -296,7 +299,7 @@ Public Class frmAddSolicitudCompra
 
                 'BORRA EL DETALLE DE LA ORDEN EXISTENTE ANTES DE INSERTAR
                 Dim strDeleteDetalle As String = "DELETE INV_SOLICITUD_COMPRA_DETALLE WHERE SOLI_CIA_CODIGO='" & ClassOtros.m_CompaniaNet.Codigo & "' AND SOLI_NRO=" & txtNroSolicitud.Text.Trim & ""
-                objCdatos.Guardar(strDeleteDetalle, 4)
+                If objCdatos.Guardar(strDeleteDetalle, 4) <> Variables.Sentencia.Correcta Then Return False
 
                 For contador As Integer = 0 To GridView1.RowCount - 1
                     'CONSULTA LA UNIDAD DE MEDIDA
@@ -307,7 +310,7 @@ Public Class frmAddSolicitudCompra
                                                    Variables.NZ(fila.Table.Rows(contador).Item(4), 0) & ",'" & CodUnidad & "','" & fila.Table.Rows(contador).Item(6) & "','" & SqlTexto(Variables.NSV(fila.Table.Rows(contador).Item(7), "")) & "','" & SqlTexto(Variables.NSV(fila.Table.Rows(contador).Item(2), "")) & "'," & _
                                                     "'" & ClassOtros.m_CompaniaNet.PeriodoNet & "')"
 
-                    objCdatos.Guardar(strSQLUnidad, 4)
+                    If objCdatos.Guardar(strSQLUnidad, 4) <> Variables.Sentencia.Correcta Then Return False
                 Next
 
                 Return True

@@ -62,6 +62,7 @@ Public Class frmAddTalla
             If ds.Tables(0).Rows.Count = 1 Then
                 If ValidaObligatorio.Valida(Me) = 1 Then
                     Msgx.Mensaje("Verifique los Campos con X")
+                    Exit Sub
                 Else
                     Resultado = objCdatos.Actualizar(SeccionU, 4)
                     If Resultado = 1 Then
@@ -87,7 +88,7 @@ Public Class frmAddTalla
                 End If
 
             End If
-            ' Reached after a save, a failed save, or a failed validation on the update path.
+            ' Reached after a save or a failed save.
             Me.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message)

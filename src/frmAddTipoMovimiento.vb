@@ -61,6 +61,7 @@ Public Class frmAddTipoMovimiento
             If dts.Tables(0).Rows.Count = 1 Then
                 If ValidaObligatorio.Valida(Me) = 1 Then
                     Variables.Msgx.Mensaje("Verifique los Campos con X")
+                    Exit Sub
                 Else
                     Guardadobien = objCdatos.Actualizar(Actualiza, 4)
                     If Guardadobien = 1 Then
@@ -82,7 +83,7 @@ Public Class frmAddTipoMovimiento
                     Variables.Msgx.Mensaje("Error al Guardar el Registro")
                 End If
             End If
-            ' Reached after a success, a save error or a failed check on the update branch; an
+            ' Reached after a success or a save error; an
             ' exception skips it and keeps the form open.
             Me.Dispose()
 
@@ -123,6 +124,12 @@ Public Class frmAddTipoMovimiento
             If dts.Tables(0).Rows.Count = 1 Then
                 Me.txtCodigo.Text = NSV(dts.Tables(0).Rows(0).Item("TIP_CODIGO"), "")
                 Me.txtNombre.Text = NSV(dts.Tables(0).Rows(0).Item("TIP_DESCRIPCION"), "")
+                Select Case NSV(dts.Tables(0).Rows(0).Item("TIP_TIPO"), "")
+                    Case "E"
+                        Me.rdTipo.SelectedIndex = 0
+                    Case "S"
+                        Me.rdTipo.SelectedIndex = 1
+                End Select
                 If NSV(dts.Tables(0).Rows(0).Item("TIP_TIPO"), "") = "S" Then Me.rdTipo.SelectedIndex = 1
 
             End If

@@ -40,6 +40,7 @@ Public Class frmAddTipoPago
             If ds.Tables(0).Rows.Count = 1 Then
                 If ValidaObligatorio.Valida(Me) = 1 Then
                     Variables.Msgx.Mensaje("Verifique los Campos con X")
+                    Return
                 Else
                     If objCdatos.Actualizar(sqlActualiza, 4) = 1 Then
                         Variables.Msgx.Mensaje("Registro Actualizado Exitosamente")

@@ -50,8 +50,9 @@ Public Class frmConInventarios
     Private Sub EliminarDatos(ByVal strCodigo As String)
         Try
             Dim strDeleteW As String
-            strDeleteW = "DELETE PRO_PROFORMAS WHERE CIA_CODIGO='01' AND PRO_NUMERO=:PRO_NUMERO"
+            strDeleteW = "DELETE PRO_PROFORMAS WHERE CIA_CODIGO=:CIA_CODIGO AND PRO_NUMERO=:PRO_NUMERO"
             Dim cmd As New OracleClient.OracleCommand(strDeleteW, cnn)
+            cmd.Parameters.AddWithValue("CIA_CODIGO", ClassOtros.m_CompaniaNet.Codigo)
             cmd.Parameters.AddWithValue("PRO_NUMERO", strCodigo)
             cnn.Open()
             cmd.ExecuteNonQuery()
@@ -59,6 +60,8 @@ Public Class frmConInventarios
         Catch ex As Exception
 
             MsgBox(ex.Message)
+        Finally
+            cnn.Close()
         End Try
     End Sub
 
@@ -114,6 +117,7 @@ Public Class frmConInventarios
 
     Private Sub MensajeEliminar()
         Dim Fila As DataRow = GridView1.GetDataRow(GridView1.FocusedRowHandle)
+        If Fila Is Nothing Then Return
         Dim rpta As Integer
         rpta = MsgBox("Esta seguro de eliminar el registro?", MsgBoxStyle.OkCancel, "Mensaje")
         If rpta = vbOK Then
@@ -136,7 +140,7 @@ Public Class frmConInventarios
             frmAddOrdenTrabajo.m_ModificaNro = nCodigo
             frmAddOrdenTrabajo.ShowDialog()
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -155,7 +159,7 @@ Public Class frmConInventarios
             frmConMovimientosArticulos.m_ModificaNro = nCodigo
             frmConMovimientosArticulos.ShowDialog()
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
 
     End Sub

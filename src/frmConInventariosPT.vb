@@ -67,8 +67,11 @@ Public Class frmConInventariosPT
             ' The connection is opened only around this command. The adapter's Fill opens and
             ' closes it by itself.
             cnn.Open()
-            cmd.ExecuteNonQuery()
-            cnn.Close()
+            Try
+                cmd.ExecuteNonQuery()
+            Finally
+                cnn.Close()
+            End Try
 
         Catch ex As Exception
             ' Errors are shown and not rethrown, so MensajeEliminar still reloads the grid.
@@ -139,6 +142,7 @@ Public Class frmConInventariosPT
 
     Private Sub MensajeEliminar()
         Dim DR As DataRow = GridView1.GetDataRow(GridView1.FocusedRowHandle)
+        If DR Is Nothing Then Exit Sub
 
         'Confirmamos el mensaje para eliminar
         If MsgBox("Esta seguro de eliminar el registro?", MsgBoxStyle.OkCancel, "Mensaje") = MsgBoxResult.Ok Then

@@ -57,6 +57,8 @@ Public Class frmConInventariosxTallaPT
             cnn.Close()
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            If cnn.State <> System.Data.ConnectionState.Closed Then cnn.Close()
         End Try
     End Sub
 
@@ -120,6 +122,7 @@ Public Class frmConInventariosxTallaPT
     Private Sub MensajeEliminar()
         Dim row As DataRow = GridView1.GetDataRow(GridView1.FocusedRowHandle)
         Dim strMsg As String
+        If row Is Nothing Then Exit Sub
         strMsg = "Esta seguro de eliminar el registro?"
         If MsgBox(strMsg, vbOKCancel, "Mensaje") = vbOK Then
             EliminarDatos(row(0).ToString)
@@ -141,7 +144,7 @@ Public Class frmConInventariosxTallaPT
             frmAddOrdenTrabajo.m_ModificaNro = strCodigo
             frmAddOrdenTrabajo.ShowDialog()
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 

@@ -51,14 +51,14 @@ Public Class frmConMovimientosArticulos
         Dim strMySql As String
         Dim intRowsCounts As Integer
         Try
-            ' UNION drops duplicate rows, so two identical movements (same direction, type,
-            ' number, date and quantity) show only once. Single quotes in the item code are
+            ' UNION ALL keeps duplicate rows, so two identical movements (same direction, type,
+            ' number, date and quantity) each show. Single quotes in the item code are
             ' doubled to keep it inside the literal.
             strMySql = "SELECT 'SALIDA' AS TIPOX,a.tip_codigo,A.sal_numero,a.sal_fecha,b.sal_cantidad FROM SAL_SALIDAS A" & _
              " LEFT JOIN SAL_DETALLE B ON A.CIA_CODIGO=B.CIA_CODIGO AND A.SAL_NUMERO=B.SAL_NUMERO" & _
              " WHERE A.CIA_CODIGO='" & ClassOtros.m_CompaniaNet.Codigo & "' AND B.INV_CODIGO='" & Replace(strCodigo, "'", "''") & _
              "'" & _
-             "UNION " & _
+             "UNION ALL " & _
              "SELECT 'ENTRADA' AS TIPOX,A.TIP_CODIGO,A.ENT_NUMERO,A.ENT_FECHA,B.ENT_CANTIDAD FROM ENT_ENTRADAS A" & _
              " LEFT JOIN ENT_DETALLE B ON A.CIA_CODIGO=B.CIA_CODIGO AND A.ENT_NUMERO=B.ENT_NUMERO" & _
              " WHERE A.CIA_CODIGO='" & ClassOtros.m_CompaniaNet.Codigo & "' AND B.INV_CODIGO='" & Replace(strCodigo, "'", "''") & "'"

@@ -250,12 +250,12 @@ Partial Class frmConOrdenCompraPendientes
         Me.GridView1.FooterPanelHeight = 5
         StyleFormatCondition1.Appearance.BackColor = System.Drawing.Color.SlateBlue
         StyleFormatCondition1.Appearance.Options.UseBackColor = True
-        StyleFormatCondition1.Column = Me.GridColumn8
+        StyleFormatCondition1.Column = Me.GridColumn11
         StyleFormatCondition1.Condition = DevExpress.XtraGrid.FormatConditionEnum.Equal
         StyleFormatCondition1.Value1 = "Atendida"
         StyleFormatCondition2.Appearance.BackColor = System.Drawing.Color.Violet
         StyleFormatCondition2.Appearance.Options.UseBackColor = True
-        StyleFormatCondition2.Column = Me.GridColumn8
+        StyleFormatCondition2.Column = Me.GridColumn11
         StyleFormatCondition2.Condition = DevExpress.XtraGrid.FormatConditionEnum.Equal
         StyleFormatCondition2.Value1 = "En Espera"
         Me.GridView1.FormatConditions.AddRange(New DevExpress.XtraGrid.StyleFormatCondition() {StyleFormatCondition1, StyleFormatCondition2})

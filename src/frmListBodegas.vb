@@ -30,9 +30,10 @@ Public Class frmListBodegas
             ' the closed connection itself.
             cnn.Open()
             cmdDel.ExecuteNonQuery()
-            cnn.Close()
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            cnn.Close()
         End Try
     End Sub
 

@@ -40,6 +40,8 @@ Public Class frmListCertificadoCalidad
             cnn.Close()
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            cnn.Close()
         End Try
     End Sub
 
@@ -58,7 +60,7 @@ Public Class frmListCertificadoCalidad
         Try
             ' With no focused row GetDataRow returns Nothing and indexing throws, so Codigo falls
             ' back to "".
-            Codigo = linea(0)
+            Codigo = linea(1)
         Catch ex As Exception
             Codigo = ""
         End Try
@@ -102,10 +104,10 @@ Public Class frmListCertificadoCalidad
 
     Private Sub MensajeEliminar()
         Dim linea As DataRow = GridView1.GetDataRow(GridView1.FocusedRowHandle)
+        If linea Is Nothing Then Exit Sub
 
         If MsgBox("Esta seguro de eliminar el registro?", MsgBoxStyle.OkCancel, "Mensaje") = MsgBoxResult.Ok Then
-            ' The delete key is taken from the second column of the row, while edit and print use
-            ' the first.
+            ' The key is NROCC, the second column of A.*, for delete, edit and print alike.
             EliminarDatos(linea(1).ToString)
             CargarDatos()
         End If
@@ -118,7 +120,7 @@ Public Class frmListCertificadoCalidad
         Dim Codigo As String = ""
 
         Try
-            Codigo = linea(0)
+            Codigo = linea(1)
         Catch ex As Exception
             Codigo = ""
         End Try
@@ -145,7 +147,7 @@ Public Class frmListCertificadoCalidad
             f.m_NroReporte = 6
             ' Any failure here, including no focused row, is shown as a message instead of
             ' propagating.
-            f.xnumero = linea(0).ToString
+            f.xnumero = linea(1).ToString
             f.ShowDialog()
         Catch ex As Exception
             MsgBox(ex.Message)

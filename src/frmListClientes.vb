@@ -32,9 +32,10 @@ Public Class frmListClientes
             cms_Datos.Parameters.AddWithValue("CLI_CLIENTE", strCodigo.Trim)
             cnn.Open()
             cms_Datos.ExecuteNonQuery()
-            cnn.Close()
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            cnn.Close()
         End Try
     End Sub
 
@@ -92,6 +93,7 @@ Public Class frmListClientes
     End Sub
     Private Sub MensajeEliminar()
         Dim dtRow As DataRow = GridView1.GetDataRow(GridView1.FocusedRowHandle)
+        If dtRow Is Nothing Then Exit Sub
         Select Case MsgBox("Esta seguro de eliminar el registro?", MsgBoxStyle.OkCancel, "Mensaje")
             ' Only OK deletes, and the list is reloaded after the delete.
             Case MsgBoxResult.Ok
@@ -110,10 +112,11 @@ Public Class frmListClientes
         Dim strCodigo As String = ""
         Dim strNombre As String = ""
         Dim strDireccion As String = ""
+        If dtRow Is Nothing Then Exit Sub
         Try
-            strCodigo = dtRow.Item(1)
-            strNombre = dtRow.Item(2)
-            strDireccion = dtRow.Item("CLI_DIRECCION")
+            strCodigo = dtRow.Item(1).ToString
+            strNombre = dtRow.Item(2).ToString
+            strDireccion = dtRow.Item("CLI_DIRECCION").ToString
         Catch ex As Exception
             strCodigo = ""
         End Try
@@ -128,7 +131,7 @@ Public Class frmListClientes
             frmAddClientesDireDespacho.ShowDialog()
             CargarDatos()
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
 
     End Sub
@@ -154,6 +157,7 @@ Public Class frmListClientes
     End Sub
     Private Sub EditarCliente()
         Dim dtRow As DataRow = GridView1.GetDataRow(GridView1.FocusedRowHandle)
+        If dtRow Is Nothing Then Exit Sub
         Dim strCodigo As String = ""
         Try
             strCodigo = dtRow.Item(1)
@@ -168,7 +172,7 @@ Public Class frmListClientes
             frmAddClientes.ShowDialog()
             CargarDatos()
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub NuevoCliente()

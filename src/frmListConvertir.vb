@@ -6,7 +6,7 @@ Public Class frmListConvertir
 
     Private Sub toolAdiciona_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles toolAdiciona.Click
         frmAddConvertir.m_NuevoModifica = "N"
-        frmAddConvertir.Text = "Adiciona " & frmPrincipal.btnFamilias.Caption
+        frmAddConvertir.Text = "Adiciona " & frmPrincipal.btnConvertir.Caption
         frmAddConvertir.ShowDialog()
         Call CargarDatos()
     End Sub
@@ -27,16 +27,18 @@ Public Class frmListConvertir
     Private Sub EliminarDatos(ByVal strCodigo As String)
         Dim StrSql As String
         Try
-            StrSql = "DELETE FAM_FAMILIAS WHERE FAM_CODIGO=:FAM_CODIGO"
+            StrSql = "DELETE INV_TRANSFORMACION WHERE TRA_NUMERO=:TRA_NUMERO AND CIA_CODIGO=:CIA_CODIGO"
             Dim cmm As New OracleCommand(StrSql, cnn)
-            cmm.Parameters.AddWithValue("FAM_CODIGO", strCodigo)
+            cmm.Parameters.AddWithValue("TRA_NUMERO", strCodigo)
+            cmm.Parameters.AddWithValue("CIA_CODIGO", clsOtros.ClassOtros.m_CompaniaNet.Codigo & "")
             cnn.Open()
             cmm.ExecuteNonQuery()
-            cnn.Close()
         Catch ex As Exception
             ' Errors are only shown, not rethrown, so MensajeEliminar still reloads the grid after
             ' a failed delete.
             MsgBox(ex.Message)
+        Finally
+            cnn.Close()
         End Try
     End Sub
     Private Sub frmListBCT_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
@@ -121,6 +123,7 @@ Public Class frmListConvertir
             frmAddConvertir.ShowDialog()
             Call CargarDatos()
         Catch ex As Exception
+            MsgBox(ex.Message)
 
         End Try
     End Sub

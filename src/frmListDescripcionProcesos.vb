@@ -129,6 +129,7 @@ Public Class frmListDescripcionProcesos
             ' Reloads whatever the dialog's result, so saved changes appear in the grid.
             CargarDatos()
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 

@@ -118,7 +118,8 @@ Public Class frmListDetalleLote
    
 
     Private Sub toolEliminar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles toolEliminar.Click
-        TempoDetLote.Rows.RemoveAt(GridView2.FocusedRowHandle)
+        Dim MyRowLote As DataRow = GridView2.GetDataRow(GridView2.FocusedRowHandle)
+        If MyRowLote IsNot Nothing Then TempoDetLote.Rows.Remove(MyRowLote)
     End Sub
 
     Private Sub MensajeEliminar()
@@ -221,13 +222,13 @@ Public Class frmListDetalleLote
                 TempColumDetLote("INV_CODINTERNO") = ds.Tables(0).Rows(I)("INV_CODINTERNO").ToString
                 ' A null quantity or balance from the database becomes 0, so the Double columns
                 ' never hold DBNull.
-                TempColumDetLote("INV_PESO") = NZ(ds.Tables(0).Rows(I)("INV_PESO").ToString(), 0)
+                TempColumDetLote("INV_PESO") = NZ(ds.Tables(0).Rows(I)("INV_PESO"), 0)
                 TempColumDetLote("INV_SALDO") = NZ(ds.Tables(0).Rows(I)("INV_SALDO"), 0)
                 TempColumDetLote("INV_CODIMPORTA") = ds.Tables(0).Rows(I)("INV_CODIMPORTA").ToString
                 TempColumDetLote("INV_NRODUA") = ds.Tables(0).Rows(I)("INV_NRODUA").ToString
-                ' The date arrives as text and is converted back by the Date column of
+                ' The date is copied as it arrives; a null stays DBNull in the Date column of
                 ' TempoDetLote.
-                TempColumDetLote("INV_FECHAENTRADA") = ds.Tables(0).Rows(I)("INV_FECHAENTRADA").ToString
+                TempColumDetLote("INV_FECHAENTRADA") = ds.Tables(0).Rows(I)("INV_FECHAENTRADA")
 
                 TempoDetLote.Rows.Add(TempColumDetLote)
 
@@ -271,7 +272,7 @@ Public Class frmListDetalleLote
                 ' and the warehouse is always '01'.
                 strSQL2 = "INSERT INTO INV_LOTE_DETALLE(CIA_CODIGO,BOD_BODEGA,INV_CODIGO,INV_NOMBRE,INV_CODINTERNO,INV_PESO,INV_SALDO,INV_CODIMPORTA,INV_NRODUA,INV_FECHAENTRADA) VALUES('" & _
                 Replace(m_CompaniaNet.Codigo, "'", "''") & "','01','" & Replace(MyRowDet("INV_CODIGO").ToString, "'", "''") & "','" & Replace(MyRowDet("INV_NOMBRE").ToString, "'", "''") & "','" & _
-                Replace(MyRow.Table.Rows(I)("INV_CODINTERNO").ToString, "'", "''") & "'," & NZ(MyRow.Table.Rows(I)("INV_PESO"), 0) & "," & NZ(MyRow.Table.Rows(I)("INV_SALDO"), 0) & ",'" & Replace(MyRow.Table.Rows(I)("INV_CODIMPORTA").ToString, "'", "''") & "','" & _
+                Replace(MyRow.Table.Rows(I)("INV_CODINTERNO").ToString, "'", "''") & "'," & Convert.ToDouble(NZ(MyRow.Table.Rows(I)("INV_PESO"), 0)).ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & Convert.ToDouble(NZ(MyRow.Table.Rows(I)("INV_SALDO"), 0)).ToString(System.Globalization.CultureInfo.InvariantCulture) & ",'" & Replace(MyRow.Table.Rows(I)("INV_CODIMPORTA").ToString, "'", "''") & "','" & _
                 Replace(MyRow.Table.Rows(I)("INV_NRODUA").ToString, "'", "''") & "','" & MyRow.Table.Rows(I)("INV_FECHAENTRADA") & "')"
                 objCdatos1.Guardar(strSQL2, 4)
             Next
@@ -286,6 +287,10 @@ Public Class frmListDetalleLote
     End Function
     Private Sub btnGuardar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGuardar.Click
         Dim MyRowDet As DataRow = GridView1.GetDataRow(GridView1.FocusedRowHandle)
+        If MyRowDet Is Nothing Then
+            Msgx.Mensaje("Error al Guardar el Registro")
+            Exit Sub
+        End If
 
 
         If GuardarDetalle(MyRowDet("INV_CODIGO")) Then
@@ -300,13 +305,15 @@ Public Class frmListDetalleLote
         ' Editing the quantity resets the balance to the same value. A blank quantity leaves the
         ' balance unchanged.
         If e.Column.FieldName = "INV_PESO" Then
-            If TempoDetLote.Rows(GridView2.FocusedRowHandle).Item("INV_PESO") Is System.DBNull.Value Or _
-            TempoDetLote.Rows(GridView2.FocusedRowHandle).Item("INV_PESO").ToString.Trim.Length = 0 Then
+            Dim MyRowLote As DataRow = GridView2.GetDataRow(e.RowHandle)
+            If MyRowLote Is Nothing Then Exit Sub
+            If MyRowLote.Item("INV_PESO") Is System.DBNull.Value Or _
+            MyRowLote.Item("INV_PESO").ToString.Trim.Length = 0 Then
 
                 Exit Sub
             End If
 
-            TempoDetLote.Rows(GridView2.FocusedRowHandle).Item("INV_SALDO") = TempoDetLote.Rows(GridView2.FocusedRowHandle).Item("INV_PESO")
+            MyRowLote.Item("INV_SALDO") = MyRowLote.Item("INV_PESO")
         End If
     End Sub
 

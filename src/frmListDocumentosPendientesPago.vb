@@ -72,17 +72,20 @@ Public Class frmListDocumentosPendientesPago
 
         Try
 
-            ' The key is number plus company only, so every document type sharing this number in
-            ' the company is removed.
-            SSQL = "DELETE CXC_DOCUMENTOS WHERE CXC_NUMERO=:NUMERO AND CIA_CODIGO=:CIA"
+            ' The key is number, document type of the focused row and company, so only that
+            ' document is removed.
+            SSQL = "DELETE CXC_DOCUMENTOS WHERE CXC_NUMERO=:NUMERO AND CXC_TIPO=:TIPO AND CIA_CODIGO=:CIA"
             Dim comm As New OracleCommand(SSQL, cnn)
             comm.Parameters.AddWithValue("NUMERO", strCodigo)
+            comm.Parameters.AddWithValue("TIPO", GridView1.GetDataRow(GridView1.FocusedRowHandle)("CXC_TIPO"))
             comm.Parameters.AddWithValue("CIA", m_CompaniaNet.Codigo)
             cnn.Open()
             comm.ExecuteNonQuery()
             cnn.Close()
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            If cnn.State = System.Data.ConnectionState.Open Then cnn.Close()
         End Try
     End Sub
     Private Sub frmListBCT_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
@@ -134,8 +137,8 @@ Public Class frmListDocumentosPendientesPago
         ElseIf myCaption = "Editar" Then
             ' "E" opens the payment form in edit mode with only the number set.
             frmAddControlPagos.m_NuevoModifica = "E"
-            ' cod comes from column 0 of the SELECT, which is CXC_TIPO.
-            frmAddControlPagos.m_ModificaNro = cod
+            ' The number comes from the CXC_NUMERO column of the focused row.
+            frmAddControlPagos.m_ModificaNro = row("CXC_NUMERO")
             frmAddControlPagos.Text = "Editar " & frmPrincipal.btnFacturas.Caption
             frmAddControlPagos.ShowDialog()
 
@@ -164,6 +167,7 @@ Public Class frmListDocumentosPendientesPago
     End Sub
     Private Sub MensajeEliminar()
         Dim row As DataRow = GridView1.GetDataRow(GridView1.FocusedRowHandle)
+        If row Is Nothing Then Exit Sub
         Dim strMsg As String
 
         strMsg = "Esta seguro de eliminar el registro?"
@@ -182,7 +186,7 @@ Public Class frmListDocumentosPendientesPago
         Dim row As DataRow = GridView1.GetDataRow(GridView1.FocusedRowHandle)
         Dim cod As String = ""
         Try
-            cod = row(0)
+            cod = row(1)
         Catch ex As Exception
             cod = ""
             If GridView1.RowCount = 0 Then
@@ -227,6 +231,7 @@ Public Class frmListDocumentosPendientesPago
             cod = row(0)
         Catch ex As Exception
             cod = ""
+            Exit Sub
         End Try
 
         ' These indices follow the column order of the SELECT in CargarDatos (0 CXC_TIPO, 1

@@ -98,6 +98,8 @@ Public Class frmListEntradas
 
         Catch ex As Exception
             MsgBox(ex.Message())
+        Finally
+            cnn.Close()
         End Try
 
     End Sub
@@ -201,6 +203,7 @@ Public Class frmListEntradas
     Private Sub EditarEnt()
 
         Dim objData As DataRow = GridView1.GetDataRow(GridView1.FocusedRowHandle)
+        If objData Is Nothing Then Exit Sub
         Dim strCodigo As String = ""
 
         Try
@@ -220,7 +223,7 @@ Public Class frmListEntradas
             CargarDatos()
 
         Catch ex As Exception
-
+            MsgBox(ex.Message())
         End Try
 
     End Sub

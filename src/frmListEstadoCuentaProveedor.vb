@@ -33,6 +33,7 @@ Public Class frmListEstadoCuentaProveedor
 
         ' Positional indexes into the focused row; they follow the column order of that row's
         ' table, so reordering a SELECT shifts every value passed here.
+        If filaActual Is Nothing OrElse filaActual.Table.Columns.Count < 15 Then Exit Sub
         frmAddControlPagos.m_ModificaNro = filaActual(1)
         frmAddControlPagos.m_Fecha = filaActual(3)
         frmAddControlPagos.m_CodCliente = filaActual(4)
@@ -98,10 +99,11 @@ Public Class frmListEstadoCuentaProveedor
         ' The receipt currency is aliased CXC_MONEDARECIBO so it does not collide with the detail
         ' line's CXC_MONEDA; one row comes back per detail line applied to the document.
         Dim ssql As String = "SELECT A.CXC_RECIBO,A.CXC_FECHA,A.CLI_CLIENTE,B.FAC_NUMERO,B.CXC_ABONO,B.CXC_MONEDA,B.CXC_NUMERO,B.CXC_TIPODOC,A.CXC_TIPOCAMBIO,A.CXC_MONEDA AS CXC_MONEDARECIBO " & _
-                            "FROM CXC_RECIBOS A INNER JOIN CXC_DETALLE B ON A.CIA_CODIGO=B.CIA_CODIGO AND A.CXC_RECIBO=B.CXC_RECIBO WHERE B.CXC_NUMERO=:documento"
+                            "FROM CXC_RECIBOS A INNER JOIN CXC_DETALLE B ON A.CIA_CODIGO=B.CIA_CODIGO AND A.CXC_RECIBO=B.CXC_RECIBO WHERE B.CXC_NUMERO=:documento AND A.CIA_CODIGO=:cia"
         Try
             Dim ocmd As New OracleDataAdapter(ssql, cnn)
             ocmd.SelectCommand.Parameters.AddWithValue("documento", strDocumento)
+            ocmd.SelectCommand.Parameters.AddWithValue("cia", m_CompaniaNet.Codigo)
             Dim ods As New DataSet()
             ocmd.Fill(ods)
             grdPagos.DataSource = ods.Tables(0)
@@ -121,6 +123,7 @@ Public Class frmListEstadoCuentaProveedor
             ocmd.ExecuteNonQuery()
             cnn.Close()
         Catch ex As Exception
+            cnn.Close()
             MsgBox(ex.Message)
         End Try
     End Sub
@@ -151,6 +154,7 @@ Public Class frmListEstadoCuentaProveedor
         ' stops its Case from matching.
         Select Case e.Link.Caption
             Case "Adicionar"
+                If filaActual Is Nothing OrElse filaActual.Table.Columns.Count < 15 Then Exit Select
 
                 frmAddControlPagos.m_NuevoModifica = "N"
                 frmAddControlPagos.Text = "Adiciona " & frmPrincipal.btnControlPagos.Caption
@@ -194,10 +198,11 @@ Public Class frmListEstadoCuentaProveedor
     End Sub
 
     Private Sub MensajeEliminar()
-        Dim filaActual As DataRow = Me.GridView1.GetDataRow(GridView1.FocusedRowHandle)
+        Dim filaActual As DataRow = Me.GridView4.GetDataRow(GridView4.FocusedRowHandle)
+        If filaActual Is Nothing Then Exit Sub
         ' Only Ok deletes; Cancel leaves the record and the grids untouched.
         If MsgBox("Esta seguro de eliminar el registro?", MsgBoxStyle.OkCancel, "Mensaje") = MsgBoxResult.Ok Then
-            EliminarDatos(filaActual(0).ToString)
+            EliminarDatos(filaActual("CXC_NUMERO").ToString)
             ' Reloads the supplier list after the delete so the grids reflect the database.
             CargarDatosCliente()
         End If
@@ -247,6 +252,7 @@ Public Class frmListEstadoCuentaProveedor
         End Try
 
 
+        If filaActual Is Nothing OrElse filaActual.Table.Columns.Count < 15 Then Exit Sub
         frmDetallePago.m_ModificaNro = filaActual(1)
         frmDetallePago.m_Fecha = filaActual(3)
         frmDetallePago.m_CodCliente = filaActual(4)
@@ -266,11 +272,15 @@ Public Class frmListEstadoCuentaProveedor
     ''' </summary>
     Private Sub GridView1_FocusedRowChanged(ByVal sender As System.Object, ByVal e As DevExpress.XtraGrid.Views.Base.FocusedRowChangedEventArgs) Handles GridView1.FocusedRowChanged
         Dim filaActual As DataRow = Me.GridView1.GetDataRow(GridView1.FocusedRowHandle)
-        CargarDocumentos(filaActual("CLI_CLIENTE").ToString)
+        CargarDocumentos(filaActual("PRO_CODIGO").ToString)
     End Sub
 
     Private Sub GridView4_FocusedRowChanged(ByVal sender As System.Object, ByVal e As DevExpress.XtraGrid.Views.Base.FocusedRowChangedEventArgs) Handles GridView4.FocusedRowChanged
         Dim filaActual As DataRow = Me.GridView4.GetDataRow(GridView4.FocusedRowHandle)
+        If filaActual Is Nothing Then
+            grdPagos.DataSource = Nothing
+            Exit Sub
+        End If
         ' The document number is passed as text to the :documento parameter.
         CargarPagos(filaActual("CXC_NUMERO").ToString)
     End Sub

@@ -45,9 +45,7 @@ Public Class frmListFacturas
             cmd = New OracleCommand(strSql, cnn)
             cmd.Parameters.AddWithValue("numero", strCodigo)
             cmd.Parameters.AddWithValue("cia", clsOtros.ClassOtros.m_CompaniaNet.Codigo)
-            cnn.Open()
-            cmd.ExecuteNonQuery()
-            cnn.Close()
+            EjecutarComando(cmd)
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
@@ -164,6 +162,7 @@ Public Class frmListFacturas
     Private Sub toolAnular_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles toolAnular.Click
         Dim dr As DataRow = GridView1.GetDataRow(GridView1.FocusedRowHandle)
         If dr Is Nothing Then Exit Sub
+        If dr.Item("FAC_ESTADO").ToString = "A" Then Exit Sub
         If MsgBox("Esta seguro de Anular el registro?", MsgBoxStyle.OkCancel, "Mensaje") = MsgBoxResult.Ok Then
             ' AntesDeAnular must run before AnularDatos. It reads FAC_DETALLE to build the return
             ' entry, and AnularDatos deletes those detail rows. Swapping the calls would produce
@@ -193,23 +192,17 @@ Public Class frmListFacturas
             cmd = New OracleCommand(strSql, cnn)
             cmd.Parameters.AddWithValue("cia", clsOtros.ClassOtros.m_CompaniaNet.Codigo)
             cmd.Parameters.AddWithValue("numero", strCodigo.Trim)
-            cnn.Open()
-            cmd.ExecuteNonQuery()
-            cnn.Close()
+            EjecutarComando(cmd)
 
             cmd2 = New OracleCommand(StrSql2, cnn)
             cmd2.Parameters.AddWithValue("cia", clsOtros.ClassOtros.m_CompaniaNet.Codigo)
             cmd2.Parameters.AddWithValue("numero", strCodigo.Trim)
-            cnn.Open()
-            cmd2.ExecuteNonQuery()
-            cnn.Close()
+            EjecutarComando(cmd2)
 
             cmd3 = New OracleCommand(StrSql3, cnn)
             cmd3.Parameters.AddWithValue("cia", clsOtros.ClassOtros.m_CompaniaNet.Codigo)
             cmd3.Parameters.AddWithValue("numero", strCodigo.Trim)
-            cnn.Open()
-            cmd3.ExecuteNonQuery()
-            cnn.Close()
+            EjecutarComando(cmd3)
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
@@ -258,11 +251,12 @@ Public Class frmListFacturas
                          & "ENT_OBSERVACION,ENT_TIPOCAMBIO,ENT_LOTE, TIP_CODIGO,ENT_IMPUESTO," _
                          & "ENT_DESCUENTO,ENT_GUIA,USR_FECHA_INCLUSION,USR_USUARIO_INCLUSION ) " _
                          & "VALUES (:cia," & CodConsecutivo & ",:numero,'NA','NA','01','" _
-                         & CDate(Date.Today.ToString) & "',0,:observacion," & NZ(clsOtros.ClassOtros.m_CompaniaNet.TC_Venta, 0) & ",'NA','ENTA',0,0,'NA',SYSDATE,:usuario)"
+                         & CDate(Date.Today.ToString) & "',0,:observacion,:tc,'NA','ENTA',0,0,'NA',SYSDATE,:usuario)"
                 Cmd = New OracleCommand(StrSql, cnn)
                 Cmd.Parameters.AddWithValue("cia", clsOtros.ClassOtros.m_CompaniaNet.Codigo)
                 Cmd.Parameters.AddWithValue("numero", dr.Item("FAC_NUMERO").ToString)
                 Cmd.Parameters.AddWithValue("observacion", pOR)
+                Cmd.Parameters.AddWithValue("tc", NZ(clsOtros.ClassOtros.m_CompaniaNet.TC_Venta, 0))
                 Cmd.Parameters.AddWithValue("usuario", clsOtros.ClassOtros.m_ConeccionNet.CodigoUsuario)
                 EjecutarComando(Cmd)
 
@@ -277,7 +271,7 @@ Public Class frmListFacturas
                     For j = 0 To ds2.Tables(0).Rows.Count - 1
                         ' This is recomputed for every detail row. Each insert must be executed
                         ' before the next MAX query, or two lines would get the same consecutive.
-                        Consec_destallado = "SELECT MAX(ENT_COSECUTIVO)+1 FROM ENT_DETALLE WHERE CIA_CODIGO='" & clsOtros.ClassOtros.m_CompaniaNet.Codigo & "'"
+                        Consec_destallado = "SELECT MAX(ENT_CONSECUTIVO)+1 FROM ENT_DETALLE WHERE CIA_CODIGO='" & clsOtros.ClassOtros.m_CompaniaNet.Codigo & "'"
                         Consecutivo = ProxConsecutivo.generarCOD(Consec_destallado)
                         strSql2 = "INSERT INTO ENT_DETALLE ( CIA_CODIGO, ENT_NUMERO,INV_CODIGO,ENT_CANTIDAD,ENT_COSTO,ENT_TOTAL,ENT_CONSECUTIVO) VALUES (" _
                         & ":cia," & NZ(CodConsecutivo, 0) & ",:codigo," _
@@ -396,7 +390,7 @@ Public Class frmListFacturas
 
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
 
     End Sub

@@ -112,6 +112,7 @@ Public Class frmListFamilias
     End Sub
     Private Sub EditarFamilia()
         Dim DataRow1 As DataRow = GridView1.GetDataRow(GridView1.FocusedRowHandle)
+        If DataRow1 Is Nothing Then Exit Sub
         Dim strCodigo As String = ""
         Try
             strCodigo = DataRow1.Item(0)
@@ -127,7 +128,7 @@ Public Class frmListFamilias
             ' The grid reloads after the dialog closes, whether or not anything was saved.
             CargarDatos()
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 

@@ -161,12 +161,13 @@ Public Class frmListGuias
     End Sub
     ''' <summary>
     ''' Details are deleted first, then the header is marked 'A' with customer, order and total
-    ''' cleared. Each statement opens and closes the shared connection separately, so the delete is
-    ''' not rolled back if the update fails.
+    ''' cleared. Both statements run in one transaction on the shared connection, so the delete is
+    ''' rolled back if the update fails.
     ''' </summary>
     Private Sub AnularDatos(ByVal strCodigo As String)
         Dim strsql, strsql2 As String
         Dim cmd, cmd2 As OracleClient.OracleCommand
+        Dim tx As OracleClient.OracleTransaction = Nothing
         Try
             strsql = "DELETE FAC_DETALLE_GUIA WHERE CIA_CODIGO=:CIA AND FAC_GUIA_NUMERO=:NUMERO"
             ' 'A' is the value the grid's format condition highlights and that EditarGuia refuses
@@ -176,15 +177,18 @@ Public Class frmListGuias
             cmd.Parameters.AddWithValue("CIA", If(m_CompaniaNet.Codigo, ""))
             cmd.Parameters.AddWithValue("NUMERO", strCodigo.Trim)
             cnn.Open()
+            tx = cnn.BeginTransaction()
+            cmd.Transaction = tx
             cmd.ExecuteNonQuery()
-            cnn.Close()
             cmd2 = New OracleClient.OracleCommand(strsql2, cnn)
             cmd2.Parameters.AddWithValue("CIA", If(m_CompaniaNet.Codigo, ""))
             cmd2.Parameters.AddWithValue("NUMERO", strCodigo.Trim)
-            cnn.Open()
+            cmd2.Transaction = tx
             cmd2.ExecuteNonQuery()
+            tx.Commit()
             cnn.Close()
         Catch ex As Exception
+            If tx IsNot Nothing AndAlso tx.Connection IsNot Nothing Then tx.Rollback()
             MsgBox(ex.Message)
         Finally
             If cnn.State <> ConnectionState.Closed Then cnn.Close()
@@ -217,6 +221,7 @@ Public Class frmListGuias
                 Msgx.Mensaje("El Registro se Encuentra ANULADO")
             End If
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 

@@ -85,6 +85,7 @@ Public Class frmListGuiasControlInterno
                 frmAddGuiaControlInterno.ShowDialog()
                 CargarDatos()
             Case "Editar"
+                If myRowView Is Nothing Then Exit Sub
                 frmAddGuiaControlInterno.m_NuevoModifica = "E"
                 frmAddGuiaControlInterno.m_ModificaNro = strkeyId
                 frmAddGuiaControlInterno.Text = "Editar " + frmPrincipal.btnGuiaControlInterno.Caption
@@ -145,6 +146,7 @@ Public Class frmListGuiasControlInterno
     Private Sub toolEditar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles toolEditar.Click
 
         Dim myRowView = GridView1.GetDataRow(GridView1.FocusedRowHandle)
+        If myRowView Is Nothing Then Exit Sub
         Dim strkeyId As String = ""
         Try
             ' Edit mode relies on m_ModificaNro, so this key must be set before ShowDialog.
@@ -164,7 +166,7 @@ Public Class frmListGuiasControlInterno
             CargarDatos()
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 

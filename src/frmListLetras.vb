@@ -64,6 +64,8 @@ Public Class frmListLetras
             cnn.Close()
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            cnn.Close()
         End Try
 
     End Sub
@@ -240,6 +242,8 @@ Public Class frmListLetras
             cnn.Close()
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            cnn.Close()
         End Try
     End Sub
 

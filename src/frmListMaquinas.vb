@@ -109,6 +109,7 @@ Public Class frmListMaquinas
     Private Sub EditarMaquinas()
         Dim dr As DataRow
         dr = GridView1.GetDataRow(GridView1.FocusedRowHandle)
+        If dr Is Nothing Then Exit Sub
         Dim strCodigo As String = ""
         Try
             strCodigo = dr(0)
@@ -116,13 +117,13 @@ Public Class frmListMaquinas
             strCodigo = ""
         End Try
         Try
-            ' "E" opens the shared frmAddMaquina in edit mode for strCodigo, which is "" when no
-            ' row is focused.
+            ' "E" opens the shared frmAddMaquina in edit mode for strCodigo.
             frmAddMaquina.m_NuevoModifica = "E"
             frmAddMaquina.m_ModificaNro = strCodigo
             frmAddMaquina.ShowDialog()
             CargarDatos()
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub grd_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles grd.DoubleClick

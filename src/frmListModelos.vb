@@ -143,6 +143,7 @@ Public Class frmListModelos
             frmAddModelo.ShowDialog()
             CargarDatos()
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 

@@ -175,7 +175,7 @@ Public Class frmListNotaCredito
                 Variables.Msgx.Mensaje("El Registro se Encuentra ELIMINADO")
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -214,6 +214,7 @@ Public Class frmListNotaCredito
     Private Sub AnularDatos(ByVal strCodigo As String)
         Dim strDelete As String
         Dim strUpdate As String
+        Dim tran As OracleTransaction = Nothing
         Try
             strDelete = "DELETE FAC_DETALLE WHERE CIA_CODIGO=:cia AND FAC_NUMERO=:numero"
             strUpdate = "UPDATE FAC_FACTURAS SET FAC_ESTADO = 'A', " & _
@@ -225,18 +226,27 @@ Public Class frmListNotaCredito
             ' The number is trimmed here but not in EliminarDatos.
             cmd.Parameters.AddWithValue("numero", strCodigo.Trim)
             cnn.Open()
+            tran = cnn.BeginTransaction()
+            cmd.Transaction = tran
             cmd.ExecuteNonQuery()
-            cnn.Close()
 
-            ' Each statement opens and closes the connection on its own.
+            ' Both statements run in one transaction on the same open connection.
             Dim cmd2 As New OracleCommand(strUpdate, cnn)
+            cmd2.Transaction = tran
             cmd2.Parameters.AddWithValue("cia", m_CompaniaNet.Codigo)
             cmd2.Parameters.AddWithValue("numero", strCodigo.Trim)
-            cnn.Open()
             cmd2.ExecuteNonQuery()
+            tran.Commit()
+            tran = Nothing
             cnn.Close()
 
         Catch ex As Exception
+            If tran IsNot Nothing Then
+                Try
+                    tran.Rollback()
+                Catch
+                End Try
+            End If
             MsgBox(ex.Message)
         Finally
             If cnn.State = ConnectionState.Open Then cnn.Close()

@@ -2,8 +2,8 @@ Imports System.Data.OracleClient
 Imports clsOtros.ClassOtros
 ''' <summary>
 ''' Lists the company's debit notes and runs add, edit, void, delete and print on the focused grid
-''' row. All queries share the single connection cnn, and each write opens and closes it around one
-''' command.
+''' row. All queries share the single connection cnn, and each write opens and closes it around its
+''' commands.
 ''' </summary>
 Public Class frmListNotaDebito
     Dim objCdatos As New Cdatos.CDatos
@@ -49,6 +49,8 @@ Public Class frmListNotaDebito
             cnn.Close()
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            cnn.Close()
         End Try
     End Sub
 
@@ -119,6 +121,7 @@ Public Class frmListNotaDebito
     ''' </summary>
     Private Sub MensajeEliminar()
         Dim RowView As DataRow = Me.GridView1.GetDataRow(Me.GridView1.FocusedRowHandle)
+        If RowView Is Nothing Then Exit Sub
         If RowView.Item("FAC_ESTADO").ToString = "A" Then
             Dim xresp As Int32
             xresp = MsgBox("Esta seguro de eliminar el registro?", MsgBoxStyle.OkCancel, "Mensaje")
@@ -150,7 +153,7 @@ Public Class frmListNotaDebito
                 Msgx.Mensaje("El Registro se Encuentra ELIMINADO")
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
     ''' <summary>
@@ -173,6 +176,7 @@ Public Class frmListNotaDebito
 
     Private Sub toolAnular_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles toolAnular.Click
         Dim RowView As DataRow = Me.GridView1.GetDataRow(Me.GridView1.FocusedRowHandle)
+        If RowView Is Nothing Then Exit Sub
         Dim xresp As Int32
         xresp = MsgBox("Esta seguro de Anular el registro?", MsgBoxStyle.OkCancel, "Mensaje")
         If xresp = MsgBoxResult.Ok Then
@@ -182,8 +186,8 @@ Public Class frmListNotaDebito
     End Sub
     ''' <summary>
     ''' Runs in two steps: the detail lines are deleted first, then the header is set to "A" with
-    ''' its client, payment and amounts cleared. Each statement commits on its own, so if the update
-    ''' fails the detail lines are already gone and the note stays in its old state.
+    ''' its client, payment and amounts cleared. Both statements run in one transaction, so if the
+    ''' update fails the detail delete is rolled back and the note stays in its old state.
     ''' </summary>
     Private Sub AnularDatos(ByVal strCodigo As String)
         Dim strSQL, strSQL2 As String
@@ -194,17 +198,21 @@ Public Class frmListNotaDebito
             cmd01.Parameters.Add("CIA", OracleType.Char).Value = m_CompaniaNet.Codigo
             cmd01.Parameters.Add("NUM", OracleType.Char).Value = strCodigo.Trim
             cnn.Open()
+            Dim trx As OracleTransaction = cnn.BeginTransaction()
+            cmd01.Transaction = trx
             cmd01.ExecuteNonQuery()
-            cnn.Close()
 
             Dim cmd02 As New OracleCommand(strSQL2, cnn)
+            cmd02.Transaction = trx
             cmd02.Parameters.Add("CIA", OracleType.Char).Value = m_CompaniaNet.Codigo
             cmd02.Parameters.Add("NUM", OracleType.Char).Value = strCodigo.Trim
-            cnn.Open()
             cmd02.ExecuteNonQuery()
+            trx.Commit()
             cnn.Close()
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            cnn.Close()
         End Try
     End Sub
 

@@ -36,8 +36,9 @@ Public Class frmListOperarios
     Private Sub EliminarDatos(ByVal strCodigo As String)
         Try
             Dim strSql As String
-            strSql = "DELETE OPE_OPERARIO WHERE OPE_CIA_CODIGO='01' AND OPE_COD_OPERARIO=:codigo"
+            strSql = "DELETE OPE_OPERARIO WHERE OPE_CIA_CODIGO=:cia AND OPE_COD_OPERARIO=:codigo"
             Dim cdm As New OracleCommand(strSql, cnn)
+            cdm.Parameters.AddWithValue("cia", Convert.ToString(clsOtros.ClassOtros.m_CompaniaNet.Codigo))
             cdm.Parameters.AddWithValue("codigo", If(strCodigo, ""))
             cnn.Open()
             cdm.ExecuteNonQuery()
@@ -134,6 +135,7 @@ Public Class frmListOperarios
             frmAddOperario.ShowDialog()
             CargarDatos()
         Catch ex As Exception
+            MsgBox(ex.Message)
 
         End Try
       

@@ -3,11 +3,12 @@ Imports DevExpress.XtraGrid
 Public Class frmListOrdenCompra
     Dim objCdatos As New Cdatos.CDatos
     ''' <summary>
-    ''' All methods share this one connection. Each opens it for a single command and closes it
+    ''' All methods share this one connection. Each opens it for its command or transaction and closes it
     ''' again, because Open on an already open connection throws.
     ''' </summary>
     Dim cnn As New OracleClient.OracleConnection(objCdatos.cadenaconexion)
     Dim curFileName As String
+    Dim blnAnulado As Boolean
 
     Private Sub toolAdiciona_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles toolAdiciona.Click
         ' "N" opens the dialog for a new order. The list is reloaded after the dialog closes so
@@ -46,15 +47,18 @@ Public Class frmListOrdenCompra
             cnn.Close()
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            cnn.Close()
         End Try
     End Sub
 
     Private Sub AnularDatos(ByVal strCodigo As String)
+        blnAnulado = False
         Try
 
             Dim strQuery1, strQuery2 As String
-            ' Detail lines are deleted before the header is marked. Each statement runs on its own
-            ' open, so if the update fails the details are already gone.
+            ' Detail lines are deleted before the header is marked. Both statements run in one
+            ' transaction, so if the update fails the detail delete is rolled back.
             strQuery1 = "DELETE ORD_ORDEN_DETALLE WHERE CIA_CODIGO=:cia AND ORD_NUMERO=:num"
             ' 'A' is the value the grid's format condition on ORD_ESTADO paints orange.
             strQuery2 = "UPDATE ORD_ORDEN_COMPRA SET ORD_ESTADO = 'A' WHERE CIA_CODIGO=:cia AND ORD_NUMERO=:num"
@@ -62,23 +66,28 @@ Public Class frmListOrdenCompra
             cmd1.Parameters.AddWithValue("cia", If(clsOtros.ClassOtros.m_CompaniaNet.Codigo, ""))
             cmd1.Parameters.AddWithValue("num", Trim(strCodigo))
             cnn.Open()
+            Dim tx As OracleClient.OracleTransaction = cnn.BeginTransaction()
+            cmd1.Transaction = tx
 
             cmd1.ExecuteNonQuery()
-            cnn.Close()
 
             Dim cmd2 As New OracleClient.OracleCommand(strQuery2, cnn)
+            cmd2.Transaction = tx
             cmd2.Parameters.AddWithValue("cia", If(clsOtros.ClassOtros.m_CompaniaNet.Codigo, ""))
             cmd2.Parameters.AddWithValue("num", Trim(strCodigo))
-            cnn.Open()
 
             cmd2.ExecuteNonQuery()
+            tx.Commit()
             cnn.Close()
+            blnAnulado = True
 
 
         Catch ex As Exception
-            ' Errors are only shown here, so the caller still goes on to release requisition lines
-            ' and reload.
+            ' Errors are only shown here; the flag stays False, so the caller skips releasing
+            ' requisition lines and only reloads.
             MsgBox(ex.Message)
+        Finally
+            cnn.Close()
         End Try
     End Sub
 
@@ -131,6 +140,7 @@ Public Class frmListOrdenCompra
 
     Private Sub MensajeEliminar()
         Dim row As DataRow = GridView1.GetDataRow(GridView1.FocusedRowHandle)
+        If row Is Nothing Then Exit Sub
         Dim strMessage = "Esta seguro de eliminar el registro?"
         Dim DialogResult As MsgBoxResult
         DialogResult = MsgBox(strMessage, MsgBoxStyle.OkCancel, "Mensaje")
@@ -184,6 +194,7 @@ Public Class frmListOrdenCompra
         da.SelectCommand.Parameters.AddWithValue("nro", row(1).ToString())
         Dim ds As New DataSet()
         da.Fill(ds)
+        Try
         For i As Integer = 0 To ds.Tables(0).Rows.Count - 1
             Dim strQuery As String
             strQuery = "UPDATE INV_SOLICITUD_COMPRA_DETALLE SET SOLI_ORD_COMPRA=0 " & _
@@ -199,10 +210,16 @@ Public Class frmListOrdenCompra
             cmd.ExecuteNonQuery()
             cnn.Close()
         Next
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        Finally
+            cnn.Close()
+        End Try
     End Sub
 
     Private Sub toolAnular_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles toolAnular.Click
         Dim row As DataRow = GridView1.GetDataRow(GridView1.FocusedRowHandle)
+        If row Is Nothing Then Exit Sub
         Dim strMessage = "Esta seguro de Anular el registro?"
         Dim DialogResult As MsgBoxResult
         DialogResult = MsgBox(strMessage, MsgBoxStyle.OkCancel, "Mensaje")
@@ -210,7 +227,7 @@ Public Class frmListOrdenCompra
             AnularDatos(row(1).ToString())
             ' This must run before CargarDatos. Reloading rebinds the grid, and the focused row
             ' could then be a different order.
-            DespuesDeAnular()
+            If blnAnulado Then DespuesDeAnular()
             CargarDatos()
         End If
     End Sub

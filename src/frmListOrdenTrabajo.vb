@@ -47,15 +47,18 @@ Public Class frmListOrdenTrabajo
     Private Sub EliminarDatos(ByVal strCodigo As String)
         Dim strsql As String
         Try
-            strsql = "DELETE PRO_PROFORMAS WHERE CIA_CODIGO='01' AND PRO_NUMERO=:PRO_NUMERO"
+            strsql = "DELETE PRO_PROFORMAS WHERE CIA_CODIGO=:CIA_CODIGO AND PRO_NUMERO=:PRO_NUMERO"
             Dim dataCommand As OracleClient.OracleCommand
             dataCommand = New OracleClient.OracleCommand(strsql, cnn)
+            dataCommand.Parameters.AddWithValue("CIA_CODIGO", m_CompaniaNet.Codigo & "")
             dataCommand.Parameters.AddWithValue("PRO_NUMERO", strCodigo & "")
             cnn.Open()
             dataCommand.ExecuteNonQuery()
             cnn.Close()
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            cnn.Close()
         End Try
     End Sub
 
@@ -83,7 +86,7 @@ Public Class frmListOrdenTrabajo
         Try
             ' Item(0) is PRO_NUMERO and Item(5) is INV_NOMBRE, by the SELECT's column order.
             Numero = dr.Item(0)
-            strNombreProducto = dr.Item(5)
+            strNombreProducto = dr.Item(5).ToString()
         Catch ex As Exception
             Numero = ""
         End Try
@@ -162,7 +165,7 @@ Public Class frmListOrdenTrabajo
         Dim Numero, strNombreProducto As String
         Numero = "" : strNombreProducto = ""
         Try
-            Numero = dr.Item(0) : strNombreProducto = dr.Item(5)
+            Numero = dr.Item(0) : strNombreProducto = dr.Item(5).ToString()
         Catch ex As Exception
             Numero = ""
         End Try

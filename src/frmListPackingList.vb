@@ -42,9 +42,10 @@ Public Class frmListPackingList
             cmd.Parameters.AddWithValue("CODIGO", strCodigo.Trim())
             cnn.Open()
             cmd.ExecuteNonQuery()
-            cnn.Close()
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            cnn.Close()
         End Try
     End Sub
 

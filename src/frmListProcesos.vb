@@ -47,9 +47,10 @@ Public Class frmListProcesos
             cmd.Parameters.AddWithValue("PRO_PROVEEDOR", strCodigo.Trim)
             cnn.Open()
             cmd.ExecuteNonQuery()
-            cnn.Close()
         Catch x As Exception
             MsgBox(x.Message)
+        Finally
+            If cnn.State <> ConnectionState.Closed Then cnn.Close()
         End Try
     End Sub
 
@@ -138,14 +139,14 @@ Public Class frmListProcesos
             NROPROFORMA = ""
         End Try
 
-        ' Any exception thrown while the edit dialog is open is discarded.
+        ' Any exception thrown while the edit dialog is open is shown to the user.
         Try
             frmAddProveedor.m_NuevoModifica = "E"
             frmAddProveedor.m_ModificaNro = NROPROFORMA
             frmAddProveedor.Text = "Editar " & frmPrincipal.btnProveedores.Caption
             frmAddProveedor.ShowDialog()
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
 
     End Sub

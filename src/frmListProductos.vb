@@ -163,6 +163,7 @@ Public Class frmListProductos
 
     Private Sub MensajeEliminar()
         Dim filaActiva As DataRow = GridView1.GetDataRow(GridView1.FocusedRowHandle)
+        If filaActiva Is Nothing Then Exit Sub
         Dim Pregunta As Integer = MsgBox("Esta seguro de eliminar el registro?", MsgBoxStyle.OkCancel, "Mensaje")
         If Pregunta = MsgBoxResult.Ok Then
             EliminarDatos(filaActiva(0).ToString)
@@ -247,7 +248,9 @@ Public Class frmListProductos
         Try
             ' Cleared before querying, so a missing row, empty path or load error leaves no
             ' previous item's picture showing.
+            Dim imgAnterior As Image = picImagen.Image
             picImagen.Image = Nothing
+            If imgAnterior IsNot Nothing Then imgAnterior.Dispose()
             gcImagen.Text = "Imagen del Articulo"
             Dim dats As New OracleDataAdapter(strSQL, cnn)
             dats.SelectCommand.Parameters.AddWithValue("CIA_CODIGO", ClassOtros.m_CompaniaNet.Codigo)
@@ -307,6 +310,7 @@ Public Class frmListProductos
 
     Private Sub toolEntrada_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles toolEntrada.Click
         Dim filaActiva As DataRow = GridView1.GetDataRow(GridView1.FocusedRowHandle)
+        If filaActiva Is Nothing Then Exit Sub
         My.Forms.frmAddEntradaRapida.m_NuevoModifica = "N"
         My.Forms.frmAddEntradaRapida.Text = "Adicionar "
         My.Forms.frmAddEntradaRapida.TipoBodega = xSumi
@@ -364,6 +368,7 @@ Public Class frmListProductos
 
     Private Sub toolSalida_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles toolSalida.Click
         Dim filaActiva As DataRow = GridView1.GetDataRow(GridView1.FocusedRowHandle)
+        If filaActiva Is Nothing Then Exit Sub
         My.Forms.frmAddSalidaRapida.m_NuevoModifica = "N"
         My.Forms.frmAddSalidaRapida.Text = "Adicionar "
         My.Forms.frmAddSalidaRapida.TipoBodega = xSumi

@@ -82,6 +82,8 @@ Public Class frmListProductosCHYV
 
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            cnn.Close()
         End Try
 
 
@@ -160,6 +162,7 @@ Public Class frmListProductosCHYV
     Private Sub MensajeEliminar()
 
         Dim row As DataRow = GridView1.GetDataRow(GridView1.FocusedRowHandle)
+        If row Is Nothing Then Exit Sub
 
         If MsgBox("Esta seguro de eliminar el registro?", MsgBoxStyle.OkCancel, "Mensaje") = MsgBoxResult.Ok Then
 
@@ -196,7 +199,7 @@ Public Class frmListProductosCHYV
 
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
 
     End Sub
@@ -230,7 +233,7 @@ Public Class frmListProductosCHYV
 
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
 
     End Sub
@@ -292,7 +295,9 @@ Public Class frmListProductosCHYV
             If dtsProducto.Tables(0).Rows.Count = 1 Then
                 If dtsProducto.Tables(0).Rows(0).Item("INV_RUTAFOTO").ToString <> "" Then
                     txtRuta.Text = dtsProducto.Tables(0).Rows(0).Item("INV_RUTAFOTO").ToString
+                    Dim imgAnterior As Image = picImagen.Image
                     picImagen.Image = New Bitmap(dtsProducto.Tables(0).Rows(0).Item("INV_RUTAFOTO").ToString)
+                    If imgAnterior IsNot Nothing Then imgAnterior.Dispose()
                 End If
             End If
 

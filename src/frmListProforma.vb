@@ -44,6 +44,8 @@ Public Class frmListProforma
 
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            cnn.Close()
         End Try
     End Sub
 

@@ -40,8 +40,9 @@ Public Class frmListProveedor
     End Sub
     Private Sub EliminarDatos(ByVal strCodigo As String)
         Try
-            Dim sql As String = "DELETE PRO_PROVEEDOR WHERE CIA_CODIGO='01' AND PRO_PROVEEDOR=:CODIGO"
+            Dim sql As String = "DELETE PRO_PROVEEDOR WHERE CIA_CODIGO=:CIA_CODIGO AND PRO_PROVEEDOR=:CODIGO"
             Dim cmm As New OracleClient.OracleCommand(sql, cnn)
+            cmm.Parameters.AddWithValue("CIA_CODIGO", If(clsOtros.ClassOtros.m_CompaniaNet.Codigo, ""))
             cmm.Parameters.AddWithValue("CODIGO", strCodigo.Trim)
             cnn.Open()
             cmm.ExecuteNonQuery()
@@ -130,6 +131,7 @@ Public Class frmListProveedor
     End Sub
     Private Sub EditaProveedor()
         Dim myrow As DataRow = GridView1.GetDataRow(GridView1.FocusedRowHandle)
+        If myrow Is Nothing Then Exit Sub
         Dim strCodigo As String = ""
         Try
             strCodigo = myrow.Item("PRO_CODIGO")
@@ -144,7 +146,7 @@ Public Class frmListProveedor
             frmAddProveedor.ShowDialog()
             Call CargarDatos()
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
 
     End Sub

@@ -40,9 +40,10 @@ Public Class frmListSalidas
             cmd.Parameters.AddWithValue("numero", CStr(NZ(strCodigo.Trim, 0)))
             cnn.Open()
             cmd.ExecuteNonQuery()
-            cnn.Close()
         Catch exc As Exception
             MsgBox(exc.Message)
+        Finally
+            cnn.Close()
         End Try
     End Sub
 
@@ -144,6 +145,7 @@ Public Class frmListSalidas
             frmAddSalidas.ShowDialog()
             CargarDatos()
         Catch exc As Exception
+            MsgBox(exc.Message)
         End Try
     End Sub
 

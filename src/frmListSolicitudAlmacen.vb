@@ -34,6 +34,7 @@ Public Class frmListSolicitudAlmacen
             comando.ExecuteNonQuery()
             cnn.Close()
         Catch ex As Exception
+            cnn.Close()
             MsgBox(ex.Message, MsgBoxStyle.OkOnly)
         End Try
     End Sub
@@ -93,6 +94,7 @@ Public Class frmListSolicitudAlmacen
     Private Sub MensajeEliminar()
         Dim row As DataRow
         row = GridView1.GetDataRow(GridView1.FocusedRowHandle)
+        If row Is Nothing Then Exit Sub
         If MsgBox("Esta seguro de eliminar el registro?", MsgBoxStyle.OkCancel, "Mensaje") = MsgBoxResult.Ok Then
             If AntesdeEliminar() Then
                 MsgBox("La Solicitud se encuentra Asignado a una Orden de Compra", MsgBoxStyle.Information, "SSA.Net")
@@ -127,7 +129,7 @@ Public Class frmListSolicitudAlmacen
                 Call CargarDatos()
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
 
     End Sub

@@ -48,9 +48,10 @@ Public Class frmListSolicitudCompra
             cmd.Parameters.AddWithValue("pNro", strCodigo.Trim)
             cnn.Open()
             cmd.ExecuteNonQuery()
-            cnn.Close()
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            If cnn.State <> ConnectionState.Closed Then cnn.Close()
         End Try
 
     End Sub
@@ -101,6 +102,7 @@ Public Class frmListSolicitudCompra
     End Sub
     Private Sub MensajeEliminar()
         Dim drwA As DataRow = GridView1.GetDataRow(GridView1.FocusedRowHandle)
+        If drwA Is Nothing Then Exit Sub
 
         ' The purchase-order check runs only after the user confirms. A request referenced by any
         ' order detail line is reported and kept.
@@ -141,6 +143,7 @@ Public Class frmListSolicitudCompra
                 CargarDatos()
             End If
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub frmListOrdenCompra_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -110,9 +110,10 @@ Public Class frmListTipoColor
 
     Private Sub EditarTipoMovimiento()
         Dim row As DataRow = GridView1.GetDataRow(GridView1.FocusedRowHandle)
+        If row Is Nothing Then Exit Sub
         Dim codigo As String = ""
         Try
-            ' With no focused row, codigo stays empty and the dialog still opens in "E" mode.
+            ' With no focused row the method has already returned, so the dialog opens only for a real row.
             codigo = row.Item(0)
         Catch ex As Exception
             codigo = ""
@@ -124,6 +125,7 @@ Public Class frmListTipoColor
             frmAddColor.ShowDialog()
             CargarDatos()
         Catch exe As Exception
+            MsgBox(exe.Message)
         End Try
     End Sub
 

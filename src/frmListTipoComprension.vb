@@ -35,9 +35,10 @@ Public Class frmListTipoComprension
             cmd.Parameters.AddWithValue("codigo", strCodigo)
             cnn.Open()
             cmd.ExecuteNonQuery()
-            cnn.Close()
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            cnn.Close()
         End Try
     End Sub
 
@@ -113,8 +114,9 @@ Public Class frmListTipoComprension
         'VALOR DE LA LINEA EN LA GRILLA
         Dim z As DataRow = GridView1.GetDataRow(GridView1.FocusedRowHandle)
         Dim strCodigo As String = ""
+        If z Is Nothing Then Exit Sub
         Try
-            ' With no data row focused the code stays empty and the dialog still opens with "E".
+            ' A data row is focused here, so z(0) holds the record code.
             strCodigo = z(0)
         Catch ex As Exception
             strCodigo = ""
@@ -127,6 +129,7 @@ Public Class frmListTipoComprension
             frmAddComprension.ShowDialog()
             CargarDatos()
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub grd_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles grd.DoubleClick

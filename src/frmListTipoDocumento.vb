@@ -139,7 +139,7 @@ Public Class frmListTipoDocumento
             frmAddTipoDoc.ShowDialog()
             CargarDatos()
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 

@@ -39,6 +39,8 @@ Public Class frmListTipoMarca
             cnn.Close()
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            cnn.Close()
         End Try
     End Sub
     Private Sub frmListBCT_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
@@ -88,8 +90,9 @@ Public Class frmListTipoMarca
         MensajeEliminar()
     End Sub
     Private Sub MensajeEliminar()
-        ' Expects a focused row, because dr(0) is read without a Nothing check.
+        ' Does nothing when no row is focused.
         Dim dr As DataRow = GridView1.GetDataRow(GridView1.FocusedRowHandle)
+        If dr Is Nothing Then Exit Sub
         If MsgBox("Esta seguro de eliminar el registro?", MsgBoxStyle.OkCancel, "Mensaje") = MsgBoxResult.Ok Then
             EliminarDatos(dr(0).ToString)
             CargarDatos()
@@ -119,7 +122,7 @@ Public Class frmListTipoMarca
             frmAddMarca.ShowDialog()
             CargarDatos()
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub grd_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles grd.DoubleClick

@@ -41,9 +41,10 @@ Public Class frmListTipoModelo
             cmdEliminar.Parameters.AddWithValue("codigo", strCodigo)
             cnn.Open()
             cmdEliminar.ExecuteNonQuery()
-            cnn.Close()
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            cnn.Close()
         End Try
     End Sub
 
@@ -141,7 +142,7 @@ Public Class frmListTipoModelo
             frmAddModelo.ShowDialog()
             CargarDatos()
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 

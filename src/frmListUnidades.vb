@@ -36,6 +36,8 @@ Public Class frmListUnidades
             cnn.Close()
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            cnn.Close()
         End Try
     End Sub
 
@@ -121,6 +123,7 @@ Public Class frmListUnidades
             frmAddUnidades.ShowDialog()
             CargarDatos()
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 

@@ -115,6 +115,7 @@ Public Class frmListVendedor
             frmAddVendedor.ShowDialog()
             CargarDatos()
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 

@@ -129,6 +129,7 @@ Public Class frmListtransportista
             ' The list is reloaded whenever the dialog closes, saved or not.
             CargarDatos()
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 

@@ -96,6 +96,7 @@ Partial Public Class frmPrincipal
         ' disposed.
         If clsOtros.ClassOtros.m_CompaniaNet.Codigo = "" Then
             Me.Dispose()
+            Return
         End If
         ' The extra spaces inside these captions only spread the status bar items apart.
         barUsuario.Caption = String.Format("   Usuario Activo: {0}                       ", clsOtros.ClassOtros.m_ConeccionNet.NombreUsuario)

@@ -114,10 +114,8 @@ Partial Public Class frmPrincipal
                 End Select
             Next
         Else
-            ' This covers only the items from btnClientes to btnControlPagos. btnTalla, btnMarca,
-            ' btnColor, btnModelo, btnComprension, btnTipoDocumento, btnGastos, btnVendedor,
-            ' btnTipoPago, btnEntSuministro and smEntradas are not set here, so they keep their
-            ' current state.
+            ' This covers every item handled in the Select Case above, from btnClientes to
+            ' smEntradas.
             btnClientes.Enabled = Habilita
             btnProveedores.Enabled = Habilita
             btnTransportista.Enabled = Habilita
@@ -144,6 +142,17 @@ Partial Public Class frmPrincipal
             btnProcesos.Enabled = Habilita
             btnCierreMensual.Enabled = Habilita
             btnControlPagos.Enabled = Habilita
+            btnTalla.Enabled = Habilita
+            btnMarca.Enabled = Habilita
+            btnColor.Enabled = Habilita
+            btnModelo.Enabled = Habilita
+            btnComprension.Enabled = Habilita
+            btnTipoDocumento.Enabled = Habilita
+            btnGastos.Enabled = Habilita
+            btnVendedor.Enabled = Habilita
+            btnTipoPago.Enabled = Habilita
+            btnEntSuministro.Enabled = Habilita
+            smEntradas.Enabled = Habilita
         End If
 
     End Sub

@@ -131,7 +131,7 @@ Public Class frmAddEntradas
         End If
 
 
-        Dim UpdateCab = "UPDATE ENT_ENTRADAS SET ENT_FACTURA='" & SqlTexto(txtNroFactura.Text.Trim) & "',ORD_NUMERO='" & SqlTexto(txtOrdenCompra.Text.Trim) & "',PRO_CODIGO='" & txtCodProveedor.Text.Trim & "',BOD_BODEGA='" & txtCodBodega.Text.Trim & "',ENT_FECHA='" & dtpFecha.Text.Trim & "',ENT_COSTO=" & SubTotal & ",ENT_OBSERVACION='" & SqlTexto(txtObservacion.Text.Trim) & "',ENT_TIPOCAMBIO=" & NZ(txtTipoCambio.Text.Trim, 0) & ",ENT_TIPCODIGO='" & txtCodTipoMovi.Text & "',ENT_IMPUESTO=" & Impuesto & ",ENT_DESCUENTO=" & Descuento & ",ENT_GUIA='" & SqlTexto(txtNroGuia.Text.Trim) & "',USR_FECHA_MODIFICACION=SYSDATE,USR_USUARIO_MODIFICACION='" & m_ConeccionNet.CodigoUsuario & "' WHERE CIA_CODIGO='" & m_CompaniaNet.Codigo & "' AND ENT_NUMERO=" & txtNroEntrada.Text.Trim & ""
+        Dim UpdateCab = "UPDATE ENT_ENTRADAS SET ENT_FACTURA='" & SqlTexto(txtNroFactura.Text.Trim) & "',ORD_NUMERO='" & SqlTexto(txtOrdenCompra.Text.Trim) & "',PRO_CODIGO='" & txtCodProveedor.Text.Trim & "',BOD_BODEGA='" & txtCodBodega.Text.Trim & "',ENT_FECHA='" & dtpFecha.Text.Trim & "',ENT_COSTO=" & SubTotal & ",ENT_OBSERVACION='" & SqlTexto(txtObservacion.Text.Trim) & "',ENT_TIPOCAMBIO=" & NZ(txtTipoCambio.Text.Trim, 0) & ",TIP_CODIGO='" & txtCodTipoMovi.Text & "',ENT_IMPUESTO=" & Impuesto & ",ENT_DESCUENTO=" & Descuento & ",ENT_GUIA='" & SqlTexto(txtNroGuia.Text.Trim) & "',USR_FECHA_MODIFICACION=SYSDATE,USR_USUARIO_MODIFICACION='" & m_ConeccionNet.CodigoUsuario & "' WHERE CIA_CODIGO='" & m_CompaniaNet.Codigo & "' AND ENT_NUMERO=" & txtNroEntrada.Text.Trim & ""
         Dim InsertCab = "INSERT INTO ENT_ENTRADAS ( CIA_CODIGO, ENT_NUMERO,ENT_FACTURA,ORD_NUMERO,PRO_CODIGO, BOD_BODEGA,ENT_FECHA,ENT_COSTO,ENT_OBSERVACION,ENT_TIPOCAMBIO, TIP_CODIGO,ENT_IMPUESTO,ENT_DESCUENTO,ENT_GUIA,USR_FECHA_INCLUSION,USR_USUARIO_INCLUSION ) VALUES ('" & m_CompaniaNet.Codigo & "','" & txtNroEntrada.Text.Trim & "','" & SqlTexto(txtNroFactura.Text.Trim) & "','" & SqlTexto(txtOrdenCompra.Text.Trim) & "','" & txtCodProveedor.Text.Trim & "','" & txtCodBodega.Text.Trim & "','" & dtpFecha.Text.Trim & "'," & SubTotal & ",'" & SqlTexto(txtObservacion.Text.Trim) & "'," & NZ(txtTipoCambio.Text.Trim, 0) & ",'" & txtCodTipoMovi.Text.Trim & "'," & Impuesto & "," & Descuento & ",'" & SqlTexto(txtNroGuia.Text.Trim) & "',SYSDATE,'" & m_ConeccionNet.CodigoUsuario & "')"
         Dim SqlBus = "SELECT ENT_NUMERO FROM ENT_ENTRADAS WHERE CIA_CODIGO='" & m_CompaniaNet.Codigo & "' AND ENT_NUMERO=" & txtNroEntrada.Text.Trim & ""
         Try
@@ -271,7 +271,8 @@ Public Class frmAddEntradas
     End Sub
 
     Private Sub toolEliminarFila_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles toolEliminarFila.Click
-        TempoEnt.Rows.RemoveAt(GridView1.FocusedRowHandle)
+        Dim fila As DataRow = GridView1.GetDataRow(GridView1.FocusedRowHandle)
+        If fila IsNot Nothing Then TempoEnt.Rows.Remove(fila)
     End Sub
 
     Private Sub dtpFechaFac_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtpFechaFac.ValueChanged
@@ -405,10 +406,10 @@ Public Class frmAddEntradas
         End Try
     End Sub
     Private Sub CalcularMontos()
-        Dim SubTotal As Single = 0
+        Dim SubTotal As Double = 0
         Try
             For i As Integer = 0 To TempoEnt.Rows.Count - 1
-                SubTotal = SubTotal + Format(CType(TempoEnt.Rows(i).Item("ENT_TOTAL").ToString, Decimal), "###0.00")
+                If TempoEnt.Rows(i).Item("ENT_TOTAL").ToString.Trim.Length > 0 Then SubTotal = SubTotal + Format(CType(TempoEnt.Rows(i).Item("ENT_TOTAL").ToString, Decimal), "###0.00")
             Next
             txtSubTotalMN.Text = Format(SubTotal, "###0.00")
             txtImpuestoMN.Text = Format(NZ(txtSubTotalMN.Text, 0) * 18 / 100, "###0.00")

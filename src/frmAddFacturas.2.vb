@@ -174,7 +174,8 @@ Partial Public Class frmAddFacturas
 
     Private Sub toolEliminarFila_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles toolEliminarFila.Click
         Try
-            TempoFactura.Rows.RemoveAt(GridView1.FocusedRowHandle)
+            TempoFactura.Rows.Remove(GridView1.GetDataRow(GridView1.FocusedRowHandle))
+            CalcularMontos()
         Catch ex As Exception
             Msgx.Mensaje(ex.Message)
         End Try
@@ -184,25 +185,27 @@ Partial Public Class frmAddFacturas
 #Region "Eventos de la Grilla"
     Private Sub dtpFecha_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtpFechaFac.ValueChanged
         txtTipoCambio.Text = BuscarFechaTC()
+        CalcularMontos()
     End Sub
 
     Private Sub GridView1_CellValueChanged(ByVal sender As System.Object, ByVal e As DevExpress.XtraGrid.Views.Base.CellValueChangedEventArgs) Handles GridView1.CellValueChanged
         Try
+            Dim fila As DataRow = GridView1.GetDataRow(e.RowHandle)
             If e.Column.FieldName = "DET_CANTIDAD" Then
-                If Not (TempoFactura.Rows(GridView1.FocusedRowHandle)("DET_PRECIO") Is DBNull.Value Or TempoFactura.Rows(GridView1.FocusedRowHandle)("DET_PRECIO").ToString.Trim.Length = 0) Then
-                    TempoFactura.Rows(GridView1.FocusedRowHandle)("DET_TOTAL") = Format(TempoFactura.Rows(GridView1.FocusedRowHandle)("DET_CANTIDAD") * TempoFactura.Rows(GridView1.FocusedRowHandle)("DET_PRECIO"), "###0.00")
+                If Not (fila("DET_PRECIO") Is DBNull.Value Or fila("DET_PRECIO").ToString.Trim.Length = 0) Then
+                    fila("DET_TOTAL") = Format(fila("DET_CANTIDAD") * fila("DET_PRECIO"), "###0.00")
                 End If
             End If
             If e.Column.FieldName = "DET_PRECIO" Then
-                If Not (TempoFactura.Rows(GridView1.FocusedRowHandle)("DET_CANTIDAD") Is DBNull.Value Or TempoFactura.Rows(GridView1.FocusedRowHandle)("DET_CANTIDAD").ToString.Trim.Length = 0) Then
-                    TempoFactura.Rows(GridView1.FocusedRowHandle)("DET_TOTAL") = Format(TempoFactura.Rows(GridView1.FocusedRowHandle)("DET_CANTIDAD") * TempoFactura.Rows(GridView1.FocusedRowHandle)("DET_PRECIO"), "###0.00")
+                If Not (fila("DET_CANTIDAD") Is DBNull.Value Or fila("DET_CANTIDAD").ToString.Trim.Length = 0) Then
+                    fila("DET_TOTAL") = Format(fila("DET_CANTIDAD") * fila("DET_PRECIO"), "###0.00")
                 End If
             End If
 
             If e.Column.FieldName = "DET_CANTIDAD" Then
-                If Not (TempoFactura.Rows(GridView1.FocusedRowHandle)("DET_CANTIDAD") Is DBNull.Value Or TempoFactura.Rows(GridView1.FocusedRowHandle)("DET_CANTIDAD").ToString.Trim.Length = 0) Then
+                If Not (fila("DET_CANTIDAD") Is DBNull.Value Or fila("DET_CANTIDAD").ToString.Trim.Length = 0) Then
                     ' Lines loaded from a saved invoice or a delivery note carry no stock figure and are not checked.
-                    If Not IsDBNull(TempoFactura.Rows(GridView1.FocusedRowHandle)("INV_DISPONIBLE")) AndAlso Val(TempoFactura.Rows(GridView1.FocusedRowHandle)("DET_CANTIDAD")) > Val(TempoFactura.Rows(GridView1.FocusedRowHandle)("INV_DISPONIBLE")) Then
+                    If Not IsDBNull(fila("INV_DISPONIBLE")) AndAlso Val(fila("DET_CANTIDAD")) > Val(fila("INV_DISPONIBLE")) Then
                         Msgx.Mensaje("La CANTIDAD de ser MENOR QUE EL STOCK DISPONIBLE")
                     End If
                 End If

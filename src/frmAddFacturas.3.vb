@@ -15,13 +15,14 @@ Partial Public Class frmAddFacturas
 #Region "Formulario Detalle y Metodos de Procesamiento"
     Private Sub CalcularMontos()
 
-        Dim subtotal As Single = 0
+        Dim subtotal As Double = 0
         Try
 
             ' Each line total is rounded to two decimals before it is added, so the sum matches
-            ' the displayed lines. An empty table leaves the subtotal at 0.
+            ' the displayed lines. An empty table leaves the subtotal at 0, and a line with no
+            ' total yet adds nothing.
             For i As Integer = 0 To TempoFactura.Rows.Count - 1
-                subtotal = subtotal + Format(CDec(TempoFactura.Rows(i).Item("DET_TOTAL").ToString), "###0.00")
+                If TempoFactura.Rows(i).Item("DET_TOTAL").ToString.Trim.Length > 0 Then subtotal = subtotal + Format(CDec(TempoFactura.Rows(i).Item("DET_TOTAL").ToString), "###0.00")
             Next
 
             If txtCodMoneda.Text = "S" Then
@@ -35,8 +36,8 @@ Partial Public Class frmAddFacturas
                         txtSubTotalME.Text = Format(Math.Round((subtotal / txtTipoCambio.Text / 1.18), 2), "###0.00#")
 
                     Case CheckState.Unchecked
-                        txtSubTotalMN.Text = Format(Math.Round(subtotal, 2), "###0.00#")
-                        txtSubTotalME.Text = Format(Math.Round((subtotal / txtTipoCambio.Text), 2), "###0.00#")
+                        txtSubTotalMN.Text = Format(Math.Round(subtotal - Val(txtDescuentoMN.Text), 2), "###0.00#")
+                        txtSubTotalME.Text = Format(Math.Round((subtotal - Val(txtDescuentoMN.Text)) / CDbl(txtTipoCambio.Text), 2), "###0.00#")
 
                 End Select
 
@@ -62,7 +63,7 @@ Partial Public Class frmAddFacturas
                 Select Case chkIncluyeIGV.CheckState
 
                     Case CheckState.Checked
-                        txtTotalME.Text = Format(subtotal - Val(txtDescuentoMN.Text), "###0.00#")
+                        txtTotalME.Text = Format(Math.Round((subtotal - Val(txtDescuentoMN.Text)) / CDbl(txtTipoCambio.Text), 2), "###0.00#")
                     Case CheckState.Unchecked
                         txtTotalME.Text = Format(Math.Round(CDbl(txtSubTotalME.Text) + CDbl(txtImpuestoME.Text), 2), "###0.00#")
                 End Select
@@ -250,6 +251,7 @@ Partial Public Class frmAddFacturas
             If ds.Tables(0).Rows.Count = 1 Then
                 If ValidaObligatorio.Valida(Me) = 1 Then
                     Msgx.Mensaje("Verifique los Campos con X")
+                    Exit Sub
                 Else
                     ' The update rewrites the header and details only. The stock issue and the
                     ' receivable are created only for a new invoice.
@@ -259,9 +261,11 @@ Partial Public Class frmAddFacturas
                             OBJ.LIMPIA(Me)
                         Else
                             Msgx.Mensaje("Error al Guardar el Registro")
+                            Exit Sub
                         End If
                     Else
                         Msgx.Mensaje("Error al Actualizar el Registro")
+                        Exit Sub
                     End If
                 End If
             Else
@@ -283,12 +287,13 @@ Partial Public Class frmAddFacturas
                         End If
                     Else
                         Msgx.Mensaje("Error al Guardar el Registro")
+                        Exit Sub
                     End If
                 End If
             End If
 
-            ' The form closes after every message, success or error. It stays open only when
-            ' insert-path validation exits early or an exception is caught.
+            ' The form closes after a save, and after a new invoice whose lines failed; any other
+            ' failed check or statement, or an exception, keeps it open.
             Dispose()
 
 

@@ -68,7 +68,7 @@ Partial Public Class frmAddGuias
     Private Sub LoadDetalle(ByVal strNroGuias As String)
         Dim dtsDetalle As New DataSet
         Try
-            Dim StrSql As String = "SELECT A.DET_NROITEM,A.INV_CODIGO,A.DET_CANTIDAD,A.UNI_CODIGO,B.UNI_NOMBRE,A.INV_NOMBRE,A.TIPO_PRODUCTO,A.PRO_NUMERO,A.PRO_OC,A.DET_PRECIO,A.DET_TOTAL,A.FAC_TALLA,A.FAC_COLOR,C.COL_NOMBRE,A.INV_PLAZOGARANTIA FROM FAC_DETALLE_GUIA A INNER JOIN UNI_MEDIDA B ON A.UNI_CODIGO=B.UNI_CODIGO LEFT JOIN TIP_COLOR C ON A.FAC_COLOR=C.COL_CODIGO WHERE A.CIA_CODIGO='" & m_CompaniaNet.Codigo & "' AND A.FAC_GUIA_NUMERO='" & strNroGuias & "' ORDER BY A.DET_NROITEM"
+            Dim StrSql As String = "SELECT A.DET_NROITEM,A.INV_CODIGO,A.DET_CANTIDAD,A.UNI_CODIGO,B.UNI_NOMBRE,A.INV_NOMBRE,A.TIPO_PRODUCTO,A.PRO_NUMERO,A.PRO_OC,A.DET_PRECIO,A.DET_TOTAL,A.FAC_TALLA,A.FAC_COLOR,C.COL_NOMBRE,A.INV_PLAZOGARANTIA FROM FAC_DETALLE_GUIA A INNER JOIN UNI_MEDIDA B ON A.CIA_CODIGO=B.CIA_CODIGO AND A.UNI_CODIGO=B.UNI_CODIGO LEFT JOIN TIP_COLOR C ON A.FAC_COLOR=C.COL_CODIGO WHERE A.CIA_CODIGO='" & m_CompaniaNet.Codigo & "' AND A.FAC_GUIA_NUMERO='" & strNroGuias & "' ORDER BY A.DET_NROITEM"
             dtsDetalle = New DataSet
             dtsDetalle = objCdatos.Consultar(StrSql, 4)
             CrearTemporalGuia()
@@ -106,7 +106,7 @@ Partial Public Class frmAddGuias
     End Sub
     Private Sub toolEliminarFila_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles toolEliminarFila.Click
         Try
-            TempoGuia.Rows.RemoveAt(GridView1.FocusedRowHandle)
+            TempoGuia.Rows.Remove(GridView1.GetDataRow(GridView1.FocusedRowHandle))
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
@@ -157,6 +157,7 @@ Partial Public Class frmAddGuias
             If dtsGuia.Tables(0).Rows.Count = 1 Then
                 If ValidaObligatorio.Valida(Me) = 1 Then
                     Msgx.Mensaje("Verifique los Campos con X")
+                    Exit Sub
                 Else
                     Resultado = objCdatos.Actualizar(StrGuia, 4)
                     If Resultado = 1 Then
@@ -165,9 +166,11 @@ Partial Public Class frmAddGuias
                             OBJ.LIMPIA(Me)
                         Else
                             Msgx.Mensaje("Error al Guardar el Registro")
+                            Exit Sub
                         End If
                     Else
                         Msgx.Mensaje("Error al Actualizar el Registro")
+                        Exit Sub
                     End If
                 End If
             Else
@@ -185,6 +188,7 @@ Partial Public Class frmAddGuias
                         End If
                     Else
                         Msgx.Mensaje("Error al Guardar el Registro")
+                        Exit Sub
                     End If
                 End If
             End If

@@ -190,25 +190,26 @@ Partial Public Class frmAddProforma
 
     Private Sub GridView1_CellValueChanged(ByVal sender As System.Object, ByVal e As DevExpress.XtraGrid.Views.Base.CellValueChangedEventArgs) Handles GridView1.CellValueChanged
         Try
+            Dim fila As DataRow = GridView1.GetDataRow(e.RowHandle)
             If e.Column.FieldName = "DET_CANTIDAD" Then
                 ' VB's Or does not short-circuit, so both tests always run. A DBNull value prints
                 ' as an empty string, so the second test does not fail on it.
-                If Not (TempoFactura.Rows(GridView1.FocusedRowHandle)("DET_PRECIO") Is DBNull.Value Or TempoFactura.Rows(GridView1.FocusedRowHandle)("DET_PRECIO").ToString.Trim.Length = 0) Then
-                    TempoFactura.Rows(GridView1.FocusedRowHandle)("DET_TOTAL") = Format(TempoFactura.Rows(GridView1.FocusedRowHandle)("DET_CANTIDAD") * TempoFactura.Rows(GridView1.FocusedRowHandle)("DET_PRECIO"), "###0.00")
+                If Not (fila("DET_PRECIO") Is DBNull.Value Or fila("DET_PRECIO").ToString.Trim.Length = 0) Then
+                    fila("DET_TOTAL") = Format(fila("DET_CANTIDAD") * fila("DET_PRECIO"), "###0.00")
                 End If
             End If
             If e.Column.FieldName = "DET_PRECIO" Then
-                If Not (TempoFactura.Rows(GridView1.FocusedRowHandle)("DET_CANTIDAD") Is DBNull.Value Or TempoFactura.Rows(GridView1.FocusedRowHandle)("DET_CANTIDAD").ToString.Trim.Length = 0) Then
-                    TempoFactura.Rows(GridView1.FocusedRowHandle)("DET_TOTAL") = Format(TempoFactura.Rows(GridView1.FocusedRowHandle)("DET_CANTIDAD") * TempoFactura.Rows(GridView1.FocusedRowHandle)("DET_PRECIO"), "###0.00")
+                If Not (fila("DET_CANTIDAD") Is DBNull.Value Or fila("DET_CANTIDAD").ToString.Trim.Length = 0) Then
+                    fila("DET_TOTAL") = Format(fila("DET_CANTIDAD") * fila("DET_PRECIO"), "###0.00")
                 End If
             End If
             If e.Column.FieldName = "DET_CANTIDAD" Then
 
-                If Not (TempoFactura.Rows(GridView1.FocusedRowHandle)("DET_CANTIDAD") Is DBNull.Value Or TempoFactura.Rows(GridView1.FocusedRowHandle)("DET_CANTIDAD").ToString.Trim.Length = 0) Then
+                If Not (fila("DET_CANTIDAD") Is DBNull.Value Or fila("DET_CANTIDAD").ToString.Trim.Length = 0) Then
                     ' Val turns empty or non-numeric text into 0. The warning does not reject the
                     ' quantity; the value stays in the row. Lines loaded from a saved quotation
                     ' carry no stock figure and are not checked.
-                    If Not IsDBNull(TempoFactura.Rows(GridView1.FocusedRowHandle)("INV_DISPONIBLE")) AndAlso Val(TempoFactura.Rows(GridView1.FocusedRowHandle)("DET_CANTIDAD")) > Val(TempoFactura.Rows(GridView1.FocusedRowHandle)("INV_DISPONIBLE")) Then
+                    If Not IsDBNull(fila("INV_DISPONIBLE")) AndAlso Val(fila("DET_CANTIDAD")) > Val(fila("INV_DISPONIBLE")) Then
                         Msgx.Mensaje("La CANTIDAD de ser MENOR QUE EL STOCK DISPONIBLE")
                     End If
                 End If

@@ -285,11 +285,8 @@ Public Class frmAddSolicitudAlmacen
     End Sub
 
     Private Sub toolEliminarFila_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles toolEliminarFila.Click
-        ' Negative handles are special grid rows and are skipped. The handle matches the table
-        ' index only while the view is unsorted and unfiltered.
-        If GridView1.FocusedRowHandle >= 0 AndAlso GridView1.FocusedRowHandle < TempoOrden.Rows.Count Then
-            TempoOrden.Rows.RemoveAt(GridView1.FocusedRowHandle)
-        End If
+        Dim fila As DataRow = GridView1.GetDataRow(GridView1.FocusedRowHandle)
+        If fila IsNot Nothing Then TempoOrden.Rows.Remove(fila)
     End Sub
 
     Private Sub dtpFechaFac_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)

@@ -42,9 +42,7 @@ Public Class frmListDetalleLote
 
     Private Sub EliminarDatos(ByVal strCodigo As String)
         Try            
-            ' The focused row handle of GridView2 is used directly as the row index into
-            ' TempoDetLote.
-            TempoDetLote.Rows.RemoveAt(GridView2.FocusedRowHandle)
+            TempoDetLote.Rows.Remove(GridView2.GetDataRow(GridView2.FocusedRowHandle))
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
@@ -98,7 +96,8 @@ Public Class frmListDetalleLote
             Case "Editar"
                 EditarFamilia()
             Case "Eliminar"
-                TempoDetLote.Rows.RemoveAt(GridView2.FocusedRowHandle)
+                Dim MyRowLote As DataRow = GridView2.GetDataRow(GridView2.FocusedRowHandle)
+                If MyRowLote IsNot Nothing Then TempoDetLote.Rows.Remove(MyRowLote)
             Case "Imprimir"
                 grd.ShowPrintPreview()
 

@@ -160,6 +160,7 @@ Public Class frmAddDatosProcesos
             If Ds.Tables(0).Rows.Count = 1 Then 'Si el Dataset trajo un registro 
                 If ValidaObligatorio.Valida(Me) = 1 Then
                     Variables.Msgx.Mensaje("Verifique los Campos con X")
+                    Exit Sub
                 Else
                     n = objCdatos.Actualizar(SqlUpdate, 4)
                     If n = 1 Then
@@ -168,12 +169,11 @@ Public Class frmAddDatosProcesos
                         Variables.OBJ.LIMPIA(Me)
                     Else
                         Variables.Msgx.Mensaje("Error al Actualizar el Registro")
+                        Exit Sub
                     End If
                 End If
             Else 'Si el Dataset trajo Vacio
-                ' On the insert path a validation failure returns here, skipping Dispose, so the
-                ' form stays open. On the update path only a message is shown and the form still
-                ' closes.
+                ' On either path a validation failure returns, skipping Dispose, so the form stays open.
                 If ValidaObligatorio.Valida(Me) = 1 Then
                     Exit Sub
                 Else 'Realizado Exitosamente
@@ -184,10 +184,11 @@ Public Class frmAddDatosProcesos
                         Variables.OBJ.LIMPIA(Me)
                     Else
                         Variables.Msgx.Mensaje("Error al Guardar el Registro")
+                        Exit Sub
                     End If
                 End If
             End If
-            ' Runs after both paths, whether the save succeeded or failed.
+            ' Runs only after a successful save on either path.
             Me.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message)

@@ -24,6 +24,7 @@ Public Class frmAddFamilias
             If dataset.Tables(0).Rows.Count = 1 Then
                 If ValidaObligatorio.Valida(Me) = 1 Then
                     Msgx.Mensaje("Verifique los Campos con X")
+                    Exit Sub
                 Else
                     lint = objCdatos.Actualizar(lcsqlU, 4)
                     ' Success means exactly one row was affected.
@@ -32,6 +33,7 @@ Public Class frmAddFamilias
                         OBJ.LIMPIA(Me)
                     Else
                         Msgx.Mensaje("Error al Actualizar el Registro")
+                        Exit Sub
                     End If
                 End If
             Else
@@ -42,12 +44,11 @@ Public Class frmAddFamilias
                     OBJ.LIMPIA(Me)
                 Else
                     Msgx.Mensaje("Error al Guardar el Registro")
+                    Exit Sub
                 End If
 
             End If
-            ' Reached after success, after a failed save and after the update-branch validation
-            ' message, so the form closes in all those cases; only the insert-branch Exit Sub
-            ' keeps it open.
+            ' Reached only after a successful save; a failed check or save keeps the form open.
             Me.Dispose()
         Catch Ex As Exception
             MsgBox(Ex.Message)

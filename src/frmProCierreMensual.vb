@@ -49,25 +49,26 @@ Public Class frmProCierreMensual
             If dsSQl.Tables(0).Rows.Count = 1 Then 'Actualizar
                 If ValidaObligatorio.Valida(Me) = 1 Then
                     Msgx.Mensaje("Verifique los Campos con X")
+                    Exit Sub
                 Else
                     If objCdatos.Actualizar(SqlActualiza, 4) = 1 Then
                         Msgx.Mensaje("Registro Actualizado Exitosamente") : OBJ.LIMPIA(Me)
                     Else
                         Msgx.Mensaje("Error al Actualizar el Registro")
+                        Exit Sub
                     End If
                 End If
             Else 'guardar
-                ' Here a failed validation returns without a message and without disposing, unlike
-                ' the update path.
+                ' Here a failed validation returns without a message.
                 If ValidaObligatorio.Valida(Me) = 1 Then : Exit Sub : End If
                 If objCdatos.Guardar(Sql, 4) = 1 Then
                     Msgx.Mensaje("Registro Guardado Exitosamente") : OBJ.LIMPIA(Me)
                 Else
                     Msgx.Mensaje("Error al Guardar el Registro")
+                    Exit Sub
                 End If
             End If
-            ' This runs after either write outcome and also after a failed validation on the
-            ' update path, so the form closes either way.
+            ' This runs only after a successful write; a failed check or write keeps the form open.
             Me.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message)

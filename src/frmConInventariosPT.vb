@@ -59,9 +59,10 @@ Public Class frmConInventariosPT
         Try
             Dim st As String
 
-            st = "DELETE PRO_PROFORMAS WHERE CIA_CODIGO='01' AND PRO_NUMERO=:PRO_NUMERO"
+            st = "DELETE PRO_PROFORMAS WHERE CIA_CODIGO=:CIA_CODIGO AND PRO_NUMERO=:PRO_NUMERO"
 
             Dim cmd As New OracleCommand(st, cnn)
+            cmd.Parameters.AddWithValue("CIA_CODIGO", m_CompaniaNet.Codigo & "")
             cmd.Parameters.AddWithValue("PRO_NUMERO", strCodigo)
 
             ' The connection is opened only around this command. The adapter's Fill opens and

@@ -47,10 +47,9 @@ Public Class frmConInventariosxTallaPT
         Try
             Dim strSQL As String
             Dim cmd As OracleCommand
-            ' The company code is fixed to '01' here, while the stock queries use the current
-            ' company.
-            strSQL = "DELETE PRO_PROFORMAS WHERE CIA_CODIGO='01' AND PRO_NUMERO=:pNumero"
+            strSQL = "DELETE PRO_PROFORMAS WHERE CIA_CODIGO=:pCia AND PRO_NUMERO=:pNumero"
             cmd = New OracleCommand(strSQL, cnn)
+            cmd.Parameters.AddWithValue("pCia", m_CompaniaNet.Codigo & "")
             cmd.Parameters.AddWithValue("pNumero", strCodigo)
             cnn.Open()
             cmd.ExecuteNonQuery()

@@ -94,12 +94,13 @@ Public Class frmListEstadoCuenta
         Dim cadena As String
         ' Receipt header and detail are joined on company and receipt number, so a receipt appears
         ' once for each detail line applied to the document.
-        cadena = "SELECT A.CXC_RECIBO,A.CXC_FECHA,A.CLI_CLIENTE,B.FAC_NUMERO,B.CXC_ABONO,B.CXC_MONEDA,B.CXC_NUMERO,B.CXC_TIPODOC,A.CXC_TIPOCAMBIO,A.CXC_MONEDA AS CXC_MONEDARECIBO FROM CXC_RECIBOS A INNER JOIN CXC_DETALLE B ON A.CIA_CODIGO=B.CIA_CODIGO AND A.CXC_RECIBO=B.CXC_RECIBO WHERE B.CXC_NUMERO=:documento"
+        cadena = "SELECT A.CXC_RECIBO,A.CXC_FECHA,A.CLI_CLIENTE,B.FAC_NUMERO,B.CXC_ABONO,B.CXC_MONEDA,B.CXC_NUMERO,B.CXC_TIPODOC,A.CXC_TIPOCAMBIO,A.CXC_MONEDA AS CXC_MONEDARECIBO FROM CXC_RECIBOS A INNER JOIN CXC_DETALLE B ON A.CIA_CODIGO=B.CIA_CODIGO AND A.CXC_RECIBO=B.CXC_RECIBO WHERE B.CXC_NUMERO=:documento AND A.CIA_CODIGO=:cia"
         Dim dataAdapter As OracleDataAdapter
         Dim ds As DataSet
         Try
             dataAdapter = New System.Data.OracleClient.OracleDataAdapter(cadena, cnn)
             dataAdapter.SelectCommand.Parameters.AddWithValue("documento", strDocumento & "")
+            dataAdapter.SelectCommand.Parameters.AddWithValue("cia", clsOtros.ClassOtros.m_CompaniaNet.Codigo & "")
             ds = New DataSet
             dataAdapter.Fill(ds)
             Me.grdPagos.DataSource = ds.Tables(0)

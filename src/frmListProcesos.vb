@@ -42,8 +42,9 @@ Public Class frmListProcesos
 
     Private Sub EliminarDatos(ByVal strCodigo As String)
         Try
-            Dim strSql As String = "DELETE PRO_PROVEEDOR WHERE CIA_CODIGO='01' AND PRO_PROVEEDOR=:PRO_PROVEEDOR"
+            Dim strSql As String = "DELETE PRO_PROVEEDOR WHERE CIA_CODIGO=:CIA_CODIGO AND PRO_PROVEEDOR=:PRO_PROVEEDOR"
             Dim cmd As New OracleCommand(strSql, cnn)
+            cmd.Parameters.AddWithValue("CIA_CODIGO", m_CompaniaNet.Codigo & "")
             cmd.Parameters.AddWithValue("PRO_PROVEEDOR", strCodigo.Trim)
             cnn.Open()
             cmd.ExecuteNonQuery()
@@ -86,6 +87,7 @@ Public Class frmListProcesos
                 frmAddProveedor.ShowDialog()
 
             Case "Editar"
+                If DR Is Nothing Then Exit Sub
                 frmAddProveedor.m_NuevoModifica = "E"
                 frmAddProveedor.Text = "Editar " & frmPrincipal.btnProveedores.Caption
                 frmAddProveedor.m_ModificaNro = NROPROFORMA
@@ -130,6 +132,7 @@ Public Class frmListProcesos
 
     Private Sub toolEditar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles toolEditar.Click
         Dim DR As DataRow = GridView1.GetDataRow(GridView1.FocusedRowHandle)
+        If DR Is Nothing Then Exit Sub
         Dim NROPROFORMA As String = ""
 
         Try

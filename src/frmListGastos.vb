@@ -121,6 +121,7 @@ Partial Public Class frmListGastos
     Private Sub MensajeEliminar()
         Dim Rpta As Integer
         Dim row As DataRow = GridView1.GetDataRow(GridView1.FocusedRowHandle)
+        If row Is Nothing Then Exit Sub
         ' 'A' marks a voided document, the same value the grid paints in colour; active documents
         ' must be voided before they can be deleted.
         If (row.Item("COM_ESTADO").ToString = "A") Then

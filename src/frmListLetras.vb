@@ -225,21 +225,22 @@ Public Class frmListLetras
             & "CIA_CODIGO=:CIA_CODIGO AND" _
              & " FAC_NUMERO=:FAC_NUMERO"
 
-            ' Each command opens and closes the shared connection itself, so the two statements
-            ' run and commit separately.
+            ' Both statements run in one transaction, so if the update fails the detail delete is
+            ' rolled back when the connection closes.
             cmd = New OracleCommand(strsql, cnn)
             cmd.Parameters.AddWithValue("CIA_CODIGO", m_CompaniaNet.Codigo)
             cmd.Parameters.AddWithValue("FAC_NUMERO", strCodigo.Trim)
             cnn.Open()
+            Dim trx As OracleTransaction = cnn.BeginTransaction()
+            cmd.Transaction = trx
             cmd.ExecuteNonQuery()
-            cnn.Close()
 
             cmd2 = New OracleCommand(strsql2, cnn)
             cmd2.Parameters.AddWithValue("CIA_CODIGO", m_CompaniaNet.Codigo)
             cmd2.Parameters.AddWithValue("FAC_NUMERO", strCodigo.Trim)
-            cnn.Open()
+            cmd2.Transaction = trx
             cmd2.ExecuteNonQuery()
-            cnn.Close()
+            trx.Commit()
         Catch ex As Exception
             MsgBox(ex.Message)
         Finally

@@ -126,6 +126,7 @@ Public Class frmListModelos
     Private Sub EditarUnidades()
         Dim view As DevExpress.XtraGrid.Views.Grid.GridView = GridView1
         Dim row As DataRow = view.GetDataRow(view.FocusedRowHandle)
+        If row Is Nothing Then Exit Sub
         Dim unidad As String = ""
 
         Try

@@ -121,9 +121,9 @@ Public Class frmListOperarios
 
     Private Sub EditarOperario()
         Dim dr As DataRow = GridView1.GetDataRow(GridView1.FocusedRowHandle)
+        If dr Is Nothing Then Exit Sub
         Dim vrCodigo As String = ""
         Try
-            ' With no focused row, dr is Nothing and this throws; the code is then left empty.
             vrCodigo = dr(0)
 
         Catch ex As Exception

@@ -234,11 +234,11 @@ Public Class frmListOrdenCompra
 
     Private Sub EditarOC()
         Dim row As DataRow = GridView1.GetDataRow(GridView1.FocusedRowHandle)
+        If row Is Nothing Then Exit Sub
         Dim strCodigo As String = ""
         Try
             strCodigo = CStr(row(1))
         Catch ex As Exception
-            ' With no focused row the edit form is opened with an empty number.
             strCodigo = ""
         End Try
         Try

@@ -101,6 +101,7 @@ Public Class frmListOrdenTrabajo
                 frmAddSeguimientoProcesos.m_NomProducto = strNombreProducto
                 frmAddSeguimientoProcesos.ShowDialog()
             Case "Editar"
+                If dr Is Nothing Then Exit Sub
                 frmAddOrdenTrabajo.m_NuevoModifica = "E"
                 frmAddOrdenTrabajo.m_ModificaNro = Numero
                 frmAddOrdenTrabajo.ShowDialog()
@@ -129,6 +130,7 @@ Public Class frmListOrdenTrabajo
     Private Sub MensajeEliminar()
         Dim dr As DataRow
         dr = GridView1.GetDataRow(GridView1.FocusedRowHandle)
+        If dr Is Nothing Then Exit Sub
         ' Does nothing when no row is focused.
         If dr Is Nothing Then Exit Sub
         If MsgBox("Esta seguro de eliminar el registro?", MsgBoxStyle.OkCancel, "Mensaje") = MsgBoxResult.Ok Then
@@ -145,7 +147,6 @@ Public Class frmListOrdenTrabajo
         Dim Numero As String
         Numero = ""
         Try
-            ' With no focused row, the edit form still opens with an empty number.
             Numero = dr.Item(0)
         Catch ex As Exception
             Numero = ""

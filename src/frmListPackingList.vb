@@ -79,6 +79,7 @@ Public Class frmListPackingList
                 frmAddPackList.ShowDialog()
 
             Case "Editar"
+                If dr Is Nothing Then Exit Sub
 
 
                 frmAddPackList.m_NuevoModifica = "E"
@@ -130,6 +131,7 @@ Public Class frmListPackingList
     Private Sub toolEditar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles toolEditar.Click
         Dim dr As DataRow
         dr = GridView1.GetDataRow(GridView1.FocusedRowHandle)
+        If dr Is Nothing Then Exit Sub
         Dim CodDetCliente As String = ""
         Try
             CodDetCliente = dr(1)

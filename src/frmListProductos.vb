@@ -323,10 +323,9 @@ Public Class frmListProductos
 
     Private Sub EditarProducto()
         Dim filaActiva As DataRow = GridView1.GetDataRow(GridView1.FocusedRowHandle)
+        If filaActiva Is Nothing Then Exit Sub
         Dim StrCodigo As String = ""
         Try
-            ' If no row is focused, the edit dialog still opens in "E" mode with an empty
-            ' m_ModificaNro.
             StrCodigo = filaActiva(0)
 
         Catch ex As Exception

@@ -126,6 +126,7 @@ Public Class frmListProductosCHYV
                 CargarDatos()
 
             Case "Editar"
+                If row Is Nothing Then Exit Sub
 
                 frmAddProductos.m_NuevoModifica = "E"
                 frmAddProductos.m_ModificaNro = strNumero
@@ -179,6 +180,7 @@ Public Class frmListProductosCHYV
     Private Sub toolEditar_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles toolEditar.Click
 
         Dim row As DataRow = GridView1.GetDataRow(GridView1.FocusedRowHandle)
+        If row Is Nothing Then Exit Sub
 
         Dim strNumero As String = ""
 

@@ -78,6 +78,7 @@ Public Class frmListProforma
                 frmAddProforma.m_NuevoModifica = "N"
                 frmAddProforma.ShowDialog()
             Case "Editar"
+                If rowIndex Is Nothing Then Exit Sub
                 ' The mode flag and code must be set before ShowDialog.
                 frmAddProforma.m_NuevoModifica = "E"
                 frmAddProforma.m_ModificaNro = strCodigo
@@ -120,6 +121,7 @@ Public Class frmListProforma
     Private Sub toolEditar_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles toolEditar.Click
 
         Dim rowIndex As DataRow = GridView1.GetDataRow(GridView1.FocusedRowHandle)
+        If rowIndex Is Nothing Then Exit Sub
         Dim strCodigo As String = ""
         Try
             strCodigo = rowIndex(1)

@@ -110,6 +110,7 @@ Public Class frmListTipoCambio
 
     Private Sub MensajeEliminar()
         Dim dr As DataRow = GridView1.GetDataRow(GridView1.FocusedRowHandle)
+        If dr Is Nothing Then Exit Sub
         Dim res As MsgBoxResult = MsgBox("Esta seguro de eliminar el registro?", MsgBoxStyle.OkCancel, "Mensaje")
         ' 1 is MsgBoxResult.Ok.
         If res = 1 Then

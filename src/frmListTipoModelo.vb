@@ -129,6 +129,7 @@ Public Class frmListTipoModelo
     End Sub
     Private Sub EditarTipoMovimiento()
         Dim dataFila As DataRow = GridView1.GetDataRow(GridView1.FocusedRowHandle)
+        If dataFila Is Nothing Then Exit Sub
         Dim strCodigo As String = ""
         Try
             strCodigo = dataFila.Item(0)

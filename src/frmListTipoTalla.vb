@@ -120,11 +120,11 @@ Public Class frmListTipoTalla
     Private Sub EditarTipoMovimiento()
         Dim drFila As DataRow
         drFila = GridView1.GetDataRow(GridView1.FocusedRowHandle)
+        If drFila Is Nothing Then Exit Sub
         Dim strNro As String = ""
         Try
             strNro = drFila.Item(0)
         Catch ex As Exception
-            ' With no focused row the edit form opens with an empty code.
             strNro = ""
         End Try
         Try

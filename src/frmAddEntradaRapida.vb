@@ -105,7 +105,7 @@ Public Class frmAddEntradaRapida
                                 "ORD_NUMERO='NA',PRO_CODIGO='NA'," & _
                                 "BOD_BODEGA='" & SqlTexto(txtCodBodega.Text.Trim) & "',ENT_FECHA='" & SqlTexto(dtpFecha.Text.Trim) & "'" & _
                                 ",ENT_COSTO=" & total & ",ENT_OBSERVACION='" & SqlTexto(txtNomMovi.Text.Trim) & "'" & _
-                                ",ENT_TIPOCAMBIO=" & NZ(txtTipoCambio.Text.Trim, 0) & ",ENT_TIPCODIGO='" & SqlTexto(txtCodTipoMovi.Text) & "'" & _
+                                ",ENT_TIPOCAMBIO=" & NZ(txtTipoCambio.Text.Trim, 0) & ",TIP_CODIGO='" & SqlTexto(txtCodTipoMovi.Text) & "'" & _
                                 ",ENT_IMPUESTO=" & impuesto & ",ENT_DESCUENTO=" & Descuento & _
                                 ",ENT_GUIA='" & SqlTexto(txtDocReferencia.Text.Trim) & "',USR_FECHA_MODIFICACION=SYSDATE" & _
                                 ",USR_USUARIO_MODIFICACION='" & SqlTexto(m_ConeccionNet.CodigoUsuario) & "' " & _

@@ -100,8 +100,8 @@ Public Class frmAddVendedor
             Dim SqlCodigo As String
             ' The next code is read when the form loads, not when it is saved.
             SqlCodigo = "SELECT MAX(VEN_VENDEDOR)+1 FROM VEN_VENDEDORES "
-            ' Prefixes a zero, so a generated "15" becomes "015".
-            txtCodigo.Text = "0" + ProxConsecutivo.generarCOD(SqlCodigo)
+            ' Pads to two digits, so a generated "8" becomes "08" and "15" stays "15".
+            txtCodigo.Text = ProxConsecutivo.generarCOD(SqlCodigo).PadLeft(2, "0"c)
             dtpFecha.Text = Now
         ElseIf m_NuevoModifica = "E" Then
             Me.txtCodigo.Text = ModificaNro

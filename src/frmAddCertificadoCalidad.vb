@@ -76,6 +76,7 @@ Public Class frmAddCertificadoCalidad
                 CargarProductos()
             End If
         End With
+        fb.Dispose()
     End Sub
     Private Sub CargarProductos()
         Dim ds As New DataSet

@@ -220,5 +220,6 @@ Public Class frmAddCompras
             txtRuc.Text = frm.ObtenerValorRetorno()(0)
             txtNomProveedor.Text = frm.ObtenerValorRetorno()(1)
         End If
+        frm.Dispose()
     End Sub
 End Class

@@ -311,6 +311,7 @@ Public Class frmAddConvertir
             TempoDetLote.Clear()
             LoadDetalleLote(txtCodProducto.Text.Trim)
         End If
+        f.Dispose()
     End Sub
     Private Sub txtCodOT_ButtonClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles txtCodOT.ButtonClick
         Dim f As New clsFind.frmBusqueda
@@ -325,6 +326,7 @@ Public Class frmAddConvertir
             txtCodProductoOT.Text = f.ObtenerValorRetorno()(3)
             txtNombreOT.Text = f.ObtenerValorRetorno()(4)
         End If
+        f.Dispose()
     End Sub
 
 #End Region

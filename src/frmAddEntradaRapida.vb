@@ -233,5 +233,6 @@ Public Class frmAddEntradaRapida
             txtCodTipoMovi.Text = BusquedaEntradas.ObtenerValorRetorno()(0)
             txtNomMovi.Text = BusquedaEntradas.ObtenerValorRetorno()(1)
         End If
+        BusquedaEntradas.Dispose()
     End Sub
 End Class

@@ -70,6 +70,7 @@ Public Class frmAddEntradas
             txtNomProveedor.Text = F.ObtenerValorRetorno()(1)
             txtNroGuia.Text = F.ObtenerValorRetorno()(2)
         End If
+        F.Dispose()
     End Sub
 
     Private Sub btnBodega_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBodega.Click
@@ -82,6 +83,7 @@ Public Class frmAddEntradas
             txtCodBodega.Text = F.ObtenerValorRetorno()(0)
             txtNomBodega.Text = F.ObtenerValorRetorno()(1)
         End If
+        F.Dispose()
     End Sub
 
 
@@ -95,6 +97,7 @@ Public Class frmAddEntradas
             txtCodTipoMovi.Text = F.ObtenerValorRetorno()(0)
             txtNomMovi.Text = F.ObtenerValorRetorno()(1)
         End If
+        F.Dispose()
     End Sub
     Private Sub BuscarOrdenCompra()
         Dim F As New clsFind.frmBusqueda
@@ -106,6 +109,7 @@ Public Class frmAddEntradas
             txtOrdenCompra.Text = F.ObtenerValorRetorno()(0)
             LoadOrdenCompra()
         End If
+        F.Dispose()
     End Sub
 
     Private Function SqlTexto(ByVal valor As String) As String
@@ -342,6 +346,7 @@ Public Class frmAddEntradas
             GridView1.SetRowCellValue(index, "INV_NOMBRE", F.ObtenerValorRetorno()(1))
             GridView1.SetRowCellValue(index, "UNI_NOMBRE", F.ObtenerValorRetorno()(2))
         End If
+        F.Dispose()
     End Sub
 
     Private Sub LoadOrdenCompra()

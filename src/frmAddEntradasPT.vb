@@ -144,6 +144,7 @@ Public Class frmAddEntradasPT
             Me.txtCodBodega.Text = bus.ObtenerValorRetorno()(0)
             Me.txtNomBodega.Text = bus.ObtenerValorRetorno()(1)
         End If
+        bus.Dispose()
     End Sub
 
     Private Sub btnDireDespacho_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTipoMovi.Click
@@ -157,6 +158,7 @@ Public Class frmAddEntradasPT
             Me.txtCodTipoMovi.Text = bus.ObtenerValorRetorno()(0)
             Me.txtNomMovi.Text = bus.ObtenerValorRetorno()(1)
         End If
+        bus.Dispose()
     End Sub
 
     Private Sub BuscarOrdenCompra()
@@ -168,6 +170,7 @@ Public Class frmAddEntradasPT
         If Not bus.Cancelo Then
             Me.txtOrdenCompra.Text = bus.ObtenerValorRetorno()(0)
         End If
+        bus.Dispose()
     End Sub
 
     Private Sub toolAdicionar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles toolAdicionar.Click
@@ -204,6 +207,7 @@ Public Class frmAddEntradasPT
                     GridView1.SetRowCellValue(l, "Codigo", bus.ObtenerValorRetorno()(0))
                     GridView1.SetRowCellValue(l, "Descripcion", bus.ObtenerValorRetorno()(1))
                 End If
+                bus.Dispose()
             End If
         End If
     End Sub

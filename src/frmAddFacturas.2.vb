@@ -76,6 +76,7 @@ Partial Public Class frmAddFacturas
             txtNomCliente.Text = forma.ObtenerValorRetorno()(1)
             txtDireOficina.Text = forma.ObtenerValorRetorno()(2)
         End If
+        forma.Dispose()
     End Sub
 
     Private Sub btnBodega_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBodega.Click
@@ -88,6 +89,7 @@ Partial Public Class frmAddFacturas
             txtCodBodega.Text = forma.ObtenerValorRetorno()(0)
             txtNomBodega.Text = forma.ObtenerValorRetorno()(1)
         End If
+        forma.Dispose()
     End Sub
 
     Private Sub bntTransportista_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bntMoneda.Click
@@ -108,6 +110,7 @@ Partial Public Class frmAddFacturas
             End If
             CalcularMontos()
         End If
+        forma.Dispose()
     End Sub
 
     Private Sub btnFormaPago_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFormaPago.Click
@@ -124,6 +127,7 @@ Partial Public Class frmAddFacturas
             txtCodFormaPago.Text = forma.ObtenerValorRetorno()(0)
             txtNomFormaPago.Text = forma.ObtenerValorRetorno()(1)
         End If
+        forma.Dispose()
     End Sub
 
     Private Sub BuscarGuia()
@@ -136,6 +140,7 @@ Partial Public Class frmAddFacturas
             txtNroGuia.Text = forma.ObtenerValorRetorno()(0)
             LoadDetalleGuia()
         End If
+        forma.Dispose()
     End Sub
 
     Public Function BuscarFechaTC() As Double

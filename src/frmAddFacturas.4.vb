@@ -257,6 +257,7 @@ Partial Public Class frmAddFacturas
                 TempoFactura.Rows.Add(TempColumFactura)
             Next
         End If
+        DatosBuscados.Dispose()
     End Sub
 
     Private Sub LoadDetalleGuia()

@@ -32,6 +32,7 @@ Partial Public Class frmAddGuias
             txtNomCliente.Text = fBus.ObtenerValorRetorno()(1)
             txtDireOficina.Text = fBus.ObtenerValorRetorno()(2)
         End If
+        fBus.Dispose()
     End Sub
 
     Private Sub btnBodega_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBodega.Click
@@ -44,6 +45,7 @@ Partial Public Class frmAddGuias
             txtCodBodega.Text = fBus.ObtenerValorRetorno()(0)
             txtNomBodega.Text = fBus.ObtenerValorRetorno()(1)
         End If
+        fBus.Dispose()
     End Sub
 
     Private Sub bntTransportista_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bntTransportista.Click
@@ -61,6 +63,7 @@ Partial Public Class frmAddGuias
             txtRucEmpresa.Text = fBus.ObtenerValorRetorno()(3)
             txtEmpresaTransporte.Text = fBus.ObtenerValorRetorno()(4)
         End If
+        fBus.Dispose()
     End Sub
 
     Private Sub btnDireDespacho_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDireDespacho.Click
@@ -81,6 +84,7 @@ Partial Public Class frmAddGuias
             txtNomDireDespacho.Text = fBus.ObtenerValorRetorno()(1)
             txtHoraAtencion.Text = fBus.ObtenerValorRetorno()(2)
         End If
+        fBus.Dispose()
     End Sub
 
     Private Sub btnSalir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSalir.Click

@@ -108,6 +108,7 @@ Partial Public Class frmAddGuias
                 TempoGuia.Rows.Add(TempColumGuia)
             Next
         End If
+        Importar.Dispose()
     End Sub
 
     Private Sub GeneraSalida()
@@ -333,6 +334,7 @@ Partial Public Class frmAddGuias
             txtOrdenProduccion.Text = find.ObtenerValorRetorno()(0)
             LoadDatosOT()
         End If
+        find.Dispose()
 
     End Sub
 

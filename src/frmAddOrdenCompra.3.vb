@@ -230,6 +230,7 @@ Partial Public Class frmAddOrdenCompra
                 LoadDetalleSolicitud()
             End If
         End With
+        vBuscar.Dispose()
     End Sub
 
 End Class

@@ -202,6 +202,7 @@ Partial Public Class frmAddOrdenTrabajo
             txtCodEjecutivo.Text = frmBusqueda.ObtenerValorRetorno(2)
             txtNomEjecutivo.Text = frmBusqueda.ObtenerValorRetorno(3)
         End If
+        frmBusqueda.Dispose()
 
     End Sub
 
@@ -226,6 +227,7 @@ Partial Public Class frmAddOrdenTrabajo
                 ' overwrites edited sizes and paper data, and re-checks Tira and Tiraje neto.
                 CargarDatosTecnicos()
             End If
+            frmBusqueda.Dispose()
         Else
             Variables.Msgx.Mensaje("Debe Ingresar al Cliente")
         End If

@@ -83,6 +83,7 @@ Public Class frmAddPackList
             Me.txtNomCliente.Text = _BuscarActivo.ObtenerValorRetorno(2)
             CargarProductos()
         End If
+        _BuscarActivo.Dispose()
     End Sub
 
     ''' <summary>

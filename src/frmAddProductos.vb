@@ -313,6 +313,7 @@ Public Class frmAddProductos
             txtCodUnidad.Text = CStr(fBusqueda.ObtenerValorRetorno()(0))
             txtNomUnidad.Text = CStr(fBusqueda.ObtenerValorRetorno()(1))
         End If
+        fBusqueda.Dispose()
 
     End Sub
 
@@ -328,6 +329,7 @@ Public Class frmAddProductos
             txtCodFamilia.Text = CStr(fBusqueda.ObtenerValorRetorno()(0))
             txtNomFamilia.Text = CStr(fBusqueda.ObtenerValorRetorno()(1))
         End If
+        fBusqueda.Dispose()
     End Sub
 
     Private Sub btnMarca_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMarca.Click
@@ -342,6 +344,7 @@ Public Class frmAddProductos
             txtCodMarca.Text = CStr(fBusqueda.ObtenerValorRetorno()(0))
             txtNomMarca.Text = CStr(fBusqueda.ObtenerValorRetorno()(1))
         End If
+        fBusqueda.Dispose()
     End Sub
 
     Private Sub btnColor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnColor.Click
@@ -356,6 +359,7 @@ Public Class frmAddProductos
             txtCodColor.Text = CStr(fBusqueda.ObtenerValorRetorno()(0))
             txtNomColor.Text = CStr(fBusqueda.ObtenerValorRetorno()(1))
         End If
+        fBusqueda.Dispose()
 
     End Sub
 
@@ -371,6 +375,7 @@ Public Class frmAddProductos
             txtCodTalla.Text = CStr(fBusqueda.ObtenerValorRetorno()(0))
             txtNomTalla.Text = CStr(fBusqueda.ObtenerValorRetorno()(1))
         End If
+        fBusqueda.Dispose()
 
     End Sub
 
@@ -386,6 +391,7 @@ Public Class frmAddProductos
             txtCodModelo.Text = CStr(fBusqueda.ObtenerValorRetorno()(0))
             txtNomModelo.Text = CStr(fBusqueda.ObtenerValorRetorno()(1))
         End If
+        fBusqueda.Dispose()
     End Sub
 
     Private Sub btnComprension_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnComprension.Click
@@ -400,6 +406,7 @@ Public Class frmAddProductos
             txtCodComprension.Text = CStr(fBusqueda.ObtenerValorRetorno()(0))
             txtNomComprension.Text = CStr(fBusqueda.ObtenerValorRetorno()(1))
         End If
+        fBusqueda.Dispose()
     End Sub
 
 End Class

@@ -120,5 +120,6 @@ Partial Class frmAddProductosInformacion
             txtCodTipoPapel.Text = f.ObtenerValorRetorno()(0)
             txtNomTipoPapel.Text = f.ObtenerValorRetorno()(1)
         End If
+        f.Dispose()
     End Sub
 End Class

@@ -86,6 +86,7 @@ Partial Public Class frmAddProforma
             txtDireOficina.Text = clsFind.ObtenerValorRetorno(2)
 
         End If
+        clsFind.Dispose()
     End Sub
 
     Private Sub btnBodega_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnBodega.Click
@@ -99,6 +100,7 @@ Partial Public Class frmAddProforma
             txtCodBodega.Text = clsFind.ObtenerValorRetorno(0)
             txtNomBodega.Text = clsFind.ObtenerValorRetorno(1)
         End If
+        clsFind.Dispose()
     End Sub
 
     Private Sub bntTransportista_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bntMoneda.Click
@@ -122,6 +124,7 @@ Partial Public Class frmAddProforma
             End If
             CalcularMontos()
         End If
+        clsFind.Dispose()
     End Sub
 
     Private Sub btnFormaPago_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnFormaPago.Click
@@ -139,6 +142,7 @@ Partial Public Class frmAddProforma
             txtCodFormaPago.Text = clsFind.ObtenerValorRetorno(0)
             txtNomFormaPago.Text = clsFind.ObtenerValorRetorno(1)
         End If
+        clsFind.Dispose()
     End Sub
 
     Public Function BuscarFechaTC() As Double

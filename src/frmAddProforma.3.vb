@@ -324,6 +324,7 @@ Partial Public Class frmAddProforma
                 TempoFactura.Rows.Add(TempColumFactura)
             Next
         End If
+        frmTemporal.Dispose()
 
     End Sub
 

@@ -95,6 +95,7 @@ Public Class frmAddSalidaRapida
             Me.txtCodTipoMovi.Text = objBusquedaProxFinal.ObtenerValorRetorno()(0)
             Me.txtNomMovi.Text = objBusquedaProxFinal.ObtenerValorRetorno()(1)
         End If
+        objBusquedaProxFinal.Dispose()
     End Sub
 
     Private Sub btnGuardar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGuardar.Click

@@ -96,6 +96,7 @@ Public Class frmAddSalidas
             txtNomSolicitante.Text = F.ObtenerValorRetorno()(1)
             LoadDetalleSolicitud()
         End If
+        F.Dispose()
     End Sub
 
     Private Sub btnTipoMovi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTipoMovi.Click
@@ -108,6 +109,7 @@ Public Class frmAddSalidas
             txtCodTipoMovi.Text = F.ObtenerValorRetorno()(0)
             txtNomMovi.Text = F.ObtenerValorRetorno()(1)
         End If
+        F.Dispose()
     End Sub
 
     Private Sub btnBodega_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBodega.Click
@@ -120,6 +122,7 @@ Public Class frmAddSalidas
             txtCodBodega.Text = F.ObtenerValorRetorno()(0)
             txtNomBodega.Text = F.ObtenerValorRetorno()(1)
         End If
+        F.Dispose()
     End Sub
 
     ''' <summary>
@@ -333,5 +336,6 @@ Public Class frmAddSalidas
         Catch ex As Exception
             ' No article was focused when the search closed.
         End Try
+        F.Dispose()
     End Sub
 End Class

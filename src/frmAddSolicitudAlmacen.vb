@@ -304,6 +304,7 @@ Public Class frmAddSolicitudAlmacen
             txtCodDepartamento.Text = fBusqueda.ObtenerValorRetorno(0)
             txtNomDepartamento.Text = fBusqueda.ObtenerValorRetorno(1)
         End If
+        fBusqueda.Dispose()
     End Sub
 
     ''' <summary>
@@ -338,6 +339,7 @@ Public Class frmAddSolicitudAlmacen
             txtCodMaquina.Text = fBusqueda.ObtenerValorRetorno(0)
             txtNomMaquina.Text = fBusqueda.ObtenerValorRetorno(1)
         End If
+        fBusqueda.Dispose()
 
     End Sub
 
@@ -353,6 +355,7 @@ Public Class frmAddSolicitudAlmacen
             txtNroOT.Text = fBusqueda.ObtenerValorRetorno(0)
 
         End If
+        fBusqueda.Dispose()
 
     End Sub
 
@@ -376,6 +379,7 @@ Public Class frmAddSolicitudAlmacen
             GridView1.SetRowCellValue(NroFila, "INV_DISPONIBLE", fbusqueda.ObtenerValorRetorno(4))
 
         End If
+        fbusqueda.Dispose()
 
     End Sub
 

@@ -482,6 +482,7 @@ Public Class frmAddSolicitudCompra
                     End If
 
                 End If
+                frm.Dispose()
 
             End If
         End If
@@ -505,6 +506,7 @@ Public Class frmAddSolicitudCompra
                         GridView1.SetRowCellValue(Focus, "NOMBRE_CENTROC", frm.ObtenerValorRetorno(1))
                     End If
                 End If
+                frm.Dispose()
 
             End If
         End If
@@ -532,6 +534,7 @@ Public Class frmAddSolicitudCompra
             txtCodDepartamento.Text = frm.ObtenerValorRetorno(0)
             txtNomDepartamento.Text = frm.ObtenerValorRetorno(1)
         End If
+        frm.Dispose()
 
 
     End Sub

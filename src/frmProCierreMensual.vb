@@ -126,6 +126,7 @@ Public Class frmProCierreMensual
             txtCodBodega.Text = Buscar.ObtenerValorRetorno(0)
             txtNomBodega.Text = Buscar.ObtenerValorRetorno(1)
         End If
+        Buscar.Dispose()
     
     End Sub
 

@@ -126,6 +126,8 @@ Public Class frmListEstadoCuenta
             cnn.Close()
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            cnn.Close()
         End Try
     End Sub
     Private Sub frmListBCT_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing

@@ -56,6 +56,8 @@ Partial Public Class frmListGastos
             cnn.Close()
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            cnn.Close()
         End Try
 
     End Sub
@@ -191,6 +193,8 @@ Partial Public Class frmListGastos
             cnn.Close()
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            cnn.Close()
         End Try
     End Sub
 

@@ -48,6 +48,8 @@ Public Class frmListTipoCambio
             cnn.Close()
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            cnn.Close()
         End Try
 
     End Sub

@@ -38,6 +38,8 @@ Public Class frmListTipoMovimiento
             cnn.Close()
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            cnn.Close()
         End Try
     End Sub
 

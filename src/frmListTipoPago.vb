@@ -41,6 +41,8 @@ Public Class frmListTipoPago
 
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            cnn.Close()
         End Try
 
     End Sub

@@ -173,7 +173,7 @@ Public Class frmConInventariosPT
 
             frmAddOrdenTrabajo.ShowDialog()
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
 
 

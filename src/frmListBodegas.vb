@@ -126,7 +126,7 @@ Public Class frmListBodegas
             frmAddBodega.ShowDialog()
             CargarDatos()
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
 
     End Sub

@@ -130,7 +130,7 @@ Public Class frmListCertificadoCalidad
             frmAddCertificadoCalidad.m_ModificaNro = Codigo
             frmAddCertificadoCalidad.ShowDialog()
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 

@@ -182,7 +182,7 @@ Public Class frmListClientes
             frmAddClientes.ShowDialog()
             CargarDatos()
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 End Class

@@ -156,7 +156,7 @@ Public Class frmListDetalleLote
             frmAddFamilias.ShowDialog()
             CargarDatos()
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 

@@ -202,7 +202,7 @@ Public Class frmListDocumentosPendientesPago
             frmAddControlPagos.ShowDialog()
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
 
     End Sub

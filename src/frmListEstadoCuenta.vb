@@ -219,7 +219,7 @@ Public Class frmListEstadoCuenta
             frmAddControlPagos.Text = "Editar " + frmPrincipal.btnFacturas.Caption
             frmAddControlPagos.ShowDialog()
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub rptImprimir()

@@ -222,7 +222,7 @@ Public Class frmListEstadoCuentaProveedor
             frmAddControlPagos.Text = "Editar " & frmPrincipal.btnFacturas.Caption
             frmAddControlPagos.ShowDialog()
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 

@@ -338,7 +338,7 @@ Public Class frmListFacturas
                 Msgx.Mensaje("El Registro se Encuentra ELIMINADO")
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
 
     End Sub

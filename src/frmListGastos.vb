@@ -261,6 +261,7 @@ Partial Public Class frmListGastos
 
             End If
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
 
     End Sub

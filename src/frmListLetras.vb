@@ -176,7 +176,7 @@ Public Class frmListLetras
 
             Exit Sub
         Catch x As Exception
-
+            MsgBox(x.Message)
         End Try
     End Sub
     Private Sub rptImprimir()

@@ -249,6 +249,7 @@ Public Class frmListOrdenCompra
             frmAddOrdenCompra.ShowDialog()
             CargarDatos()
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 

@@ -156,7 +156,7 @@ Public Class frmListOrdenTrabajo
             frmAddOrdenTrabajo.m_ModificaNro = Numero
             frmAddOrdenTrabajo.ShowDialog()
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 

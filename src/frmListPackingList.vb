@@ -146,6 +146,7 @@ Public Class frmListPackingList
             frmAddPackList.ShowDialog()
 
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 

@@ -194,7 +194,7 @@ Public Class frmListProductos
             My.Forms.frmOtrosDatosTecnicos.ShowDialog()
             CargarDatos()
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -219,7 +219,7 @@ Public Class frmListProductos
             ' appears once another row is focused.
             My.Forms.frmAddImgProductos.ShowDialog()
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -340,7 +340,7 @@ Public Class frmListProductos
             My.Forms.frmAddProductos.ShowDialog()
             CargarDatos()
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 

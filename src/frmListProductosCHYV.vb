@@ -265,7 +265,7 @@ Public Class frmListProductosCHYV
             frmAddImgProductos.ShowDialog()
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 

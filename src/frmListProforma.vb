@@ -133,6 +133,7 @@ Public Class frmListProforma
             frmAddProforma.m_ModificaNro = strCodigo
             frmAddProforma.ShowDialog()
         Catch ex As System.Exception
+            MsgBox(ex.Message)
         End Try
 
     End Sub

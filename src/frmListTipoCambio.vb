@@ -141,7 +141,7 @@ Public Class frmListTipoCambio
             frmAddTipoCambio.ShowDialog()
             CargarDatos()
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 

@@ -126,6 +126,7 @@ Public Class frmListTipoMovimiento
             frmAddTipoMovimiento.ShowDialog()
             CargarDatos()
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 

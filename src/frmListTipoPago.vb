@@ -150,7 +150,7 @@ Public Class frmListTipoPago
             CargarDatos()
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
 
     End Sub

@@ -134,7 +134,7 @@ Public Class frmListTipoTalla
             frmAddTalla.ShowDialog()
             CargarDatos()
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 

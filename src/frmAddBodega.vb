@@ -33,8 +33,8 @@ Public Class frmAddBodega
 
     ''' <summary>
     ''' Whether this inserts or updates depends on whether the code already exists for the current
-    ''' company, not on NuevoModifica. The form is disposed after any outcome that does not throw,
-    ''' including a failed save.
+    ''' company, not on NuevoModifica. The form is disposed only after a successful save; a failed
+    ''' one keeps it open with the typed data.
     ''' </summary>
     Private Sub btnGuardar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGuardar.Click
         Dim contador As Integer = 0
@@ -57,6 +57,7 @@ Public Class frmAddBodega
                         Variables.OBJ.LIMPIA(Me)
                     Else
                         Msgx.Mensaje("Error al Actualizar el Registro")
+                        Exit Sub
                     End If
                 End If
             Else
@@ -69,6 +70,7 @@ Public Class frmAddBodega
                         Variables.OBJ.LIMPIA(Me)
                     Else
                         Msgx.Mensaje("Error al Guardar el Registro")
+                        Exit Sub
                     End If
                 End If
             End If

@@ -146,6 +146,7 @@ Public Class frmAddCertificadoCalidad
                         OBJ.LIMPIA(Me)
                     Else
                         Msgx.Mensaje("Error al Actualizar el Registro")
+                        Exit Sub
                     End If
                 End If
             Else
@@ -163,11 +164,12 @@ Public Class frmAddCertificadoCalidad
                     OBJ.LIMPIA(Me)
                 Else
                     Msgx.Mensaje("Error al Guardar el Registro")
+                    Exit Sub
                 End If
             End If
 
-            ' The form closes after either branch, even when the save reports an error. Only an
-            ' exception leaves it open.
+            ' The form closes only after a successful save. A failed save or an exception leaves
+            ' it open.
             Me.Dispose()
 
         Catch ex As Exception

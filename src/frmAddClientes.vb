@@ -91,6 +91,7 @@ Public Class frmAddClientes
                     OBJ.LIMPIA(Me)
                 Else
                     Msgx.Mensaje("Error al Actualizar el Registro")
+                    Return
                 End If
             Else
                 ' On the insert path a failed validation returns with no message, unlike the
@@ -106,10 +107,11 @@ Public Class frmAddClientes
                     OBJ.LIMPIA(Me)
                 Else
                     Msgx.Mensaje("Error al Guardar el Registro")
+                    Return
                 End If
             End If
-            ' The form closes after a success or failure message, but stays open when validation
-            ' returns early or an exception is caught.
+            ' The form closes only after a successful save. It stays open when validation or the
+            ' save fails, or an exception is caught.
             Dispose()
 
         Catch ex As Exception

@@ -118,6 +118,7 @@ Public Class frmAddClientesDireDespacho
                         OBJ.LIMPIA(Me)
                     Else
                         Msgx.Mensaje("Error al Actualizar el Registro")
+                        Exit Sub
                     End If
                 End If
             Else
@@ -130,10 +131,11 @@ Public Class frmAddClientesDireDespacho
                     OBJ.LIMPIA(Me)
                 Else
                     Msgx.Mensaje("Error al Guardar el Registro")
+                    Exit Sub
                 End If
             End If
-            ' Reached by every branch except the validation exits, so the dialog also
-            ' closes after an error message.
+            ' Reached only after a successful save; a failed validation or save returns early
+            ' and keeps the dialog open.
             Me.Dispose()
         Catch ex As Exception
 

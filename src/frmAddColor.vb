@@ -59,6 +59,7 @@ Public Class frmAddColor
                         OBJ.LIMPIA(Me)
                     Else
                         Msgx.Mensaje("Error al Actualizar el Registro")
+                        Exit Sub
                     End If
                 End If
             Else
@@ -70,10 +71,11 @@ Public Class frmAddColor
                         OBJ.LIMPIA(Me)
                     Else
                         Msgx.Mensaje("Error al Guardar el Registro")
+                        Exit Sub
                     End If
                 End If
             End If
-            ' The window closes after any save attempt, whether it succeeded or not.
+            ' The window closes only after a successful save; a failed one keeps it open.
             Me.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message)

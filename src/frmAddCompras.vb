@@ -96,6 +96,7 @@ Public Class frmAddCompras
                     OBJ.LIMPIA(Me)
                 Else
                     Msgx.Mensaje("Error al Actualizar el Registro")
+                    Exit Sub
                 End If
             Else
                 If ValidaObligatorio.Valida(Me) = 1 Then Exit Sub
@@ -105,10 +106,11 @@ Public Class frmAddCompras
                     OBJ.LIMPIA(Me)
                 Else
                     Msgx.Mensaje("Error al Guardar el Registro")
+                    Exit Sub
                 End If
             End If
-            ' The form closes after either branch, even when the save reports an error. Only a
-            ' failed validation or an exception keeps it open.
+            ' The form closes only after a successful save. A failed validation or save, or an
+            ' exception, keeps it open.
             Me.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message)

@@ -59,6 +59,7 @@ Public Class frmAddComprension
                     Variables.OBJ.LIMPIA(Me)
                 Else
                     Variables.Msgx.Mensaje("Error al Actualizar el Registro")
+                    Exit Sub
                 End If
             Else
                 If ValidaObligatorio.Valida(Me) = 1 Then
@@ -70,10 +71,11 @@ Public Class frmAddComprension
                     Variables.OBJ.LIMPIA(Me)
                 Else
                     Variables.Msgx.Mensaje("Error al Guardar el Registro")
+                    Exit Sub
                 End If
             End If
-            ' The form closes after any outcome that did not throw, including a failed count. An
-            ' exception leaves it open.
+            ' The form closes only after a successful save. A failed count or an exception leaves
+            ' it open.
             Me.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message)

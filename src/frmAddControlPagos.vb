@@ -219,6 +219,7 @@ Public Class frmAddControlPagos
                         cmd.ExecuteNonQuery()
                     End Using
                     Msgx.Mensaje("Error al Guardar el Registro")
+                    Exit Sub
                 ElseIf ActualizaSaldo() Then ' Hace el updtard del saldo en la tabla de  introduce abonopor parte del usuario 
                     Msgx.Mensaje("Registro Guardado Exitosamente")
                 Else
@@ -227,6 +228,7 @@ Public Class frmAddControlPagos
                 OBJ.LIMPIA(Me)
             Else
                 Msgx.Mensaje("Error al Guardar el Registro")
+                Exit Sub
             End If
             Me.Dispose()
         Catch caught As System.Exception

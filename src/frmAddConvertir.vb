@@ -106,6 +106,7 @@ Public Class frmAddConvertir
                         End If
                     Else
                         Msgx.Mensaje("Error al Actualizar el Registro")
+                        Exit Sub
                     End If
                 End If
             Else
@@ -121,6 +122,7 @@ Public Class frmAddConvertir
                     End If
                 Else
                     Msgx.Mensaje("Error al Guardar el Registro")
+                    Exit Sub
                 End If
             End If
             Me.Dispose()

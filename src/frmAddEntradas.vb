@@ -150,6 +150,7 @@ Public Class frmAddEntradas
                         OBJ.LIMPIA(Me)
                     Else
                         Msgx.Mensaje("Error al Actualizar el Registro")
+                        Exit Sub
                     End If
                 End If
             Else
@@ -166,6 +167,7 @@ Public Class frmAddEntradas
                         End If
                     Else
                         Msgx.Mensaje("Error al Guardar el Registro")
+                        Exit Sub
                     End If
                 End If
             End If

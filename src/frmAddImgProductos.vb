@@ -107,6 +107,7 @@ Public Class frmAddImgProductos
                         OBJ.LIMPIA(Me)
                     Else
                         Msgx.Mensaje("Error al Actualizar el Registro")
+                        Exit Sub
                     End If
                 End If
             Else
@@ -117,10 +118,11 @@ Public Class frmAddImgProductos
                     OBJ.LIMPIA(Me)
                 Else
                     Msgx.Mensaje("Error al Guardar el Registro")
+                    Exit Sub
                 End If
             End If
-            ' Reached on every path except the early exit on failed validation, so the form closes
-            ' even after an error message.
+            ' Reached only after a successful save; a failed validation or save returns early and
+            ' keeps the form open.
             Dispose()
         Catch ex As Exception : MsgBox(ex.Message) : End Try
     End Sub

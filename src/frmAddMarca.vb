@@ -69,6 +69,7 @@ Public Class frmAddMarca
                     OBJ.LIMPIA(Me)
                 Else
                     Msgx.Mensaje("Error al Actualizar el Registro")
+                    Exit Sub
                 End If
             Else ' nuevo registro
                 If ValidaObligatorio.Valida(Me) = 1 Then Exit Sub
@@ -78,10 +79,11 @@ Public Class frmAddMarca
                     OBJ.LIMPIA(Me)
                 Else
                     Msgx.Mensaje("Error al Guardar el Registro")
+                    Exit Sub
                 End If
             End If
-            ' Runs after success and after an error message alike. An exception skips it and
-            ' leaves the form open.
+            ' Runs only after a successful save. A failed save returns early and an exception
+            ' skips it, so the form stays open.
             Me.Dispose()
 
         Catch ex As Exception : MsgBox(ex.Message)

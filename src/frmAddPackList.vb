@@ -256,6 +256,7 @@ Public Class frmAddPackList
                     OBJ.LIMPIA(Me)
                 Else
                     Msgx.Mensaje("Error al Actualizar el Registro")
+                    Exit Sub
                 End If
             Else
                 If ValidaObligatorio.Valida(Me) = 1 Then
@@ -271,13 +272,15 @@ Public Class frmAddPackList
                         OBJ.LIMPIA(Me)
                     Else
                         Msgx.Mensaje("Error al Guardar el Registro")
+                        Exit Sub
                     End If
                 Else
                     Msgx.Mensaje("Error al Guardar el Registro")
+                    Exit Sub
                 End If
             End If
-            ' This runs after both success and error messages, so the form closes either way. An
-            ' exception skips it and keeps the form open.
+            ' This runs only after a successful save; a failed one returns early and keeps the
+            ' form open, as does an exception.
             Me.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message)

@@ -57,6 +57,7 @@ Public Class frmAddProcesos
                         OBJ.LIMPIA(CType(Me, Form))
                     Else
                         Msgx.Mensaje("Error al Actualizar el Registro")
+                        Exit Sub
                     End If
                 End If
             Else
@@ -69,6 +70,7 @@ Public Class frmAddProcesos
                         OBJ.LIMPIA(CType(Me, Form))
                     Else
                         Msgx.Mensaje("Error al Guardar el Registro")
+                        Exit Sub
                     End If
                 End If
             End If

@@ -132,6 +132,7 @@ Public Class frmAddProductos
 
                     Else
                         Variables.Msgx.Mensaje("Error al Actualizar el Registro")
+                        Exit Sub
 
                     End If
                 End If
@@ -152,6 +153,7 @@ Public Class frmAddProductos
 
                     Else
                         Variables.Msgx.Mensaje("Error al Guardar el Registro")
+                        Exit Sub
 
                     End If
                 End If
@@ -159,8 +161,8 @@ Public Class frmAddProductos
 
             End If
 
-            ' Reached after any save that passed validation, successful or not, so the form
-            ' closes. The validation exits above and any exception leave it open.
+            ' Reached only after a successful save, so the form closes. The validation and save
+            ' failures exit above and any exception leave it open.
             Me.Dispose()
 
         Catch ex As Exception

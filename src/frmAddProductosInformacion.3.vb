@@ -149,6 +149,7 @@ Partial Public Class frmAddProductosInformacion
                         OBJ.LIMPIA(Me)
                     Else
                         Msgx.Mensaje("Error al Guardar el Registro")
+                        Exit Sub
                     End If
                 End If
             End If

@@ -102,9 +102,11 @@ Partial Public Class frmAddProforma
                             OBJ.LIMPIA(Me)
                         Else
                             Msgx.Mensaje("Error al Guardar el Registro")
+                            Exit Sub
                         End If
                     Else
                         Msgx.Mensaje("Error al Actualizar el Registro")
+                        Exit Sub
                     End If
                 End If
             Else
@@ -119,13 +121,15 @@ Partial Public Class frmAddProforma
                         OBJ.LIMPIA(Me)
                     Else
                         Msgx.Mensaje("Error al Guardar el Registro")
+                        Exit Sub
                     End If
                 Else
                     Msgx.Mensaje("Error al Guardar el Registro")
+                    Exit Sub
                 End If
             End If
-            ' The form is disposed after either path once the lookup query has run and validation
-            ' passed, whether or not the save worked.
+            ' The form is disposed only after a successful save; a failed save returns early and
+            ' keeps it open.
             Dispose()
         Catch ex As Exception
             MsgBox(ex.Message)

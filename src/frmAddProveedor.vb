@@ -103,6 +103,7 @@ Public Class frmAddProveedor
                     OBJ.LIMPIA(Me)
                 Else
                     Msgx.Mensaje("Error al Actualizar el Registro")
+                    Exit Sub
                 End If
 
             Else
@@ -116,6 +117,7 @@ Public Class frmAddProveedor
                     OBJ.LIMPIA(Me)
                 Else
                     Msgx.Mensaje("Error al Guardar el Registro")
+                    Exit Sub
                 End If
 
             End If

@@ -168,10 +168,11 @@ Public Class frmAddSalidaRapida
                     End If
                 Else
                     Msgx.Mensaje("Error al Guardar el Registro")
+                    Exit Sub
                 End If
             End If
-            ' Reached after success, or after a failed save on the insert path; a failed check
-            ' or update on the update path also keeps the form open, as does an exception.
+            ' Reached after a successful save, or after a new header whose line failed, since the
+            ' update path would not write the line; any other failure keeps the form open.
             Me.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message)

@@ -258,9 +258,11 @@ Public Class frmAddSolicitudCompra
                             Variables.OBJ.LIMPIA(Me)
                         Else
                             Variables.Msgx.Mensaje("Error al Guardar el Registro")
+                            Exit Sub
                         End If
                     Else
                         Variables.Msgx.Mensaje("Error al Guardar el Registro")
+                        Exit Sub
                     End If
                 End If
 

@@ -70,6 +70,7 @@ Public Class frmAddTalla
                         OBJ.LIMPIA(Me)
                     Else
                         Msgx.Mensaje("Error al Actualizar el Registro")
+                        Exit Sub
                     End If
                 End If
 
@@ -84,11 +85,12 @@ Public Class frmAddTalla
                         OBJ.LIMPIA(Me)
                     Else
                         Msgx.Mensaje("Error al Guardar el Registro")
+                        Exit Sub
                     End If
                 End If
 
             End If
-            ' Reached after a save or a failed save.
+            ' Reached only after a successful save; a failed one keeps the form open.
             Me.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message)

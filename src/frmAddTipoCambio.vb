@@ -92,6 +92,7 @@ Public Class frmAddTipoCambio
                 End If
             Else
                 Msgx.Mensaje("Error al Guardar el Registro")
+                Exit Sub
             End If
             Me.Dispose()
         Catch ex As Exception

@@ -71,6 +71,7 @@ Public Class frmAddTipoDoc
                     OBJ.LIMPIA(Me)
                 Else
                     Msgx.Mensaje("Error al Actualizar el Registro")
+                    Exit Sub
                 End If
             Else
                 If ValidaObligatorio.Valida(Me) = 1 Then
@@ -82,11 +83,12 @@ Public Class frmAddTipoDoc
                     OBJ.LIMPIA(Me)
                 Else
                     Msgx.Mensaje("Error al Guardar el Registro")
+                    Exit Sub
                 End If
             End If
 
-            ' Reached after success or failure messages, so the form closes either way. Not
-            ' reached on failed validation or an exception.
+            ' Reached only after a successful save, so the form closes. Not reached on failed
+            ' validation, a failed save or an exception.
             Me.Dispose()
     
         Catch ex As Exception

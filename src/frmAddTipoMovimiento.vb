@@ -69,6 +69,7 @@ Public Class frmAddTipoMovimiento
                         Variables.OBJ.LIMPIA(Me)
                     Else
                         Variables.Msgx.Mensaje("Error al Actualizar el Registro")
+                        Exit Sub
                     End If
                 End If
             Else
@@ -81,9 +82,10 @@ Public Class frmAddTipoMovimiento
                     Variables.OBJ.LIMPIA(Me)
                 Else
                     Variables.Msgx.Mensaje("Error al Guardar el Registro")
+                    Exit Sub
                 End If
             End If
-            ' Reached after a success or a save error; an
+            ' Reached only after a successful save; a save error or an
             ' exception skips it and keeps the form open.
             Me.Dispose()
 

@@ -47,6 +47,7 @@ Public Class frmAddTipoPago
                         Variables.OBJ.LIMPIA(Me)
                     Else
                         Variables.Msgx.Mensaje("Error al Actualizar el Registro")
+                        Return
                     End If
                 End If
             Else
@@ -60,10 +61,11 @@ Public Class frmAddTipoPago
                         Variables.OBJ.LIMPIA(Me)
                     Else
                         Variables.Msgx.Mensaje("Error al Guardar el Registro")
+                        Return
                     End If
                 End If
             End If
-            ' Reached after success or a failed save alike, closing the form either way.
+            ' Reached only after a successful save; a failed one keeps the form open.
             Dispose()
         Catch ex As Exception
             MsgBox(ex.Message)

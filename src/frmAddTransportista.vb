@@ -98,6 +98,7 @@ Public Class frmAddTransportista
                         Variables.OBJ.LIMPIA(Me)
                     Else
                         Variables.Msgx.Mensaje("Error al Actualizar el Registro")
+                        Exit Sub
 
                     End If
                 End If
@@ -112,13 +113,14 @@ Public Class frmAddTransportista
                         Variables.OBJ.LIMPIA(Me)
                     Else
                         Variables.Msgx.Mensaje("Error al Guardar el Registro")
+                        Exit Sub
 
                     End If
                 End If
 
             End If
-            ' Reached after a save attempt whether it worked or not; a failed validation exits
-            ' earlier and keeps the form open.
+            ' Reached only after a successful save; a failed validation or save exits earlier and
+            ' keeps the form open.
             Me.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message)

@@ -76,6 +76,7 @@ Public Class frmAddUnidades
                     [Variables].OBJ.LIMPIA(Me)
                 Else
                     [Variables].Msgx.Mensaje("Error al Actualizar el Registro")
+                    Exit Sub
                 End If
             Else
                 If Me.ValidaObligatorio.Valida(Me) = 1 Then
@@ -87,11 +88,12 @@ Public Class frmAddUnidades
                     [Variables].OBJ.LIMPIA(Me)
                 Else
                     [Variables].Msgx.Mensaje("Error al Guardar el Registro")
+                    Exit Sub
                 End If
             End If
 
-            ' Closes the form after any save attempt, success or failure, but not after failed
-            ' validation.
+            ' Closes the form only after a successful save, not after a failed validation or
+            ' save.
             Dispose()
         Catch ex As Exception
             MsgBox(ex.Message)

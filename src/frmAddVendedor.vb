@@ -69,6 +69,7 @@ Public Class frmAddVendedor
                     OBJ.LIMPIA(Me)
                 Else
                     Msgx.Mensaje("Error al Actualizar el Registro")
+                    Exit Sub
                 End If
             Else
                 If ValidaObligatorio.Valida(Me) = 1 Then
@@ -79,10 +80,11 @@ Public Class frmAddVendedor
                     OBJ.LIMPIA(Me)
                 Else
                     Msgx.Mensaje("Error al Guardar el Registro")
+                    Exit Sub
                 End If
             End If
-            ' Reached after the success or error message. Validation exits and exceptions skip it,
-            ' so the form stays open for correction.
+            ' Reached only after a successful save. Validation and save failures exit and
+            ' exceptions skip it, so the form stays open for correction.
             Me.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message)

@@ -102,6 +102,7 @@ Public Class frmOtrosDatosTecnicos
                     OBJ.LIMPIA(Me)
                 Else
                     Msgx.Mensaje("Error al Actualizar el Registro")
+                    Exit Sub
                 End If
             Else
                 ' If required fields are missing, it stops here and the form stays open.
@@ -112,9 +113,11 @@ Public Class frmOtrosDatosTecnicos
                     OBJ.LIMPIA(Me)
                 Else
                     Msgx.Mensaje("Error al Guardar el Registro")
+                    Exit Sub
                 End If
             End If
-            ' The form closes after any handled result; after an exception it stays open.
+            ' The form closes only after a successful save; after a failed one or an exception it
+            ' stays open.
             Me.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message)

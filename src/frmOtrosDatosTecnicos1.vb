@@ -82,6 +82,7 @@ Public Class frmOtrosDatosTecnicos1
                     OBJ.LIMPIA(Me)
                 Else
                     Msgx.Mensaje("Error al Actualizar el Registro")
+                    Exit Sub
                 End If
             Else                                             'INSERTA
                 If ValidaObligatorio.Valida(Me) = 1 Then Exit Sub
@@ -90,6 +91,7 @@ Public Class frmOtrosDatosTecnicos1
                     OBJ.LIMPIA(Me)
                 Else
                     Msgx.Mensaje("Error al Guardar el Registro")
+                    Exit Sub
                 End If
             End If
             Me.Dispose()

@@ -508,13 +508,13 @@ Public Class DespachoTests
     End Sub
 
     <Fact>
-    Public Sub Factura_con_precios_sin_IGV_suma_el_18_por_ciento_y_escribe_el_total_en_letras()
+    Public Sub Factura_con_precios_sin_IGV_suma_el_18_por_ciento_escribe_el_total_en_letras_y_un_descuento_baja_la_base()
         Preparar()
         Dim principal = Usuario.Principal()
         Try
             Pulsar(principal, "Facturas")
             Dim lista = Hija(principal, "Facturas")
-            Dim montos As String = Nothing
+            Dim montos As String = Nothing, conDescuento As String = Nothing
             AlAbrir(Of frmAddFacturas)(Sub(f)
                                            Elegir(Cliente)
                                            f.btnCliente.PerformClick()
@@ -524,11 +524,16 @@ Public Class DespachoTests
                                            Cantidad(f.GridView1, "9200001", 2)
                                            Cantidad(f.GridView1, "9200002", 4)
                                            montos = String.Join("|", f.txtSubTotalMN.Text, f.txtImpuestoMN.Text, f.txtTotalMN.Text, f.txtMontoEnLetras.Text)
+                                           ' 10 % of the total, with Enter in the percentage box.
+                                           f.txtDescuentopor.Text = "10"
+                                           GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.txtDescuentopor, {New KeyEventArgs(Keys.Enter)})
+                                           conDescuento = String.Join("|", f.txtDescuentoMN.Text, f.txtSubTotalMN.Text, f.txtImpuestoMN.Text, f.txtTotalMN.Text)
                                            Pulsar(f, "Salir")
                                        End Sub)
             Pulsar(lista, "Nuevo")
             Esperar()
             Assert.Equal("120.00|21.60|141.60|SON : CIENTO CUARENTA Y UNO CON 60/100 NUEVOS SOLES", montos)
+            Assert.Equal("14.16|105.84|19.05|124.89", conDescuento)
         Finally
             principal.Close()
         End Try

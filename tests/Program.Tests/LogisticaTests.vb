@@ -162,6 +162,39 @@ Public Class LogisticaTests
     End Sub
 
     <Fact>
+    Public Sub OrdenCompra_nueva_cuyo_numero_tomo_otra_orden_recibe_el_siguiente_y_no_pisa_la_otra()
+        Dim principal = Usuario.Principal()
+        Try
+            Pulsar(principal, "Orden de Compra")
+            Dim lista = Hija(principal, "Orden de Compra")
+            Dim propuesto As String = Nothing, asignado As String = Nothing, otra As Integer
+            AlAbrir(Of frmAddOrdenCompra)(Sub(f)
+                                              propuesto = f.txtNroOrden.Text
+                                              otra = OrdenAbierta()
+                                              Elegir(Proveedor)
+                                              f.btnProveedor.PerformClick()
+                                              Pulsar(f.grd, "Adicionar Fila (F4)")
+                                              Elegir(ArticuloA)
+                                              BotonCelda(f.GridView1, f.Editor, 0)
+                                              f.GridView1.SetRowCellValue(0, "ORD_CANTIDAD", 7)
+                                              f.GridView1.SetRowCellValue(0, "ORD_COSTO", 2)
+                                              Pulsar(f, "Guardar")
+                                              asignado = f.txtNroOrden.Text
+                                              Pulsar(f, "Guardar")
+                                          End Sub)
+            Pulsar(lista, "Nuevo")
+            Assert.Equal(CInt(propuesto), otra)
+            Assert.Equal(otra + 1, CInt(asignado))
+            Assert.Contains("Registro Guardado Exitosamente", Mensajes)
+            Assert.Equal(88.5D, CDec(Valor("SELECT ORD_TOTAL FROM ORD_ORDEN_COMPRA WHERE CIA_CODIGO='01' AND ORD_NUMERO=:n", "n", otra)))
+            Assert.Equal({10D, 20D}, Cantidades(Filas("SELECT INV_CODIGO,ORD_CANTIDAD FROM ORD_ORDEN_DETALLE WHERE CIA_CODIGO='01' AND ORD_NUMERO=:n ORDER BY ORD_CONSECUTIVO", "n", otra)))
+            Assert.Equal({7D}, Cantidades(Filas("SELECT INV_CODIGO,ORD_CANTIDAD FROM ORD_ORDEN_DETALLE WHERE CIA_CODIGO='01' AND ORD_NUMERO=:n", "n", otra + 1)))
+        Finally
+            principal.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub OrdenCompra_sin_proveedor_no_admite_lineas_y_no_se_guarda()
         Dim principal = Usuario.Principal()
         Try

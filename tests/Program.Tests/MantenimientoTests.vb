@@ -408,6 +408,38 @@ Public Class MantenimientoTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub Suministro_nuevo_cuyo_codigo_tomo_otro_recibe_el_siguiente_y_no_pisa_al_otro()
+        Dim familia = Sufijo()
+        Dim codigo As String = Nothing, asignado As String = Nothing
+        Ejecutar("INSERT INTO FAM_FAMILIAS (FAM_CODIGO,FAM_NOMBRE) VALUES ('" & familia & "','FAMILIA CODIGO TOMADO')")
+        Dim principal = Usuario.Principal()
+        Try
+            Dim lista = Abrir(Of frmListProductos)(principal, "Suministros")
+            AlAbrir(Of frmAddProductos)(Sub(f)
+                                            codigo = f.txtCodigo.Text
+                                            Ejecutar("INSERT INTO INV_INVENTARIO (CIA_CODIGO,INV_CODIGO,INV_NOMBRE,UNI_CODIGO,BOD_TIPO,INV_PRECIO) VALUES ('01','" & codigo & "','PAPEL DE OTRO','01',0,3)")
+                                            f.txtNombre.Text = "PAPEL PROPIO"
+                                            Elegir("01")
+                                            f.btnBuscarUnidad.PerformClick()
+                                            Elegir(familia)
+                                            f.btnBuscarFamilia.PerformClick()
+                                            Pulsar(f, "Guardar")
+                                            asignado = f.txtCodigo.Text
+                                            Pulsar(f, "Guardar")
+                                        End Sub)
+            Pulsar(lista, "Nuevo")
+            Assert.Equal(CInt(codigo) + 1, CInt(asignado))
+            Assert.Contains("Registro Guardado Exitosamente", Mensajes)
+            Assert.Equal("PAPEL DE OTRO", Valor("SELECT INV_NOMBRE FROM INV_INVENTARIO WHERE CIA_CODIGO='01' AND INV_CODIGO='" & codigo & "'"))
+            Assert.Equal("PAPEL PROPIO", Valor("SELECT INV_NOMBRE FROM INV_INVENTARIO WHERE CIA_CODIGO='01' AND INV_CODIGO='" & asignado & "'"))
+        Finally
+            principal.Close()
+            Ejecutar("DELETE FROM INV_INVENTARIO WHERE CIA_CODIGO='01' AND INV_CODIGO IN ('" & codigo & "','" & asignado & "')")
+            Ejecutar("DELETE FROM FAM_FAMILIAS WHERE FAM_CODIGO='" & familia & "'")
+        End Try
+    End Sub
+
     ' ---- J23 Expenses register: Anular voids the expense itself, and Eliminar then deletes it alone ----
     <Fact>
     Public Sub Gasto_anulado_pasa_a_estado_A_sin_tocar_la_factura_ni_el_gasto_del_mismo_numero_y_se_elimina()

@@ -1,4 +1,0 @@
-Partial Public Class frmPrincipal
-    Inherits DevExpress.XtraBars.Ribbon.RibbonForm
-
-End Class

@@ -90,7 +90,7 @@ Public Class frmAddBodega
     ''' NuevoModifica must be set before the form loads: "N" creates a new record, "E" edits one.
     ''' Any other value leaves both fields empty.
     ''' </summary>
-    Private Sub frmAddProducto_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmAddBodega_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         If m_NuevoModifica = "N" Then
             ' The database adds 1 to the highest code for this company. If the highest code is 07,

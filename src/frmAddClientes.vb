@@ -130,7 +130,7 @@ Public Class frmAddClientes
     ''' "N" opens a blank entry with today's date. "E" loads the record named by ModificaNro and
     ''' locks the code. Any other value touches neither.
     ''' </summary>
-    Private Sub frmAddProducto_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmAddClientes_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If m_NuevoModifica = "N" Then
             txtCodigo.Focus()
             dtpFecha.Text = Date.Now

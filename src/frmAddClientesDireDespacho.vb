@@ -150,7 +150,7 @@ Public Class frmAddClientesDireDespacho
     End Sub
 
 
-    Private Sub frmAddProducto_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmAddClientesDireDespacho_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
 
         If m_NuevoModifica = "N" Then
             ' MAX+1 runs over the whole company, not per client, e.g. a highest code of 41 gives

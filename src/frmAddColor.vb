@@ -96,7 +96,7 @@ Public Class frmAddColor
     Private Sub btnSalir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSalir.Click
         Me.Dispose()
     End Sub
-    Private Sub frmAddProducto_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmAddColor_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If m_NuevoModifica = "N" Then
             ' The next code is shown when the window opens and read again when it saves.
             Dim cadena As String = "SELECT MAX(COL_CODIGO)+1 FROM TIP_COLOR "

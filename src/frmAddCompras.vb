@@ -125,7 +125,7 @@ Public Class frmAddCompras
         ' Text that does not parse throws, and the caller's Catch shows the message.
         Return Decimal.Parse(CStr(valor), Globalization.NumberStyles.Number, Globalization.CultureInfo.CurrentCulture).ToString(Globalization.CultureInfo.InvariantCulture)
     End Function
-    Private Sub frmAddProducto_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmAddCompras_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         LoadDocumentos()
         LoadMoneda()
         ' NuevoModifica must be set before the form is shown, because Load reads it. Any value

@@ -86,7 +86,7 @@ Public Class frmAddComprension
         Me.Dispose()
     End Sub
 
-    Private Sub frmAddProducto_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmAddComprension_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Only "N" (new) and "E" (edit) fill the form. Any other value leaves it blank.
         If m_NuevoModifica = "N" Then
             Dim _Select As String = "SELECT MAX(OTR_CODIGO)+1 FROM TIP_OTROS1 "

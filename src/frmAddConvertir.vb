@@ -138,7 +138,7 @@ Public Class frmAddConvertir
 #End Region
 
 #Region "Eventos"
-    Private Sub frmAddProducto_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmAddConvertir_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' CrearTemporal must run before LoadDatos, because LoadDetalleCon adds rows to
         ' TempoDetLote.

@@ -34,7 +34,7 @@ Public Class frmAddEntradas
         End Set
     End Property
     
-    Private Sub frmAddGuias_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmAddEntradas_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = "Registro de Entradas"
         Dim ds As New DataSet
         Dim Inicio As Integer = 1
@@ -59,7 +59,7 @@ Public Class frmAddEntradas
         Me.Dispose()
     End Sub
 
-    Private Sub btnCliente_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnProveedor.Click
+    Private Sub btnProveedor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnProveedor.Click
         Dim F As New clsFind.frmBusqueda
         F.m_Tablas = "PRO_PROVEEDOR"
         F.m_Condicion = ""

@@ -47,7 +47,7 @@ Public Class frmAddEntradasPT
 #End Region
 
 #Region "Metodos"
-    Private Sub frmAddGuias_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmAddEntradasPT_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = "Registro de Entradas"
         Dim dts As New DataSet
 

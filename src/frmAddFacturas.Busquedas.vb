@@ -28,7 +28,7 @@ Partial Public Class frmAddFacturas
     Private Sub frmAddFacturas_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Me.Dispose()
     End Sub
-    Private Sub frmAddGuias_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmAddFacturas_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim dstTemporal As DataSet = New DataSet
         Dim Llenar As Integer = 1
         Me.Text = "Registro de Facturas"

@@ -59,7 +59,7 @@ Public Class frmAddFamilias
         Me.Dispose()
     End Sub
 
-    Private Sub frmAddProducto_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmAddFamilias_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If m_NuevoModifica = "N" Then
             txtCodigo.Enabled = True
             dtpFecha.Text = CStr(Date.Now)

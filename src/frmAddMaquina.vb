@@ -97,7 +97,7 @@ Public Class frmAddMaquina
         Dispose()
     End Sub
 
-    Private Sub frmAddProducto_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmAddMaquina_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' "N" proposes a new code, "E" loads ModificaNro; any other value leaves the code empty
         ' and editable.
         If m_NuevoModifica = "N" Then

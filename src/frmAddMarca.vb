@@ -94,7 +94,7 @@ Public Class frmAddMarca
         Me.Dispose()
     End Sub
 
-    Private Sub frmAddProducto_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmAddMarca_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If m_NuevoModifica = "N" Then
             Dim SQL As String
             ' MAX returns NULL on an empty table, so the sum is NULL too. A highest code of '41'

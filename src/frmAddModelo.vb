@@ -80,7 +80,7 @@ Public Class frmAddModelo
         Dispose()
     End Sub
 
-    Private Sub frmAddProducto_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmAddModelo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         If m_NuevoModifica = "N" Then
             Dim Sql As String = "SELECT MAX(MOD_CODIGO)+1 FROM TIP_MODELO "

@@ -99,7 +99,7 @@ Public Class frmAddOperario
         Me.Dispose()
     End Sub
 
-    Private Sub frmAddProducto_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmAddOperario_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim strSql As String
 
         ' Only "N" and "E" are handled; any other value leaves the code empty and editable.

@@ -33,7 +33,7 @@ Partial Public Class frmAddOrdenCompra
 
     End Sub
 
-    Private Sub frmAddGuias_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmAddOrdenCompra_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim Consecutivo, SqlConsultaSoli As String
         Dim dts, dtp As DataSet
         Dim filass As Integer
@@ -66,7 +66,7 @@ Partial Public Class frmAddOrdenCompra
         Me.Dispose()
     End Sub
 
-    Private Sub btnCliente_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnProveedor.Click
+    Private Sub btnProveedor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnProveedor.Click
         Dim Buscar As clsFind.frmBusqueda
         Buscar = New clsFind.frmBusqueda
         Buscar.m_Tablas = "PRO_PROVEEDOR A LEFT JOIN TIP_TIPO_PAGO B ON A.PRO_CONDICION=B.FAC_TIPOPAGO "

@@ -67,7 +67,7 @@ Partial Public Class frmAddOrdenTrabajo
     End Property
 
 
-    Private Sub frmOrdenTrabajo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmAddOrdenTrabajo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If Me.m_NuevoModifica = "N" Then
             'sACAMOS LOS nuevoS CODIGOS
             Dim strSql As String

@@ -84,7 +84,7 @@ Public Class frmAddProcesos
         Me.Dispose()
     End Sub
 
-    Private Sub frmAddProducto_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmAddProcesos_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = "Registro de Procesos"
         If m_NuevoModifica = "N" Then
             Dim ssql = "SELECT MAX(PRO_CODIGO)+1 FROM PRO_PROCESOS WHERE CIA_CODIGO='" & m_CompaniaNet.Codigo & "'"

@@ -178,7 +178,7 @@ Public Class frmAddProductos
 
     End Sub
 
-    Private Sub frmAddProducto_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmAddProductos_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         If m_NuevoModifica = "N" Then
             Me.chkSuministro.Enabled = False

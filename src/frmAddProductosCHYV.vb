@@ -217,7 +217,7 @@ Public Class frmAddProductosCHYV
         Dispose()
     End Sub
 
-    Private Sub frmAddProducto_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmAddProductosCHYV_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The same visibility setup is repeated in the "E" branch. Change both together.
         If m_NuevoModifica = "N" Then
             dtpFecha.Text = Date.Now

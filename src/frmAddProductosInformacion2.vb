@@ -60,7 +60,7 @@ Public Class frmAddProductosInformacion2
 	''' Code, name and ActivaGuardar are read only here, so the caller must set them before showing
 	''' the form.
 	''' </summary>
-	Private Sub frmAddProductosInformacion_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+	Private Sub frmAddProductosInformacion2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 		txtCodigo.Text = m_ModificaNro
 		txtNombre.Text = m_NomProducto
 

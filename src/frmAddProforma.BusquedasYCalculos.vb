@@ -28,11 +28,11 @@ Partial Public Class frmAddProforma
     End Property
 #End Region
 
-    Private Sub frmAddFacturas_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmAddProforma_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Me.Dispose()
     End Sub
 
-    Private Sub frmAddGuias_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmAddProforma_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim DataSet1 As New DataSet, Sql As String
         Dim ConsecutivoAutomatico1 As Integer = 1
         Me.Text = "Registro de Proforma"

@@ -133,7 +133,7 @@ Public Class frmAddProveedor
         Me.Dispose()
     End Sub
 
-    Private Sub frmAddProducto_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmAddProveedor_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' Any value other than "N" or "E" loads no data and leaves the code field as designed.
         If m_NuevoModifica = "N" Then ''SI ES NUEVO

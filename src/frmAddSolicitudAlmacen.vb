@@ -33,7 +33,7 @@ Public Class frmAddSolicitudAlmacen
             m_ModificaNro = Value
         End Set
     End Property
-    Private Sub frmAddGuias_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmAddSolicitudAlmacen_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim dts As New DataSet
         Dim i As Integer = 1
         Me.Text = "Registro de Solicitud de Almacen"

@@ -61,7 +61,7 @@ Public Class frmAddSolicitudCompra
 
     'EVENTO LOAD DE LA FORMA GENERA LA PANTALLA PARA DIGITAR Y EDITAR
 #Region "LOAD DE LA FORMA"
-    Private Sub frmAddGuias_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmAddSolicitudCompra_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'TITULO DE LA FORMA
         Me.Text = "Registro de Solicitud de Compra"
 

@@ -104,7 +104,7 @@ Public Class frmAddTalla
 
     End Sub
 
-    Private Sub frmAddProducto_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmAddTalla_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Any value other than "N" or "E" leaves the fields empty and the code editable.
         If m_NuevoModifica = "N" Then
             Dim Seccion As String

@@ -101,7 +101,7 @@ Public Class frmAddTipoDoc
         Me.Dispose()
     End Sub
 
-    Private Sub frmAddProducto_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmAddTipoDoc_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Any other value leaves the code editable and the date unset.
         If m_NuevoModifica = "N" Then
             txtCodigo.Enabled() = True

@@ -98,7 +98,7 @@ Public Class frmAddTipoMovimiento
         Me.Dispose()
     End Sub
 
-    Private Sub frmAddProducto_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmAddTipoMovimiento_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
 
         ' Only "N" and "E" are handled; any other value opens an empty form with no date set.

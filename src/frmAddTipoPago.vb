@@ -76,7 +76,7 @@ Public Class frmAddTipoPago
         Dispose()
     End Sub
 
-    Private Sub frmAddProducto_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmAddTipoPago_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Any other value leaves the code field empty and editable, with nothing preloaded.
         If m_NuevoModifica = "N" Then
             Dim sSQLConsecutivo As String = "SELECT MAX(FAC_TIPOPAGO)+1 FROM TIP_TIPO_PAGO "

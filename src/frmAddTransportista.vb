@@ -135,7 +135,7 @@ Public Class frmAddTransportista
         Me.Dispose()
     End Sub
 
-    Private Sub frmAddProducto_Load( _
+    Private Sub frmAddTransportista_Load( _
     ByVal sender As System.Object, _
     ByVal e As System.EventArgs) _
     Handles MyBase.Load

@@ -106,7 +106,7 @@ Public Class frmAddUnidades
 
     End Sub
 
-    Private Sub frmAddProducto_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmAddUnidades_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         If Me.m_NuevoModifica = "N" Then 'Nueva unidad
             ' The next code is the company's highest numeric code plus one, e.g. 12 gives 13.

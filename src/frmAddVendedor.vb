@@ -95,7 +95,7 @@ Public Class frmAddVendedor
         Me.Dispose()
     End Sub
 
-    Private Sub frmAddProducto_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmAddVendedor_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         ' Any value other than "N" or "E" leaves the form blank with the code field enabled.
         If m_NuevoModifica = "N" Then
             txtCodigo.Enabled = False

@@ -65,9 +65,9 @@ Public Class frmConInventarios
         End Try
     End Sub
 
-    Private Sub frmListBCT_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmConInventarios_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
     End Sub
-    Private Sub frmListTablaHumedadR_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmConInventarios_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         CargarDatos()
     End Sub
 

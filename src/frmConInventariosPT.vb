@@ -80,10 +80,10 @@ Public Class frmConInventariosPT
         End Try
     End Sub
 
-    Private Sub frmListBCT_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmConInventariosPT_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
     End Sub
 
-    Private Sub frmListTablaHumedadR_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmConInventariosPT_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Call CargarDatos()
     End Sub
 

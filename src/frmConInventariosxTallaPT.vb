@@ -62,10 +62,10 @@ Public Class frmConInventariosxTallaPT
     End Sub
 
 
-    Private Sub frmListBCT_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmConInventariosxTallaPT_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
     End Sub
 
-    Private Sub frmListTablaHumedadR_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmConInventariosxTallaPT_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         CargarDatos()
     End Sub
 

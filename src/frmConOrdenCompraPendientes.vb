@@ -48,11 +48,11 @@ Public Class frmConOrdenCompraPendientes
 
     End Sub
 
-    Private Sub frmListBCT_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmConOrdenCompraPendientes_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
     End Sub
 
-    Private Sub frmListTablaHumedadR_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmConOrdenCompraPendientes_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' CrearTemporal must run first: LoadDetalleSolicitud clears and fills Tempo, which is
         ' Nothing until CrearTemporal creates it.
         CrearTemporal()

@@ -29,10 +29,10 @@ Public Class frmConSolicitudPendientes
     Dim curFileName As String
     Private Sub toolAdiciona_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles toolAdiciona.Click
     End Sub
-    Private Sub frmListBCT_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmConSolicitudPendientes_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
     End Sub
-    Private Sub frmListTablaHumedadR_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmConSolicitudPendientes_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' CrearTemporal must run before LoadDetalleSolicitud, because the load clears and fills
         ' Tempo, which only exists after CrearTemporal has built it.
         Call CrearTemporal()

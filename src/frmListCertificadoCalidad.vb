@@ -45,7 +45,7 @@ Public Class frmListCertificadoCalidad
         End Try
     End Sub
 
-    Private Sub frmListBCT_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmListCertificadoCalidad_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
     End Sub
 
@@ -134,7 +134,7 @@ Public Class frmListCertificadoCalidad
         End Try
     End Sub
 
-    Private Sub frmListOrdenCompra_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmListCertificadoCalidad_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         CargarDatos()
     End Sub
 

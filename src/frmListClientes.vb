@@ -39,10 +39,10 @@ Public Class frmListClientes
         End Try
     End Sub
 
-    Private Sub frmListBCT_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub frmListClientes_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
     End Sub
 
-    Private Sub frmListTablaHumedadR_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmListClientes_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         CargarDatos()
     End Sub
 

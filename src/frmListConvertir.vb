@@ -41,10 +41,10 @@ Public Class frmListConvertir
             cnn.Close()
         End Try
     End Sub
-    Private Sub frmListBCT_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub frmListConvertir_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
     End Sub
 
-    Private Sub frmListMaquinas_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmListConvertir_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Call CargarDatos()
     End Sub
 
@@ -71,7 +71,7 @@ Public Class frmListConvertir
             frmAddConvertir.ShowDialog()
             Call CargarDatos()
         ElseIf strDescripcion = "Editar" Then
-            EditarFamilia()
+            EditarConvertir()
         ElseIf strDescripcion = "Eliminar" Then
             Call MensajeEliminar()
         ElseIf strDescripcion = "Imprimir" Then
@@ -103,9 +103,9 @@ Public Class frmListConvertir
     End Sub
 
     Private Sub toolEditar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles toolEditar.Click
-        Call EditarFamilia()
+        Call EditarConvertir()
     End Sub
-    Private Sub EditarFamilia()
+    Private Sub EditarConvertir()
         Dim row As DataRow = Me.GridView1.GetDataRow(Me.GridView1.FocusedRowHandle)
         Dim strCodigo As String = ""
         Try
@@ -129,7 +129,7 @@ Public Class frmListConvertir
     End Sub
 
     Private Sub grd_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles grd.DoubleClick
-        Call EditarFamilia()
+        Call EditarConvertir()
     End Sub
 
 End Class

@@ -49,7 +49,7 @@ Public Class frmListDetalleLote
 
     End Sub
 
-    Private Sub frmListBCT_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmListDetalleLote_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
     End Sub
 
     Private Sub frmListDetalleLote_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
@@ -63,7 +63,7 @@ Public Class frmListDetalleLote
 
     End Sub
 
-    Private Sub frmListMaquinas_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmListDetalleLote_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' TempoDetLote must exist before any item row gets focus, because the focus handler clears
         ' it outside its Try block.

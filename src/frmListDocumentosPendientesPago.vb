@@ -88,10 +88,10 @@ Public Class frmListDocumentosPendientesPago
             If cnn.State = System.Data.ConnectionState.Open Then cnn.Close()
         End Try
     End Sub
-    Private Sub frmListBCT_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmListDocumentosPendientesPago_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
     End Sub
-    Private Sub frmListMaquinas_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmListDocumentosPendientesPago_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         CargarDatos()
     End Sub
 

@@ -104,7 +104,7 @@ Public Class frmListEntradas
 
     End Sub
 
-    Private Sub frmListBCT_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmListEntradas_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
     End Sub
 
@@ -112,7 +112,7 @@ Public Class frmListEntradas
     ''' <summary>
     ''' The first load depends on Me.Text, which must be set before the form loads.
     ''' </summary>
-    Private Sub frmListTablaHumedadR_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmListEntradas_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         CargarDatos()
     End Sub
 

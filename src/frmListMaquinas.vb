@@ -43,7 +43,7 @@ Public Class frmListMaquinas
             cnn.Close()
         End Try
     End Sub
-    Private Sub frmListBCT_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmListMaquinas_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
     End Sub
     Private Sub frmListMaquinas_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load

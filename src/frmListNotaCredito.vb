@@ -69,11 +69,11 @@ Public Class frmListNotaCredito
 
     End Sub
 
-    Private Sub frmListBCT_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmListNotaCredito_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
     End Sub
 
-    Private Sub frmListMaquinas_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmListNotaCredito_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Call CargarDatos()
     End Sub
 

@@ -55,10 +55,10 @@ Public Class frmListProcesos
         End Try
     End Sub
 
-    Private Sub frmListBCT_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub frmListProcesos_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
     End Sub
 
-    Private Sub frmListTablaHumedadR_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmListProcesos_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         CargarDatos()
     End Sub
 

@@ -55,10 +55,10 @@ Public Class frmListProveedor
             cnn.Close()
         End Try
     End Sub
-    Private Sub frmListBCT_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmListProveedor_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
     End Sub
 
-    Private Sub frmListTablaHumedadR_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmListProveedor_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Call CargarDatos()
     End Sub
 

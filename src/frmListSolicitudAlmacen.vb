@@ -40,7 +40,7 @@ Public Class frmListSolicitudAlmacen
     End Sub
 
 
-    Private Sub frmListBCT_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub frmListSolicitudAlmacen_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
     End Sub
 
 
@@ -134,7 +134,7 @@ Public Class frmListSolicitudAlmacen
 
     End Sub
 
-    Private Sub frmListOrdenCompra_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmListSolicitudAlmacen_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Call CargarDatos()
     End Sub
 

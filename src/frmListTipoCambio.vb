@@ -54,12 +54,12 @@ Public Class frmListTipoCambio
 
     End Sub
 
-    Private Sub frmListBCT_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmListTipoCambio_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
     End Sub
 
 
-    Private Sub frmListMaquinas_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmListTipoCambio_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         CargarDatos()
     End Sub
 

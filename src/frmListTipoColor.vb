@@ -42,10 +42,10 @@ Public Class frmListTipoColor
         End Try
     End Sub
 
-    Private Sub frmListBCT_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmListTipoColor_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
     End Sub
 
-    Private Sub frmListMaquinas_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmListTipoColor_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         CargarDatos()
     End Sub
 
@@ -71,7 +71,7 @@ Public Class frmListTipoColor
                 frmAddColor.ShowDialog()
                 CargarDatos()
             Case "Editar"
-                EditarTipoMovimiento()
+                EditarColor()
             Case "Eliminar"
                 MensajeEliminar()
             Case "Imprimir"
@@ -105,10 +105,10 @@ Public Class frmListTipoColor
     End Sub
 
     Private Sub toolEditar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles toolEditar.Click
-        EditarTipoMovimiento()
+        EditarColor()
     End Sub
 
-    Private Sub EditarTipoMovimiento()
+    Private Sub EditarColor()
         Dim row As DataRow = GridView1.GetDataRow(GridView1.FocusedRowHandle)
         If row Is Nothing Then Exit Sub
         Dim codigo As String = ""
@@ -130,6 +130,6 @@ Public Class frmListTipoColor
     End Sub
 
     Private Sub grd_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles grd.DoubleClick
-        EditarTipoMovimiento()
+        EditarColor()
     End Sub
 End Class

@@ -42,12 +42,12 @@ Public Class frmListTipoComprension
         End Try
     End Sub
 
-    Private Sub frmListBCT_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub frmListTipoComprension_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
 
 
     End Sub
 
-    Private Sub frmListMaquinas_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmListTipoComprension_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         CargarDatos()
     End Sub
 
@@ -74,7 +74,7 @@ Public Class frmListTipoComprension
                 frmAddComprension.ShowDialog()
                 CargarDatos()
             Case "Editar"
-                EditarTipoMovimiento()
+                EditarComprension()
             Case "Eliminar"
                 MensajeEliminar()
             Case "Imprimir"
@@ -108,9 +108,9 @@ Public Class frmListTipoComprension
         End If
     End Sub
     Private Sub toolEditar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles toolEditar.Click
-        EditarTipoMovimiento()
+        EditarComprension()
     End Sub
-    Private Sub EditarTipoMovimiento()
+    Private Sub EditarComprension()
         'VALOR DE LA LINEA EN LA GRILLA
         Dim z As DataRow = GridView1.GetDataRow(GridView1.FocusedRowHandle)
         Dim strCodigo As String = ""
@@ -133,6 +133,6 @@ Public Class frmListTipoComprension
         End Try
     End Sub
     Private Sub grd_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles grd.DoubleClick
-        EditarTipoMovimiento()
+        EditarComprension()
     End Sub
 End Class

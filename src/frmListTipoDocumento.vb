@@ -45,11 +45,11 @@ Public Class frmListTipoDocumento
     End Sub
 
 
-    Private Sub frmListBCT_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmListTipoDocumento_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
     End Sub
 
-    Private Sub frmListMaquinas_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmListTipoDocumento_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         CargarDatos()
     End Sub
@@ -80,7 +80,7 @@ Public Class frmListTipoDocumento
 
                 CargarDatos()
             Case "Editar"
-                EditarTipoMovimiento()
+                EditarTipoDocumento()
             Case "Eliminar"
                 MensajeEliminar()
             Case "Imprimir"
@@ -118,10 +118,10 @@ Public Class frmListTipoDocumento
     End Sub
 
     Private Sub toolEditar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles toolEditar.Click
-        EditarTipoMovimiento()
+        EditarTipoDocumento()
     End Sub
 
-    Private Sub EditarTipoMovimiento()
+    Private Sub EditarTipoDocumento()
         Dim dr As DataRow = GridView1.GetDataRow(GridView1.FocusedRowHandle)
         Dim numero As String = ""
         Try
@@ -144,6 +144,6 @@ Public Class frmListTipoDocumento
     End Sub
 
     Private Sub grd_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles grd.DoubleClick
-        EditarTipoMovimiento()
+        EditarTipoDocumento()
     End Sub
 End Class

@@ -43,9 +43,9 @@ Public Class frmListTipoMarca
             cnn.Close()
         End Try
     End Sub
-    Private Sub frmListBCT_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmListTipoMarca_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
     End Sub
-    Private Sub frmListMaquinas_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmListTipoMarca_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         CargarDatos()
     End Sub
     Private Sub toolRefrescar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles toolRefrescar.Click
@@ -68,7 +68,7 @@ Public Class frmListTipoMarca
                 frmAddMarca.ShowDialog()
                 CargarDatos()
             Case "Editar"
-                EditarTipoMovimiento()
+                EditarMarca()
             Case "Eliminar"
                 MensajeEliminar()
             Case "Imprimir"
@@ -99,10 +99,10 @@ Public Class frmListTipoMarca
         End If
     End Sub
     Private Sub toolEditar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles toolEditar.Click
-        EditarTipoMovimiento()
+        EditarMarca()
 
     End Sub
-    Private Sub EditarTipoMovimiento()
+    Private Sub EditarMarca()
 
         Dim dr As DataRow = GridView1.GetDataRow(GridView1.FocusedRowHandle)
         Dim Codigo As String = ""
@@ -126,7 +126,7 @@ Public Class frmListTipoMarca
         End Try
     End Sub
     Private Sub grd_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles grd.DoubleClick
-        EditarTipoMovimiento()
+        EditarMarca()
     End Sub
 #End Region
 End Class

@@ -49,12 +49,12 @@ Public Class frmListTipoModelo
     End Sub
 
 
-    Private Sub frmListBCT_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub frmListTipoModelo_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
 
 
     End Sub
 
-    Private Sub frmListMaquinas_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmListTipoModelo_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         CargarDatos()
     End Sub
 
@@ -89,7 +89,7 @@ Public Class frmListTipoModelo
                 frmAddModelo.ShowDialog()
                 CargarDatos()
             Case "Editar"
-                EditarTipoMovimiento()
+                EditarModelo()
             Case "Eliminar"
                 MensajeEliminar()
             Case "Imprimir"
@@ -125,9 +125,9 @@ Public Class frmListTipoModelo
 
     End Sub
     Private Sub toolEditar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles toolEditar.Click
-        EditarTipoMovimiento()
+        EditarModelo()
     End Sub
-    Private Sub EditarTipoMovimiento()
+    Private Sub EditarModelo()
         Dim dataFila As DataRow = GridView1.GetDataRow(GridView1.FocusedRowHandle)
         If dataFila Is Nothing Then Exit Sub
         Dim strCodigo As String = ""
@@ -148,6 +148,6 @@ Public Class frmListTipoModelo
     End Sub
 
     Private Sub grd_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles grd.DoubleClick
-        EditarTipoMovimiento()
+        EditarModelo()
     End Sub
 End Class

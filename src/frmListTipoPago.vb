@@ -46,12 +46,12 @@ Public Class frmListTipoPago
         End Try
 
     End Sub
-    Private Sub frmListBCT_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmListTipoPago_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
 
     End Sub
 
-    Private Sub frmListMaquinas_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmListTipoPago_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         CargarDatos()
     End Sub
 

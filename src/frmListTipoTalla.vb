@@ -48,11 +48,11 @@ Public Class frmListTipoTalla
             cnn.Close()
         End Try
     End Sub
-    Private Sub frmListBCT_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub frmListTipoTalla_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
 
     End Sub
 
-    Private Sub frmListMaquinas_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmListTipoTalla_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         CargarDatos()
 
     End Sub
@@ -81,7 +81,7 @@ Public Class frmListTipoTalla
                 frmAddTalla.ShowDialog()
                 CargarDatos()
             Case "Editar"
-                EditarTipoMovimiento()
+                EditarTalla()
             Case "Eliminar"
                 MensajeEliminar()
             Case "Imprimir"
@@ -115,9 +115,9 @@ Public Class frmListTipoTalla
     End Sub
 
     Private Sub toolEditar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles toolEditar.Click
-        EditarTipoMovimiento()
+        EditarTalla()
     End Sub
-    Private Sub EditarTipoMovimiento()
+    Private Sub EditarTalla()
         Dim drFila As DataRow
         drFila = GridView1.GetDataRow(GridView1.FocusedRowHandle)
         If drFila Is Nothing Then Exit Sub
@@ -139,6 +139,6 @@ Public Class frmListTipoTalla
     End Sub
 
     Private Sub grd_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles grd.DoubleClick
-        EditarTipoMovimiento()
+        EditarTalla()
     End Sub
 End Class

@@ -46,7 +46,7 @@ Public Class frmOtrosDatosTecnicos1
         End Set
     End Property
 #End Region
-    Private Sub frmOtrosDatosTecnicos_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmOtrosDatosTecnicos1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = "Detalle del Producto"
         txtCodigo.Text = m_ModificaNro
         txtNombre.Text = m_NomProducto

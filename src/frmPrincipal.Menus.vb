@@ -204,7 +204,7 @@ Partial Public Class frmPrincipal
         End If
     End Sub
 
-    Private Sub btnTipoMivimiento_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnTipoMovimiento.ItemClick
+    Private Sub btnTipoMovimiento_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnTipoMovimiento.ItemClick
         Dim objForm As System.Windows.Forms.Form = Nothing
 
         objForm = New frmListTipoMovimiento
@@ -279,7 +279,7 @@ Partial Public Class frmPrincipal
         End If
     End Sub
 
-    Private Sub brnOrdenCompra_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnOrdenCompra.ItemClick
+    Private Sub btnOrdenCompra_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnOrdenCompra.ItemClick
         Dim objForm As System.Windows.Forms.Form = Nothing
 
         objForm = New frmListOrdenCompra

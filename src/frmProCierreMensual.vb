@@ -79,7 +79,7 @@ Public Class frmProCierreMensual
         Me.Dispose()
     End Sub
 
-    Private Sub frmAddProducto_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmProCierreMensual_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Me.Text = "Proceso Cierre Mensual"
         ' Both warehouse boxes start empty on every open, so a warehouse has to be picked before

@@ -64,7 +64,7 @@ Public Class OracleClientTests
         Try
             Ejecutar(InsertBodega("01", "CENTRAL", "T2"))
             Ejecutar(InsertBodega("07", "TIENDA", "T2"))
-            ' frmAddBodega.frmAddProducto_Load
+            ' frmAddBodega.frmAddBodega_Load
             Dim Valor As Object = Consultar("SELECT MAX(BOD_BODEGA)+1 FROM BOD_BODEGAS WHERE CIA_CODIGO='T2'").Rows(0)(0)
             Assert.IsType(Of Decimal)(Valor)
             Assert.Equal(8D, Valor)

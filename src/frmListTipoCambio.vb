@@ -114,8 +114,7 @@ Public Class frmListTipoCambio
         Dim dr As DataRow = GridView1.GetDataRow(GridView1.FocusedRowHandle)
         If dr Is Nothing Then Exit Sub
         Dim res As MsgBoxResult = MsgBox("Esta seguro de eliminar el registro?", MsgBoxStyle.OkCancel, "Mensaje")
-        ' 1 is MsgBoxResult.Ok.
-        If res = 1 Then
+        If res = MsgBoxResult.Ok Then
             EliminarDatos(dr(0).ToString)
             CargarDatos()
         End If

@@ -237,7 +237,7 @@ Partial Public Class frmAddGuias
         Try
             For i = 0 To TempoGuia.Rows.Count - 1
                 ' A line with a blank DET_TOTAL adds nothing to the subtotal.
-                If TempoGuia.Rows(i)("DET_TOTAL") IsNot System.DBNull.Value AndAlso TempoGuia.Rows(i)("DET_TOTAL").ToString().Trim().Length > 0 Then
+                If TempoGuia.Rows(i)("DET_TOTAL").ToString().Trim().Length > 0 Then
                     l_subtotal = l_subtotal + Format(CDec(TempoGuia.Rows(i)("DET_TOTAL").ToString), "###0.00")
                 End If
             Next

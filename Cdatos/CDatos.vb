@@ -10,10 +10,11 @@ Public Class CDatos
         Return ConfigurationManager.ConnectionStrings("Oracle").ConnectionString
     End Function
 
-    Public Function Consultar(ByVal Sql As String, ByVal BaseDatos As Integer) As DataSet
+    Public Function Consultar(ByVal Sql As String, ByVal BaseDatos As Integer, ByVal ParamArray Parametros() As OracleParameter) As DataSet
         Dim ds As New DataSet
         Using cnn As New OracleConnection(cadenaconexion())
             Dim da As New OracleDataAdapter(Sql, cnn)
+            da.SelectCommand.Parameters.AddRange(Parametros)
             da.Fill(ds)
         End Using
         Return ds

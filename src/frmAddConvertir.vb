@@ -349,14 +349,16 @@ Public Class frmAddConvertir
             Exit Function
         End If
         Dim filaActual As DataRow = GridView1.GetDataRow(GridView1.FocusedRowHandle)
+        Dim Sentencias As New List(Of String)
         Try
             GridView1.MoveFirst()
 
             ' Deleting first and then inserting means saving again replaces the previous set
-            ' instead of duplicating it.
+            ' instead of duplicating it. All of it runs in one transaction, so a failed line leaves
+            ' the saved set as it was.
             SQL_IDETc = "DELETE INV_TRANSFORMACION_BOB WHERE CIA_CODIGO='" & m_CompaniaNet.Codigo & "' AND TRA_NUMERO=" & SqlDecimal(strCodigo) & ""
 
-            objCdatos.Guardar(SQL_IDETc, clsAltasBajas.BD.Sevilla)
+            Sentencias.Add(SQL_IDETc)
 
             For i = 0 To TempoDetLote.Rows.Count - 1
 
@@ -373,12 +375,12 @@ Public Class frmAddConvertir
                     SqlTexto(TempColumDetLote.Table.Rows(i).Item("INV_CODIMPORTA").ToString) & "'," & _
                     SqlDecimal(NZ(TempColumDetLote.Table.Rows(i).Item("TRA_CONSUMIDO"), 0)) & ")"
 
-                    objCdatos.Guardar(SQL_IDET, clsAltasBajas.BD.Sevilla)
+                    Sentencias.Add(SQL_IDET)
                 End If
 
             Next i
 
-            Return True
+            Return objCdatos.GuardarTodo(Sentencias) = 1
 
         Catch ex
             MsgBox(ex.Message)

@@ -197,7 +197,7 @@ Public Class frmAddEntradas
                       NZ(FilaBus.Table.Rows(i).Item("ENT_CANTIDAD"), 0) & "," & _
                             NZ(FilaBus.Table.Rows(i).Item("ENT_COSTO"), 0) & ",'" & _
                             NZ(FilaBus.Table.Rows(i).Item("ENT_TOTAL"), 0) & "'," & _
-                            NZ(FilaBus.Table.Rows(i).Item(5), 0) & ")")
+                            ProxConsecutivo.generarCOD("SELECT MAX(ENT_CONSECUTIVO)+1 FROM ENT_DETALLE WHERE CIA_CODIGO='" & m_CompaniaNet.Codigo & "'") & ")")
 
                 Call objCdatos.Guardar(SQL, 4)
 
@@ -293,7 +293,7 @@ Public Class frmAddEntradas
             TC = NZ(ds.Tables(0).Rows(0).Item("TCA_TIPOCAMBIO_VENTA"), 0)
         Else
             Msgx.Mensaje("No existe Tipo de Cambio para la Fecha Seleccionada")
-            TC = txtTipoCambio.Text
+            TC = NZ(txtTipoCambio.Text, 0)
         End If
         Return (TC)
     End Function

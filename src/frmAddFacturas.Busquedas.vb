@@ -152,7 +152,7 @@ Partial Public Class frmAddFacturas
             TipoCambio = NZ(dstTipoCambio.Tables(0).Rows(0)("TCA_TIPOCAMBIO_VENTA"), 0)
         Else
             Msgx.Mensaje("No existe Tipo de Cambio para la Fecha Seleccionada")
-            TipoCambio = txtTipoCambio.Text
+            TipoCambio = NZ(txtTipoCambio.Text, 0)
         End If
         Return TipoCambio
     End Function

@@ -29,14 +29,16 @@ Partial Public Class frmAddFacturas
         End If
 
         FilaActual = GridView1.GetDataRow(GridView1.FocusedRowHandle)
+        Dim Sentencias As New List(Of String)
 
         Try
             GridView1.MoveFirst()
             OrdenProduccion = CDec(NZ(txtOrdenProduccion.Text.Trim, 0))
             ' Every saved line of this invoice is deleted first and then re-inserted from the
-            ' grid, so the table ends up holding exactly the grid's lines.
+            ' grid, so the table ends up holding exactly the grid's lines. All of it runs in one
+            ' transaction, so a failed line leaves the saved lines as they were.
             consulta = "DELETE FAC_DETALLE WHERE CIA_CODIGO='" & m_CompaniaNet.Codigo & "' AND FAC_NUMERO='" & Replace(txtNroFactura.Text.Trim, "'", "''") & "'"
-            objCdatos.Guardar(consulta, 4)
+            Sentencias.Add(consulta)
             ' Rows are read by position from the DataTable behind the focused row, in table order
             ' rather than the grid's display order.
             For i = 0 To Me.GridView1.RowCount - 1
@@ -59,9 +61,9 @@ Partial Public Class frmAddFacturas
                                         "'," & CDbl(NZ(FilaActual.Table.Rows(i).Item("DET_CANTIDAD"), 0)).ToString(System.Globalization.CultureInfo.InvariantCulture) & ",'" & Replace(TipoUnidadId.Trim, "'", "''") & "','" & Replace(FilaActual.Table.Rows(i).Item("INV_NOMBRE").ToString, "'", "''") & _
                                         "'," & OrdenProduccion.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & i & "," & CDbl(NZ(FilaActual.Table.Rows(i).Item("DET_PRECIO"), 0)).ToString(System.Globalization.CultureInfo.InvariantCulture) & _
                                         "," & CDbl(NZ(FilaActual.Table.Rows(i).Item("FAC_DESCUENTO"), 0)).ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & CDbl(NZ(FilaActual.Table.Rows(i).Item("DET_TOTAL"), 0)).ToString(System.Globalization.CultureInfo.InvariantCulture) & ",'" & Replace(FilaActual.Table.Rows(i).Item("FAC_GUIA_NUMERO").ToString, "'", "''") & "')"
-                objCdatos.Guardar(consultadetalla, 4)
+                Sentencias.Add(consultadetalla)
             Next
-            GuardarDetalle = True
+            GuardarDetalle = (objCdatos.GuardarTodo(Sentencias) = 1)
         Catch ex As System.Exception
             ' Any exception returns False without a message, so the caller has to report the
             ' failure.

@@ -152,6 +152,7 @@ Partial Public Class frmAddFacturas
            CDbl(NZ(Registros.Table.Rows(i).Item("DET_CANTIDAD"), 0)) & ",0,0," & _
            intConsecutivoDet & ",'NA')"
             objCdatos.Guardar(strSQL, 4)
+            intConsecutivoDet += 1
         Next
     End Sub
 #End Region

@@ -18,10 +18,13 @@ Public Class frmAddFamilias
         lcsqlbusca = "SELECT FAM_CODIGO FROM FAM_FAMILIAS WHERE FAM_CODIGO='" & txtCodigo.Text.Trim.Replace("'", "''") & "'"
         Try
             dataset = objCdatos.Consultar(lcsqlbusca, 4)
-            ' Insert or update is chosen by whether the code already exists, not by
-            ' m_NuevoModifica, so a new entry with an existing code overwrites that family's name.
-            ' Zero or several matches take the insert path.
+            ' Insert or update is chosen by whether the code already exists; a new entry with an
+            ' existing code is refused. Zero or several matches take the insert path.
             If dataset.Tables(0).Rows.Count = 1 Then
+                If m_NuevoModifica = "N" Then
+                    Msgx.Mensaje("El Codigo ya Existe")
+                    Exit Sub
+                End If
                 If ValidaObligatorio.Valida(Me) = 1 Then
                     Msgx.Mensaje("Verifique los Campos con X")
                     Exit Sub

@@ -16,9 +16,9 @@ Partial Public Class frmAddGuias
     Private Sub LoadDatos()
         Dim dtsGuia As New DataSet
         Try
-            Dim StrCliente As String = "SELECT * FROM FAC_GUIAS WHERE CIA_CODIGO='" & m_CompaniaNet.Codigo & "' AND FAC_GUIA_NUMERO='" & txtNroGuia.Text.Trim & "'"
+            Dim StrCliente As String = "SELECT * FROM FAC_GUIAS WHERE CIA_CODIGO=:CIA AND FAC_GUIA_NUMERO=:NUMERO"
             dtsGuia = New DataSet
-            dtsGuia = objCdatos.Consultar(StrCliente, 4)
+            dtsGuia = objCdatos.Consultar(StrCliente, 4, New OracleClient.OracleParameter("CIA", m_CompaniaNet.Codigo), New OracleClient.OracleParameter("NUMERO", txtNroGuia.Text.Trim))
             If dtsGuia.Tables(0).Rows.Count = 1 Then
 
                 Select Case dtsGuia.Tables(0).Rows(0)("FAC_GUIACONTROL")
@@ -123,43 +123,65 @@ Partial Public Class frmAddGuias
             Msgx.Mensaje("La cantidad del Item(s) " & ItemsMenores & " no tiene(n) Stock para despachar")
             Exit Sub
         End If
-        Dim StrGuia As String = "UPDATE FAC_GUIAS SET CLI_CLIENTE='" & txtCodCliente.Text.Trim & "',CLI_NOMBRE='" & txtNomCliente.Text.Trim & "',FAC_ORDEN_COMPRA='" & txtOrdenCompra.Text.Trim & "',BOD_BODEGA='" & txtCodBodega.Text.Trim & "',PRO_NUMERO='" & txtOrdenProduccion.Text.Trim & "',FAC_GUIACONTROL=" & chkGuiaControl.CheckState & ",FAC_SUBTOTAL=" & NZ(txtSubTotalMN.Text.Trim, 0) & ",FAC_IMPUESTO=" & NZ(txtImpuestoMN.Text.Trim, 0) & ",FAC_TOTAL=" & NZ(txtTotalMN.Text.Trim, 0) & ",GUI_FAC_GENERADA='" & txtNroFactura.Text.Trim & "',CLI_DIRECCION_DESPACHO='" & txtCodDireDespacho.Text.Trim & "',TRA_CODIGO='" & txtCodTransportista.Text.Trim & "',FAC_TIPOCAMBIO=" & NZ(txtTipoCambio.Text.Trim, 0) & ",FAC_DIRECCIONDESP='" & txtDireOficina.Text.Trim & "',USR_FECHA_MODIFICACION=SYSDATE,USR_USUARIO_MODIFICACION='" & m_ConeccionNet.CodigoUsuario & "' WHERE CIA_CODIGO='" & m_CompaniaNet.Codigo & "' AND FAC_GUIA_NUMERO='" & txtNroGuia.Text.Trim & "'"
+        Dim StrGuia As String = "UPDATE FAC_GUIAS SET CLI_CLIENTE=:CLIENTE,CLI_NOMBRE=:NOMBRE,FAC_ORDEN_COMPRA=:OC,BOD_BODEGA=:BODEGA,PRO_NUMERO=:OT,FAC_GUIACONTROL=:CONTROL,FAC_SUBTOTAL=:SUBTOTAL,FAC_IMPUESTO=:IMPUESTO,FAC_TOTAL=:TOTAL,GUI_FAC_GENERADA=:FACTURA,CLI_DIRECCION_DESPACHO=:DESPACHO,TRA_CODIGO=:TRANSPORTISTA,FAC_TIPOCAMBIO=:TC,FAC_DIRECCIONDESP=:DIRECCION,USR_FECHA_MODIFICACION=SYSDATE,USR_USUARIO_MODIFICACION=:USUARIO WHERE CIA_CODIGO=:CIA AND FAC_GUIA_NUMERO=:NUMERO"
+        Dim ParGuia() As OracleClient.OracleParameter = { _
+            New OracleClient.OracleParameter("CLIENTE", txtCodCliente.Text.Trim), _
+            New OracleClient.OracleParameter("NOMBRE", txtNomCliente.Text.Trim), _
+            New OracleClient.OracleParameter("OC", txtOrdenCompra.Text.Trim), _
+            New OracleClient.OracleParameter("BODEGA", txtCodBodega.Text.Trim), _
+            New OracleClient.OracleParameter("OT", txtOrdenProduccion.Text.Trim), _
+            New OracleClient.OracleParameter("CONTROL", CInt(chkGuiaControl.CheckState)), _
+            New OracleClient.OracleParameter("SUBTOTAL", NZ(txtSubTotalMN.Text.Trim, 0)), _
+            New OracleClient.OracleParameter("IMPUESTO", NZ(txtImpuestoMN.Text.Trim, 0)), _
+            New OracleClient.OracleParameter("TOTAL", NZ(txtTotalMN.Text.Trim, 0)), _
+            New OracleClient.OracleParameter("FACTURA", txtNroFactura.Text.Trim), _
+            New OracleClient.OracleParameter("DESPACHO", txtCodDireDespacho.Text.Trim), _
+            New OracleClient.OracleParameter("TRANSPORTISTA", txtCodTransportista.Text.Trim), _
+            New OracleClient.OracleParameter("TC", NZ(txtTipoCambio.Text.Trim, 0)), _
+            New OracleClient.OracleParameter("DIRECCION", txtDireOficina.Text.Trim), _
+            New OracleClient.OracleParameter("USUARIO", m_ConeccionNet.CodigoUsuario), _
+            New OracleClient.OracleParameter("CIA", m_CompaniaNet.Codigo), _
+            New OracleClient.OracleParameter("NUMERO", txtNroGuia.Text.Trim)}
 
         Dim strPedido As String = "INSERT INTO FAC_GUIAS ( " & _
                         "CIA_CODIGO, " & _
                         "FAC_GUIA_NUMERO,FAC_FECHA,FAC_FECHA_TRASLADO,PRO_NUMERO,FAC_OBSERVACION,FAC_ORDEN_COMPRA,BOD_BODEGA,CLI_CLIENTE, " & _
                         "CLI_NOMBRE,FAC_TIPOCAMBIO,FAC_GUIACONTROL,FAC_SUBTOTAL,FAC_IMPUESTO,FAC_TOTAL,FAC_DIRECCIONDESP, " & _
                         "VEN_VENDEDOR,FAC_ESTADO,GUI_FAC_GENERADA,CLI_DIRECCION_DESPACHO,TRA_CODIGO,USR_FECHA_INCLUSION,USR_USUARIO_INCLUSION " & _
-                        ") VALUES (" & _
-                          "'" & m_CompaniaNet.Codigo & "'," & _
-                          "'" & txtNroGuia.Text.Trim & "'," & _
-                          "'" & dtpFecha.Text.Trim & "'," & _
-                          "'" & dtpFechaTraslado.Text.Trim & "'," & _
-                          "" & NZ(txtOrdenProduccion.Text.Trim, 0) & "," & _
-                          "'" & txtObservacion.Text.Trim & "'," & _
-                          "'" & txtOrdenCompra.Text.Trim & "'," & _
-                          "'" & txtCodBodega.Text.Trim & "'," & _
-                          "'" & txtCodCliente.Text.Trim & "'," & _
-                          "'" & txtNomCliente.Text.Trim & "'," & _
-                          "" & NZ(txtTipoCambio.Text.Trim, 0) & "," & _
-                          "" & chkGuiaControl.CheckState & "," & _
-                          "" & NZ(txtSubTotalMN.Text.Trim, 0) & "," & _
-                          "" & NZ(txtImpuestoMN.Text.Trim, 0) & "," & _
-                          "" & NZ(txtTotalMN.Text.Trim, 0) & "," & _
-                          "" & "'" & txtDireOficina.Text.Trim & "'" & "," & _
-                          "'01','" & "V" & "','" & txtNroFactura.Text.Trim & "','" & NZ(txtCodDireDespacho.Text.Trim, 0) & "','" & txtCodTransportista.Text.Trim & "',SYSDATE" & _
-                          ",'" & m_ConeccionNet.CodigoUsuario & "')"
+                        ") VALUES (:CIA,:NUMERO,:FECHA,:TRASLADO,:OT,:OBSERVACION,:OC,:BODEGA,:CLIENTE,:NOMBRE,:TC,:CONTROL,:SUBTOTAL,:IMPUESTO,:TOTAL,:DIRECCION," & _
+                          "'01','" & "V" & "',:FACTURA,:DESPACHO,:TRANSPORTISTA,SYSDATE,:USUARIO)"
+        Dim ParPedido() As OracleClient.OracleParameter = { _
+            New OracleClient.OracleParameter("CIA", m_CompaniaNet.Codigo), _
+            New OracleClient.OracleParameter("NUMERO", txtNroGuia.Text.Trim), _
+            New OracleClient.OracleParameter("FECHA", dtpFecha.Text.Trim), _
+            New OracleClient.OracleParameter("TRASLADO", dtpFechaTraslado.Text.Trim), _
+            New OracleClient.OracleParameter("OT", NZ(txtOrdenProduccion.Text.Trim, 0)), _
+            New OracleClient.OracleParameter("OBSERVACION", txtObservacion.Text.Trim), _
+            New OracleClient.OracleParameter("OC", txtOrdenCompra.Text.Trim), _
+            New OracleClient.OracleParameter("BODEGA", txtCodBodega.Text.Trim), _
+            New OracleClient.OracleParameter("CLIENTE", txtCodCliente.Text.Trim), _
+            New OracleClient.OracleParameter("NOMBRE", txtNomCliente.Text.Trim), _
+            New OracleClient.OracleParameter("TC", NZ(txtTipoCambio.Text.Trim, 0)), _
+            New OracleClient.OracleParameter("CONTROL", CInt(chkGuiaControl.CheckState)), _
+            New OracleClient.OracleParameter("SUBTOTAL", NZ(txtSubTotalMN.Text.Trim, 0)), _
+            New OracleClient.OracleParameter("IMPUESTO", NZ(txtImpuestoMN.Text.Trim, 0)), _
+            New OracleClient.OracleParameter("TOTAL", NZ(txtTotalMN.Text.Trim, 0)), _
+            New OracleClient.OracleParameter("DIRECCION", txtDireOficina.Text.Trim), _
+            New OracleClient.OracleParameter("FACTURA", txtNroFactura.Text.Trim), _
+            New OracleClient.OracleParameter("DESPACHO", CStr(NZ(txtCodDireDespacho.Text.Trim, 0))), _
+            New OracleClient.OracleParameter("TRANSPORTISTA", txtCodTransportista.Text.Trim), _
+            New OracleClient.OracleParameter("USUARIO", m_ConeccionNet.CodigoUsuario)}
 
-        Dim strConsulta As String = "SELECT FAC_GUIA_NUMERO FROM FAC_GUIAS WHERE CIA_CODIGO='" & m_CompaniaNet.Codigo & "' AND FAC_GUIA_NUMERO='" & txtNroGuia.Text.Trim & "'"
+        Dim strConsulta As String = "SELECT FAC_GUIA_NUMERO FROM FAC_GUIAS WHERE CIA_CODIGO=:CIA AND FAC_GUIA_NUMERO=:NUMERO"
         Try
             Dim Resultado As Integer
-            dtsGuia = objCdatos.Consultar(strConsulta, 4)
+            dtsGuia = objCdatos.Consultar(strConsulta, 4, New OracleClient.OracleParameter("CIA", m_CompaniaNet.Codigo), New OracleClient.OracleParameter("NUMERO", txtNroGuia.Text.Trim))
             If dtsGuia.Tables(0).Rows.Count = 1 Then
                 If ValidaObligatorio.Valida(Me) = 1 Then
                     Msgx.Mensaje("Verifique los Campos con X")
                     Exit Sub
                 Else
-                    Resultado = objCdatos.Actualizar(StrGuia, 4)
+                    Resultado = objCdatos.Actualizar(StrGuia, 4, ParGuia)
                     If Resultado = 1 Then
                         If GuardarDetalle() Then
                             Msgx.Mensaje("Registro Guardado Exitosamente")
@@ -177,7 +199,7 @@ Partial Public Class frmAddGuias
                 If ValidaObligatorio.Valida(Me) = 1 Then
                     Exit Sub
                 Else
-                    Resultado = objCdatos.Guardar(strPedido, 4)
+                    Resultado = objCdatos.Guardar(strPedido, 4, ParPedido)
                     If Resultado = 1 Then
 
                         If GuardarDetalle() Then

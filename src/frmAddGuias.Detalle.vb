@@ -16,12 +16,14 @@ Partial Public Class frmAddGuias
             Return False
         End If
         Dim MyRow As DataRow = GridView1.GetDataRow(GridView1.FocusedRowHandle)
+        Dim Sentencias As New List(Of String)
         Try
             GridView1.MoveFirst()
             ' The guide's stored lines are deleted first and all of TempoGuia is inserted again,
-            ' so saving the same guide twice does not duplicate lines.
+            ' so saving the same guide twice does not duplicate lines. All of it runs in one
+            ' transaction, so a failed line leaves the stored lines as they were.
             Sql = "DELETE FAC_DETALLE_GUIA WHERE CIA_CODIGO='" & TextoSql(m_CompaniaNet.Codigo) & "' AND FAC_GUIA_NUMERO='" & TextoSql(txtNroGuia.Text.Trim) & "'"
-            objCdatos.Guardar(Sql, 4)
+            Sentencias.Add(Sql)
             For i = 0 To TempoGuia.Rows.Count - 1
                 StrSql1 = "SELECT UNI_CODIGO FROM UNI_MEDIDA WHERE CIA_CODIGO='" & TextoSql(m_CompaniaNet.Codigo) & "' AND UNI_NOMBRE ='" & TextoSql(TempoGuia.Rows(i)("UNI_NOMBRE").ToString.Trim) & "'"
                 tablamedida = New System.Data.DataSet
@@ -36,12 +38,12 @@ Partial Public Class frmAddGuias
                 NZ(TempoGuia.Rows(i)("DET_CANTIDAD"), 0) & ",'" & TextoSql(strUNOM.Trim) & "','" & TextoSql(TempoGuia.Rows(i)("INV_NOMBRE")) & "'," & NZ(TempoGuia.Rows(i)("PRO_NUMERO"), 0) & _
                 "," & NZ(TempoGuia.Rows(i)("DET_PRECIO").ToString, 0) & "," & NZ(TempoGuia.Rows(i)("DET_TOTAL").ToString, 0) & ",'" & _
                 TextoSql(TempoGuia.Rows(i)("PRO_OC").ToString) & "'," & i & ",'" & TextoSql(TempoGuia.Rows(i)("TIPO_PRODUCTO")) & "')"
-                objCdatos.Guardar(Sql, 4)
+                Sentencias.Add(Sql)
             Next
 
-            Return True
+            Return objCdatos.GuardarTodo(Sentencias) = 1
         Catch ex As Exception
-            ' Any exception ends the save with False, and no message is shown here.
+            MsgBox(ex.Message)
             Return False
         End Try
     End Function
@@ -137,7 +139,7 @@ Partial Public Class frmAddGuias
         Dim l_consecutivo As Integer
         strSqlA = "SELECT MAX(SAL_CONSECUTIVO)+1 FROM SAL_DETALLE WHERE CIA_CODIGO='" & m_CompaniaNet.Codigo & "'"
 
-        ' Every detail line of this exit gets the same l_consecutivo value.
+        ' Each detail line of this exit takes the next l_consecutivo value.
         l_consecutivo = ProxConsecutivo.generarCOD(strSqlA).PadLeft(3, "0")
         MyRow = GridView1.GetDataRow(GridView1.FocusedRowHandle)
         GridView1.MoveFirst()
@@ -153,6 +155,7 @@ Partial Public Class frmAddGuias
                 NZ(MyRow("DET_CANTIDAD"), 0) & ",0,0," & l_consecutivo & ",'NA')"
 
             objCdatos.Guardar(SqlB, 4)
+            l_consecutivo += 1
         Next
     End Sub
 

@@ -122,7 +122,7 @@ Partial Public Class frmAddOrdenCompra
             Return NZ(Ds.Tables(0).Rows(0)("TCA_TIPOCAMBIO_VENTA"), 0)
         Else
             Msgx.Mensaje("No existe Tipo de Cambio para la Fecha Seleccionada")
-            Return txtTipoCambio.Text
+            Return NZ(txtTipoCambio.Text, 0)
         End If
     End Function
 

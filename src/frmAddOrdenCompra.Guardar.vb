@@ -260,10 +260,12 @@ Partial Public Class frmAddOrdenCompra
         Dim DtSource As DataTable
         Dim row As DataRow
         row = GridView1.GetDataRow(GridView1.FocusedRowHandle)
+        Dim Sentencias As New List(Of String)
         Try
             GridView1.MoveFirst()
+            ' Delete and inserts run in one transaction, so a failed line leaves the saved lines.
             SqlDelete = "DELETE ORD_ORDEN_DETALLE WHERE CIA_CODIGO='" & m_CompaniaNet.Codigo & "' AND ORD_NUMERO=" & txtNroOrden.Text.Trim & ""
-            objCdatos.Guardar(SqlDelete, 4)
+            Sentencias.Add(SqlDelete)
             For I = 0 To GridView1.RowCount - 1
                 row = GridView1.GetDataRow(I)
                 SqlRegistro = "INSERT INTO ORD_ORDEN_DETALLE" & _
@@ -274,9 +276,9 @@ Partial Public Class frmAddOrdenCompra
                  NZ(row.Item(5), 0) & ",'" & Replace(CStr(NSV(row.Item(2), "")), "'", "''") & "'," & _
                  I + 1 & "," & NZ(txtNroSolicitud.Text.Trim, 0) & ",'" & _
                  m_CompaniaNet.PeriodoNet & "')"
-                objCdatos.Guardar(SqlRegistro, 4)
+                Sentencias.Add(SqlRegistro)
             Next
-            Return True
+            Return objCdatos.GuardarTodo(Sentencias) = 1
         Catch ex As Exception
             Return False
         End Try

@@ -278,7 +278,8 @@ Partial Public Class frmAddOrdenTrabajo
                 txtMedidaPapel.Text = Variables.NZ(DsCab.Tables(0).Rows(0).Item("INV_TRAZOLARGO"), 0) & "x" & Variables.NZ(DsCab.Tables(0).Rows(0).Item("INV_TRAZOANCHO"), 0)
                 ' The order matters: each later flag overwrites the earlier one, so INSPECCIONN
                 ' (0.05) beats INSPECCIONI (0.06), which beats INSPECCIONR (0.07). With no flag
-                ' set, strValorInspeccion keeps its previous value.
+                ' set, strValorInspeccion is 0, not the previous product's value.
+                strValorInspeccion = 0
                 If Variables.NZ(DsCab.Tables(0).Rows(0).Item("INV_INSPECCIONR"), 0) <> 0 Then
                     strValorInspeccion = 0.07
                 End If

@@ -303,22 +303,25 @@ Public Class frmAddPackList
 
         Try
             ' The saved lines are deleted first, so the list ends up holding exactly the grid's lines.
+            ' Delete and inserts run in one transaction, so a failed line leaves the saved lines.
             Using cnn As New OracleConnection(New Cdatos.CDatos().cadenaconexion)
                 Dim cmd As New OracleCommand("DELETE FAC_PACKINGLIST_DETALLE WHERE CIA_CODIGO=:CIA AND PACK_CAB_CODIGO=:CODIGO", cnn)
                 cmd.Parameters.AddWithValue("CIA", m_CompaniaNet.Codigo)
                 cmd.Parameters.AddWithValue("CODIGO", SqlNumero(Me.txtNroPackingList.Text.Trim))
                 cnn.Open()
+                cmd.Transaction = cnn.BeginTransaction()
                 cmd.ExecuteNonQuery()
+                GridView1.MoveFirst()
+                For x = 0 To GridView1.RowCount - 1
+                    ' Index mapping: 0 is INV_CODIGO and 1 is INV_NOMBRE. 2 (Lote) goes to
+                    ' PACK_DIAMETRO and must be numeric. 3 (Paq text) goes to PACK_DET_TIPO_PAPEL and
+                    ' 4 (Total) goes to PACK_DET_PESO.
+                    strConsultaSQL = "INSERT INTO FAC_PACKINGLIST_DETALLE (CIA_CODIGO,PACK_CAB_CODIGO,INV_CODIGO,INV_NOMBRE,PACK_DIAMETRO,PACK_DET_TIPO_PAPEL,PACK_DET_PESO) VALUES ('" & SqlTexto(m_CompaniaNet.Codigo) & "'," & SqlNumero(Me.txtNroPackingList.Text.Trim) & ",'" & SqlTexto(sRef.Table.Rows.Item(x).Item(0)) & "','" & SqlTexto(sRef.Table.Rows.Item(x).Item(1)) & "'," & SqlNumero(sRef.Table.Rows.Item(x).Item(2)) & ",'" & SqlTexto(sRef.Table.Rows.Item(x).Item(3)) & "'," & SqlNumero(NZ(sRef.Table.Rows.Item(x).Item(4), 0)) & ")"
+                    ' Only an exception makes GuardarDetalle return False.
+                    Call New OracleCommand(strConsultaSQL, cnn, cmd.Transaction).ExecuteNonQuery()
+                Next
+                cmd.Transaction.Commit()
             End Using
-            GridView1.MoveFirst()
-            For x = 0 To GridView1.RowCount - 1
-                ' Index mapping: 0 is INV_CODIGO and 1 is INV_NOMBRE. 2 (Lote) goes to
-                ' PACK_DIAMETRO and must be numeric. 3 (Paq text) goes to PACK_DET_TIPO_PAPEL and
-                ' 4 (Total) goes to PACK_DET_PESO.
-                strConsultaSQL = "INSERT INTO FAC_PACKINGLIST_DETALLE (CIA_CODIGO,PACK_CAB_CODIGO,INV_CODIGO,INV_NOMBRE,PACK_DIAMETRO,PACK_DET_TIPO_PAPEL,PACK_DET_PESO) VALUES ('" & SqlTexto(m_CompaniaNet.Codigo) & "'," & SqlNumero(Me.txtNroPackingList.Text.Trim) & ",'" & SqlTexto(sRef.Table.Rows.Item(x).Item(0)) & "','" & SqlTexto(sRef.Table.Rows.Item(x).Item(1)) & "'," & SqlNumero(sRef.Table.Rows.Item(x).Item(2)) & ",'" & SqlTexto(sRef.Table.Rows.Item(x).Item(3)) & "'," & SqlNumero(NZ(sRef.Table.Rows.Item(x).Item(4), 0)) & ")"
-                ' Only an exception makes GuardarDetalle return False.
-                objCdatos.Guardar(strConsultaSQL, 4)
-            Next
             GuardarDetalle = True
         Catch ex As Exception
             GuardarDetalle = False

@@ -151,14 +151,15 @@ Partial Public Class frmAddProforma
         ' dr is used only to reach its bound table. Rows are read from that table in its own
         ' order, not in the grid's display order.
         Dim dr As DataRow = GridView1.GetDataRow(GridView1.FocusedRowHandle)
+        Dim Sentencias As New List(Of String)
         Try
             GridView1.MoveFirst()
             ' All existing lines of this quote are deleted, then every row is inserted again.
             ' COT_NRO is renumbered from the loop index, so three rows are saved as 0, 1 and 2
-            ' whatever they were before.
+            ' whatever they were before. All of it runs in one transaction, so a failed line leaves
+            ' the saved lines as they were.
             strSQL = "DELETE FAC_COTIZACION_DETALLE WHERE CIA_CODIGO='" & clsOtros.ClassOtros.m_CompaniaNet.Codigo & "' AND COT_CODIGO=" & SqlNumero(txtNroFactura.Text) & ""
-            salidaDevolucion = objCdatos.Guardar(strSQL, 4)
-            If salidaDevolucion <> 1 Then Return False
+            Sentencias.Add(strSQL)
             For i As Integer = 0 To GridView1.RowCount - 1
                 ' Column index 3 must stay UNI_NOMBRE as laid out in CrearTemporalFactura. The
                 ' unit code is looked up again from that name, because rows added from the article
@@ -181,10 +182,9 @@ Partial Public Class frmAddProforma
                        i & "," & _
                        Convert.ToDouble(NZ(dr.Table.Rows(i).Item("DET_PRECIO"), 0)).ToString(CultureInfo.InvariantCulture) & "," & _
                        Convert.ToDouble(NZ(dr.Table.Rows(i).Item("DET_TOTAL"), 0)).ToString(CultureInfo.InvariantCulture) & ")")
-                salidaDevolucion = objCdatos.Guardar(strSQL, 4)
-                If salidaDevolucion <> 1 Then Return False
+                Sentencias.Add(strSQL)
             Next
-            Return True
+            Return objCdatos.GuardarTodo(Sentencias) = 1
         Catch ex As Exception
             Return False
         End Try

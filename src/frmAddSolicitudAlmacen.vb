@@ -107,7 +107,12 @@ Public Class frmAddSolicitudAlmacen
             ' Exactly one matching header row means the request is updated. Any other count,
             ' including zero, takes the insert path.
             If dts.Tables(0).Rows.Count = 1 Then
-                ' La solicitud existe se modifica
+                ' La solicitud existe se modifica; una nueva cuyo numero tomo otra recibe el siguiente
+                If NuevoModifica = "N" Then
+                    txtNroSolicitud.Text = "00" & ProxConsecutivo.generarCOD("SELECT MAX(SOLIAL_CODIGO)+1 FROM INV_SOLIALMACEN WHERE CIA_CODIGO='" & clsOtros.ClassOtros.m_CompaniaNet.Codigo & "'").PadLeft(4, "0")
+                    Msgx.Mensaje("El Numero de Solicitud ya fue usado, se asigno el " & txtNroSolicitud.Text & ". Guarde nuevamente")
+                    Exit Sub
+                End If
 
                 'COMPRUEBA SI HAY CAMPOS OBLIGATORIOS ------------------------
                 If ValidaObligatorio.Valida(Me) = 1 Then
@@ -140,6 +145,7 @@ Public Class frmAddSolicitudAlmacen
                 End If
 
                 If objCdatos.Guardar(cadSql, 4) = 1 Then
+                    NuevoModifica = "E"
                     If GuardarDetalle() = True Then
                         Msgx.Mensaje("Registro Guardado Exitosamente")
                         OBJ.LIMPIA(Me)
@@ -172,7 +178,7 @@ Public Class frmAddSolicitudAlmacen
         ' This row is used only to reach its DataTable. The lines are read by table index, not
         ' through the grid.
         Dim FilaDato As DataRow = GridView1.GetDataRow(GridView1.FocusedRowHandle)
-
+        Dim Sentencias As New List(Of String)
 
         Try
             GridView1.MoveFirst()
@@ -183,8 +189,8 @@ Public Class frmAddSolicitudAlmacen
                      "' AND SOLIAL_CODIGO='" & SqlTexto(txtNroSolicitud.Text.Trim) & "'"
 
             ' The detail lines are replaced as a whole: all lines for this request are deleted,
-            ' then every grid row is inserted again.
-            If objCdatos.Guardar(cadSql, 4) <> 1 Then Return False
+            ' then every grid row is inserted again, all in one transaction.
+            Sentencias.Add(cadSql)
 
             ' This loop assumes the grid's row count equals the table's row count, which holds
             ' only when nothing is filtered or grouped.
@@ -195,10 +201,10 @@ Public Class frmAddSolicitudAlmacen
                     "'," & CDbl(NZ(FilaDato.Table.Rows.Item(X)("SOLIAL_CANTIDAD"), 0)).ToString(System.Globalization.CultureInfo.InvariantCulture) & _
                     ",'" & SqlTexto(FilaDato.Table.Rows.Item(X)("SOLIAL_TARJETA")) & _
                     "','" & SqlTexto(NSV(FilaDato.Table.Rows.Item(X)("OBS"), "")) & "')"
-                If objCdatos.Guardar(cadSql1, 4) <> 1 Then Return False
+                Sentencias.Add(cadSql1)
 
             Next
-            Return True
+            Return objCdatos.GuardarTodo(Sentencias) = 1
         Catch ex As Exception
             Return False
         End Try

@@ -288,6 +288,7 @@ Public Class frmAddSolicitudCompra
         Dim CodUnidad As String = ""        'VRIABLE PARA GUARDAR EL CODIGO DE LA UNIDAD DE MEDIDA
         Dim strSQLUnidad As String          'VARIABLE PARA GUARDAR LA SENTENCIA DE INSERCION DEL DETALLE
         Dim fila As DataRow
+        Dim Sentencias As New List(Of String)
 
         If GridView1.RowCount = 0 Then
             Variables.Msgx.Mensaje("No hay ningun registro en el detalle")
@@ -299,9 +300,9 @@ Public Class frmAddSolicitudCompra
                 'PARA RECORRER TODAS LAS FILAS
                 GridView1.MoveFirst()
 
-                'BORRA EL DETALLE DE LA ORDEN EXISTENTE ANTES DE INSERTAR
+                'BORRA EL DETALLE DE LA ORDEN EXISTENTE ANTES DE INSERTAR, EN UNA TRANSACCION CON LAS INSERCIONES
                 Dim strDeleteDetalle As String = "DELETE INV_SOLICITUD_COMPRA_DETALLE WHERE SOLI_CIA_CODIGO='" & ClassOtros.m_CompaniaNet.Codigo & "' AND SOLI_NRO=" & txtNroSolicitud.Text.Trim & ""
-                If objCdatos.Guardar(strDeleteDetalle, 4) <> Variables.Sentencia.Correcta Then Return False
+                Sentencias.Add(strDeleteDetalle)
 
                 For contador As Integer = 0 To GridView1.RowCount - 1
                     'CONSULTA LA UNIDAD DE MEDIDA
@@ -312,10 +313,10 @@ Public Class frmAddSolicitudCompra
                                                    Variables.NZ(fila.Table.Rows(contador).Item(4), 0) & ",'" & CodUnidad & "','" & fila.Table.Rows(contador).Item(6) & "','" & SqlTexto(Variables.NSV(fila.Table.Rows(contador).Item(7), "")) & "','" & SqlTexto(Variables.NSV(fila.Table.Rows(contador).Item(2), "")) & "'," & _
                                                     "'" & ClassOtros.m_CompaniaNet.PeriodoNet & "')"
 
-                    If objCdatos.Guardar(strSQLUnidad, 4) <> Variables.Sentencia.Correcta Then Return False
+                    Sentencias.Add(strSQLUnidad)
                 Next
 
-                Return True
+                Return objCdatos.GuardarTodo(Sentencias) = Variables.Sentencia.Correcta
             Catch ex As Exception
                 Return False
             End Try

@@ -57,10 +57,13 @@ Public Class frmAddTipoDoc
         Try
             aux = objCdatos.Consultar(MySql, 4)
 
-            ' Whether the code already exists picks update or insert, not NuevoModifica, so a new
-            ' entry with an existing code updates that row. Zero or several matches both take the
-            ' insert path.
+            ' Whether the code already exists picks update or insert; a new entry with an existing
+            ' code is refused. Zero or several matches both take the insert path.
             If aux.Tables(0).Rows.Count = 1 Then
+                If m_NuevoModifica = "N" Then
+                    Msgx.Mensaje("El Codigo ya Existe")
+                    Exit Sub
+                End If
                 If ValidaObligatorio.Valida(Me) = 1 Then
                     Msgx.Mensaje("Verifique los Campos con X")
                     Exit Sub

@@ -56,9 +56,13 @@ Public Class frmAddTipoMovimiento
 
 
             dts = objCdatos.Consultar(consulta, 4)
-            ' Exactly one matching code turns the save into an update; zero rows (or more than
-            ' one) goes to the insert branch, whatever NuevoModifica says.
+            ' Exactly one matching code turns the save into an update, but a new entry with an
+            ' existing code is refused; zero rows (or more than one) goes to the insert branch.
             If dts.Tables(0).Rows.Count = 1 Then
+                If m_NuevoModifica = "N" Then
+                    Variables.Msgx.Mensaje("El Codigo ya Existe")
+                    Exit Sub
+                End If
                 If ValidaObligatorio.Valida(Me) = 1 Then
                     Variables.Msgx.Mensaje("Verifique los Campos con X")
                     Exit Sub

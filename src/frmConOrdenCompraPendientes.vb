@@ -184,7 +184,7 @@ Public Class frmConOrdenCompraPendientes
                     " LEFT JOIN TIP_TIPO_PAGO B ON A.ORD_FORMA_PAGO=B.FAC_TIPOPAGO" & _
                     " LEFT JOIN PRO_PROVEEDOR C ON A.CIA_CODIGO=C.CIA_CODIGO AND A.PRO_CODIGO=C.PRO_CODIGO" & _
                     " LEFT JOIN ORD_ORDEN_DETALLE D ON A.CIA_CODIGO=D.CIA_CODIGO AND A.ORD_NUMERO=D.ORD_NUMERO" & _
-                    " LEFT JOIN INV_INVENTARIO E ON A.CIA_CODIGO=D.CIA_CODIGO AND D.INV_CODIGO=E.INV_CODIGO" & _
+                    " LEFT JOIN INV_INVENTARIO E ON D.CIA_CODIGO=E.CIA_CODIGO AND D.INV_CODIGO=E.INV_CODIGO" & _
                     " WHERE A.CIA_CODIGO='" & clsOtros.ClassOtros.m_CompaniaNet.Codigo & "' ORDER BY A.ORD_NUMERO DESC"
                     GridColumn3.Visible = False
                     GridColumn4.Visible = False
@@ -206,7 +206,13 @@ Public Class frmConOrdenCompraPendientes
             ' Clearing first keeps repeated refreshes from stacking duplicate rows.
             Tempo.Clear()
             For i As Integer = 0 To ds.Tables(0).Rows.Count - 1
-                str = ""
+                ' An order that an entry (ENT_ENTRADAS) has received is "Atendida".
+                Dim daEntrada As New OracleDataAdapter("SELECT ENT_NUMERO FROM ENT_ENTRADAS WHERE CIA_CODIGO=:cia AND ORD_NUMERO=:orden", cnn)
+                daEntrada.SelectCommand.Parameters.AddWithValue("cia", clsOtros.ClassOtros.m_CompaniaNet.Codigo)
+                daEntrada.SelectCommand.Parameters.AddWithValue("orden", ds.Tables(0).Rows(i)("ORD_NUMERO").ToString)
+                dt = New DataSet
+                daEntrada.Fill(dt)
+                str = If(dt.Tables(0).Rows.Count > 0, dt.Tables(0).Rows(0)("ENT_NUMERO").ToString, "")
                 TempColum = Tempo.NewRow
                 TempColum("ORD_NUMERO") = ds.Tables(0).Rows(i)("ORD_NUMERO")
                 TempColum("ORD_FECHA") = ds.Tables(0).Rows(i)("ORD_FECHA").ToString

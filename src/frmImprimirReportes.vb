@@ -22,13 +22,14 @@ Public Class frmImprimirReportes
     ''' <summary>
     ''' Runs the query held in NuevoStr on Variables.cnn, both handed in by the caller before the
     ''' viewer loads (a :CIA_CODIGO in it takes the session's company); its first result table
-    ''' replaces the report assigned in the designer.
+    ''' is the data of the report assigned in the designer.
     ''' </summary>
     Private Sub crReporte_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles crReporte.Load
         Dim da As New OracleDataAdapter(m_str, Variables.cnn)
         If InStr(m_str, ":CIA_CODIGO") > 0 Then da.SelectCommand.Parameters.AddWithValue("CIA_CODIGO", clsOtros.ClassOtros.m_CompaniaNet.Codigo)
         Dim ds As New DataSet
         da.Fill(ds)
-        crReporte.ReportSource = ds.Tables(0)
+        rptOT1.SetDataSource(ds.Tables(0))
+        crReporte.ReportSource = rptOT1
     End Sub
 End Class

@@ -255,14 +255,16 @@ Public Class frmListDetalleLote
 
         Dim strSQL As String
         Dim strSQL2 As String
+        Dim Sentencias As New List(Of String)
         Try
             GridView2.MoveFirst()
 
             ' Saving replaces the whole lot set for the item: this DELETE removes every stored
-            ' lot, then one INSERT per row of TempoDetLote writes the grid contents back.
+            ' lot, then one INSERT per row of TempoDetLote writes the grid contents back. All of
+            ' it runs in one transaction, so a failed lot leaves the stored lots as they were.
             strSQL = "DELETE INV_LOTE_DETALLE WHERE CIA_CODIGO='" & Replace(m_CompaniaNet.Codigo, "'", "''") & "' AND INV_CODIGO='" & Replace(strCodigo, "'", "''") & "'"
 
-            objCdatos1.Guardar(strSQL, 4)
+            Sentencias.Add(strSQL)
 
             ' Rows are read from MyRow.Table by index, so the table's order is what gets saved,
             ' not the order shown on screen.
@@ -273,13 +275,13 @@ Public Class frmListDetalleLote
                 Replace(m_CompaniaNet.Codigo, "'", "''") & "','01','" & Replace(MyRowDet("INV_CODIGO").ToString, "'", "''") & "','" & Replace(MyRowDet("INV_NOMBRE").ToString, "'", "''") & "','" & _
                 Replace(MyRow.Table.Rows(I)("INV_CODINTERNO").ToString, "'", "''") & "'," & Convert.ToDouble(NZ(MyRow.Table.Rows(I)("INV_PESO"), 0)).ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & Convert.ToDouble(NZ(MyRow.Table.Rows(I)("INV_SALDO"), 0)).ToString(System.Globalization.CultureInfo.InvariantCulture) & ",'" & Replace(MyRow.Table.Rows(I)("INV_CODIMPORTA").ToString, "'", "''") & "','" & _
                 Replace(MyRow.Table.Rows(I)("INV_NRODUA").ToString, "'", "''") & "','" & MyRow.Table.Rows(I)("INV_FECHAENTRADA") & "')"
-                objCdatos1.Guardar(strSQL2, 4)
+                Sentencias.Add(strSQL2)
             Next
 
-            Return True
+            Return objCdatos1.GuardarTodo(Sentencias) = 1
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
             Return False
         End Try
 

@@ -214,11 +214,19 @@ Public Class frmListEntradas
 
         Try
 
-            frmAddEntradas.m_NuevoModifica = "E"
-            frmAddEntradas.m_ModificaNro = strCodigo
-            frmAddEntradas.Text = "Editar " & frmPrincipal.btnEntradas.Caption
-            ' ShowDialog is modal, so the reload below runs only after the edit form closes.
-            frmAddEntradas.ShowDialog()
+            ' As in Nuevo, the caption picks the supplies or the finished-product form.
+            If Me.Text = "Entrada Producto Terminado" Then
+                frmAddEntradasPT.m_NuevoModifica = "E"
+                frmAddEntradasPT.m_ModificaNro = strCodigo
+                frmAddEntradasPT.Text = "Editar " & frmPrincipal.btnEntProductoT.Caption
+                frmAddEntradasPT.ShowDialog()
+            Else
+                frmAddEntradas.m_NuevoModifica = "E"
+                frmAddEntradas.m_ModificaNro = strCodigo
+                frmAddEntradas.Text = "Editar " & frmPrincipal.btnEntradas.Caption
+                ' ShowDialog is modal, so the reload below runs only after the edit form closes.
+                frmAddEntradas.ShowDialog()
+            End If
 
             CargarDatos()
 

@@ -158,7 +158,7 @@ Public Class CobranzaConsultasTests
         Try
             Dim tabla As DataTable = Nothing
             AlAbrir(Of frmImprimirReportes)(Sub(f)
-                                                tabla = DirectCast(f.crReporte.ReportSource, DataTable)
+                                                tabla = DirectCast(DirectCast(f.crReporte.ReportSource, rptOT).DataSource, DataTable)
                                                 f.Close()
                                             End Sub)
             Pulsar(principal, "Inventarios")
@@ -168,7 +168,7 @@ Public Class CobranzaConsultasTests
             Assert.Equal("ARTICULO IMPRESO JE", Assert.Single(Filas(tabla, "INV_CODIGO='" & articulo & "'"))("INV_NOMBRE"))
 
             AlAbrir(Of frmImprimirReportes)(Sub(f)
-                                                tabla = DirectCast(f.crReporte.ReportSource, DataTable)
+                                                tabla = DirectCast(DirectCast(f.crReporte.ReportSource, rptOT).DataSource, DataTable)
                                                 f.Close()
                                             End Sub)
             Todos(Of ToolStrip)(principal).SelectMany(Function(t) t.Items.Cast(Of ToolStripItem)) _

@@ -219,8 +219,11 @@ Public Class CobranzaConsultasTests
     End Sub
 
     <Fact>
-    Public Sub Seguimiento_de_ordenes_de_compra_da_la_orden_en_normal_y_sus_lineas_en_detallado()
+    Public Sub Seguimiento_de_ordenes_de_compra_da_la_orden_atendida_en_normal_y_sus_lineas_en_detallado()
         BorrarProveedor()
+        BorrarArticulo("1094701")
+        ' The same item code in another company must not repeat the order's lines.
+        Ejecutar("INSERT INTO INV_INVENTARIO (CIA_CODIGO,INV_CODIGO,INV_NOMBRE,BOD_TIPO) VALUES ('01','1094701','ARTICULO SEGUIMIENTO JE',0), ('JE','1094701','ARTICULO DE OTRA COMPANIA',0)")
         Ejecutar("INSERT INTO PRO_PROVEEDOR (CIA_CODIGO,PRO_CODIGO,PRO_NOMBRE) VALUES ('01','JEPROV01','PROVEEDOR SEGUIMIENTO JE')")
         ' An order of two lines, 10 x 15 and 5 x 10, as frmAddOrdenCompra writes it.
         Dim orden = Valor("SELECT COALESCE(MAX(ORD_NUMERO),0)+1 FROM ORD_ORDEN_COMPRA WHERE CIA_CODIGO='01'").ToString
@@ -228,6 +231,8 @@ Public Class CobranzaConsultasTests
                  "VALUES ('01'," & orden & ",'JEPROV01','01','04/12/2026',200,3.5,36,0,236,'S','1','20/12/2026','V',236,'202612')")
         Ejecutar("INSERT INTO ORD_ORDEN_DETALLE (CIA_CODIGO,ORD_NUMERO,INV_CODIGO,ORD_CANTIDAD,ORD_COSTO,ORD_TOTAL,ORD_PORC_DESC,ORD_NOTAS,ORD_CONSECUTIVO,SOLI_NRO,ORD_MES) VALUES " &
                  "('01'," & orden & ",'1094701',10,15,150,0,'PRIMERA',1,0,'202612'), ('01'," & orden & ",'1094701',5,10,50,0,'SEGUNDA',2,0,'202612')")
+        ' An entry has received the order.
+        Ejecutar("INSERT INTO ENT_ENTRADAS (CIA_CODIGO,ENT_NUMERO,ORD_NUMERO,PRO_CODIGO) SELECT '01',COALESCE(MAX(ENT_NUMERO),0)+1,'" & orden & "','JEPROV01' FROM ENT_ENTRADAS WHERE CIA_CODIGO='01'")
         Dim principal = Usuario.Principal()
         Try
             ' "Orden de Compra" is also the caption of the Logistica item: click the Consultas one.
@@ -237,6 +242,7 @@ Public Class CobranzaConsultasTests
             Dim normal = lista.GridView1.GetDataRow(Fila(lista.GridView1, "ORD_NUMERO", orden))
             Assert.Equal(New Object() {"PROVEEDOR SEGUIMIENTO JE", "CONTADO"}, New Object() {normal("PRO_NOMBRE"), normal("ORD_FORMA_PAGO")})
             Assert.Equal(236.0, normal("ORD_TOTAL"))
+            Assert.Equal("Atendida", normal("ORD_SITUACION"))
 
             Pulsar(lista, "Detallado")
             Dim total = lista.GridColumn17.FieldName
@@ -247,6 +253,8 @@ Public Class CobranzaConsultasTests
             Assert.Equal(New Object() {5.0, 10.0, 50.0}, New Object() {lineas(1)("ORD_CANTIDAD"), lineas(1)("ORD_COSTO"), lineas(1)(total)})
         Finally
             principal.Close()
+            Ejecutar("DELETE FROM ENT_ENTRADAS WHERE CIA_CODIGO='01' AND PRO_CODIGO='JEPROV01'")
+            BorrarArticulo("1094701")
             BorrarProveedor()
         End Try
     End Sub

@@ -145,18 +145,19 @@ Public Class DespachoTests
                                         numero = f.txtNroGuia.Text
                                         Elegir(Cliente)
                                         f.btnCliente.PerformClick()
-                                        f.txtOrdenCompra.Text = "OC-JD"
+                                        f.txtOrdenCompra.Text = "OC'JD"
                                         ElegirArticulos("9200001", "9200002")
                                         Pulsar(f, "Adicionar Fila")
                                         Cantidad(f.GridView1, "9200001", 3)
                                         Cantidad(f.GridView1, "9200002", 5)
                                         Pulsar(f, "Guardar")
+                                        If Not f.IsDisposed Then Pulsar(f, "Salir") ' a failed save keeps it open
                                     End Sub)
             Pulsar(lista, "Nuevo")
             Esperar()
             Assert.Contains("Registro Guardado Exitosamente", Mensajes)
             Dim cab = Filas("SELECT CLI_CLIENTE,FAC_ORDEN_COMPRA,TRA_CODIGO,FAC_ESTADO FROM FAC_GUIAS WHERE CIA_CODIGO='01' AND FAC_GUIA_NUMERO='" & numero & "'")
-            Assert.Equal("JD01|OC-JD|001|V", Linea(cab.Rows(0)))
+            Assert.Equal("JD01|OC'JD|001|V", Linea(cab.Rows(0)))
             Dim det = Filas("SELECT INV_CODIGO,DET_CANTIDAD,UNI_CODIGO FROM FAC_DETALLE_GUIA WHERE CIA_CODIGO='01' AND FAC_GUIA_NUMERO='" & numero & "' ORDER BY INV_CODIGO")
             Assert.Equal({"9200001|3|01", "9200002|5|01"}, det.Rows.Cast(Of DataRow).Select(AddressOf Linea).ToArray())
 
@@ -337,6 +338,7 @@ Public Class DespachoTests
             Assert.Equal({"9200001|2|01|10|20", "9200002|4|01|25|100"}, det.Rows.Cast(Of DataRow).Select(AddressOf Linea).ToArray())
             Dim salida = Filas("SELECT D.INV_CODIGO,D.SAL_CANTIDAD,S.TIP_CODIGO FROM SAL_SALIDAS S JOIN SAL_DETALLE D ON D.CIA_CODIGO=S.CIA_CODIGO AND D.SAL_NUMERO=S.SAL_NUMERO WHERE S.CIA_CODIGO='01' AND S.SAL_FACTURA='" & numero & "' ORDER BY D.INV_CODIGO")
             Assert.Equal({"9200001|2|SAV", "9200002|4|SAV"}, salida.Rows.Cast(Of DataRow).Select(AddressOf Linea).ToArray())
+            Assert.Equal(2, CInt(Valor("SELECT COUNT(DISTINCT D.SAL_CONSECUTIVO) FROM SAL_SALIDAS S JOIN SAL_DETALLE D ON D.CIA_CODIGO=S.CIA_CODIGO AND D.SAL_NUMERO=S.SAL_NUMERO WHERE S.CIA_CODIGO='01' AND S.SAL_FACTURA='" & numero & "'")))
             Assert.Equal({98D, 96D}, {Stock("9200001"), Stock("9200002")})
             Assert.Equal("JD01|120|120|0", Linea(Filas("SELECT CXC_CLIENTE,CXC_TOTAL,CXC_SALDO,CXC_REFINANCIADO FROM CXC_DOCUMENTOS WHERE CIA_CODIGO='01' AND CXC_TIPO='FT' AND CXC_NUMERO='" & numero & "'").Rows(0)))
 
@@ -652,6 +654,38 @@ Public Class DespachoTests
     End Sub
 
     <Fact>
+    Public Sub Orden_de_trabajo_nueva_calcula_el_papel_con_la_inspeccion_del_producto_elegido()
+        Preparar()
+        ' Only the first article asks for an inspection allowance (7 %).
+        Ejecutar("UPDATE INV_INVENTARIO SET CLI_CLIENTE='JD01',INV_PLIEGOSXHOJA=8,INV_DIVISIONES=1,INV_PANO=1,INV_INSPECCIONR=CASE INV_CODIGO WHEN '9200001' THEN 1 ELSE 0 END " &
+                 "WHERE CIA_CODIGO='01' AND INV_CODIGO IN ('9200001','9200002')")
+        Dim principal = Usuario.Principal()
+        Try
+            Pulsar(principal, "Orden de Trabajo")
+            Dim lista = Hija(principal, "Orden de Trabajo")
+            Dim papel As String = Nothing
+            AlAbrir(Of frmAddOrdenTrabajo)(Sub(f)
+                                               Elegir(Cliente)
+                                               f.btnCliente.PerformClick()
+                                               For Each articulo In {"9200001", "9200002"}
+                                                   Elegir(articulo)
+                                                   f.btnProducto.PerformClick()
+                                               Next
+                                               f.txtCantidad.Text = "1000"
+                                               GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.txtCantidad, {New KeyEventArgs(Keys.Enter)})
+                                               papel = f.txtCantidadPapel.Text
+                                               Pulsar(f, "Salir")
+                                           End Sub)
+            Pulsar(lista, "Nuevo")
+            Esperar()
+            ' The second article has no allowance: 1000 / 8 sheets.
+            Assert.Equal("125", papel)
+        Finally
+            principal.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub PackingList_editado_Adicionar_suma_una_linea_a_las_mostradas_y_Guardar_guarda_esas_lineas()
         Preparar()
         Ejecutar("DELETE FROM PRO_PROFORMAS WHERE CIA_CODIGO='01' AND PRO_NUMERO IN (990401,990402)")
@@ -683,6 +717,18 @@ Public Class DespachoTests
             Assert.Contains("Registro Actualizado Exitosamente", Mensajes)
             Dim det = Filas("SELECT INV_CODIGO,PACK_DIAMETRO,PACK_DET_TIPO_PAPEL,PACK_DET_PESO FROM FAC_PACKINGLIST_DETALLE WHERE CIA_CODIGO='01' AND PACK_CAB_CODIGO=9904 ORDER BY INV_CODIGO")
             Assert.Equal({"9200001|990401|5 x 12|60", "9200002|990402|5 x 6|30"}, det.Rows.Cast(Of DataRow).Select(AddressOf Linea).ToArray())
+
+            ' A lot typed over in the grid that is not a number fails the save, and the saved lines stay.
+            Enfocar(lista, "PACK_CAB_CODIGO", "9904")
+            AlAbrir(Of frmAddPackList)(Sub(f)
+                                           f.GridView1.SetRowCellValue(0, "Lote", "L-1")
+                                           Pulsar(f, "Guardar")
+                                           Pulsar(f, "Salir")
+                                       End Sub)
+            Pulsar(lista, "Editar")
+            Esperar()
+            Assert.Contains("Error al Actualizar el Registro", Mensajes)
+            Assert.Equal(2, Filas("SELECT INV_CODIGO FROM FAC_PACKINGLIST_DETALLE WHERE CIA_CODIGO='01' AND PACK_CAB_CODIGO=9904").Rows.Count)
         Finally
             principal.Close()
             Ejecutar("DELETE FROM PRO_PROFORMAS WHERE CIA_CODIGO='01' AND PRO_NUMERO IN (990401,990402)")

@@ -240,13 +240,16 @@ Public Class LogisticaTests
             Dim cab = Filas("SELECT ORD_NUMERO,PRO_CODIGO,ENT_FACTURA FROM ENT_ENTRADAS WHERE CIA_CODIGO='01' AND ENT_NUMERO=:n", "n", CInt(numero))
             Assert.Equal(orden.ToString(), cab.Rows(0)("ORD_NUMERO"))
             Assert.Equal(Proveedor, cab.Rows(0)("PRO_CODIGO"))
-            Dim det = Filas("SELECT INV_CODIGO,ENT_CANTIDAD FROM ENT_DETALLE WHERE CIA_CODIGO='01' AND ENT_NUMERO=:n ORDER BY INV_CODIGO", "n", CInt(numero))
+            Dim det = Filas("SELECT INV_CODIGO,ENT_CANTIDAD,ENT_CONSECUTIVO FROM ENT_DETALLE WHERE CIA_CODIGO='01' AND ENT_NUMERO=:n ORDER BY INV_CODIGO", "n", CInt(numero))
             Assert.Equal({ArticuloA, ArticuloB}, Codigos(det))
             Assert.Equal({10D, 20D}, Cantidades(det))
+            Assert.NotEqual(det.Rows(0)("ENT_CONSECUTIVO"), det.Rows(1)("ENT_CONSECUTIVO"))
             Assert.Equal(antes + 10D, Stock(ArticuloA))
             Assert.Equal(Stock(ArticuloA), Kardex(ArticuloA))
             Assert.True(Fila(lista, "ENT_NUMERO", CInt(numero).ToString()) >= 0)
 
+            ' Dated on a day with no exchange rate, it still opens with its lines.
+            Ejecutar("UPDATE ENT_ENTRADAS SET ENT_FECHA='01/01/2001' WHERE CIA_CODIGO='01' AND ENT_NUMERO=:n", "n", CInt(numero))
             Dim lineas = 0
             Dim oc As String = Nothing
             AlAbrir(Of frmAddEntradas)(Sub(f)
@@ -258,6 +261,19 @@ Public Class LogisticaTests
             Assert.Equal(2, lineas)
             Assert.Equal(orden.ToString(), oc)
 
+            ' From the finished-product list, Editar opens the finished-product form on the entry.
+            Pulsar(principal, "Entrada Producto Terminado")
+            Dim listaPT = Hija(principal, "Entrada Producto Terminado")
+            Dim numeroPT As String = Nothing
+            AlAbrir(Of frmAddEntradas)(Sub(f) Pulsar(f, "Salir")) ' the supplies form, were it opened instead
+            AlAbrir(Of frmAddEntradasPT)(Sub(f)
+                                             numeroPT = f.txtNroEntrada.Text
+                                             Pulsar(f, "Salir")
+                                         End Sub)
+            Fila(listaPT, "ENT_NUMERO", CInt(numero).ToString())
+            Pulsar(listaPT, "Editar")
+            Assert.Equal(CInt(numero).ToString(), numeroPT)
+
             Respuesta = DialogResult.OK
             Fila(lista, "ENT_NUMERO", CInt(numero).ToString())
             Pulsar(lista, "Eliminar")
@@ -265,6 +281,38 @@ Public Class LogisticaTests
         Finally
             principal.Close()
             If numero IsNot Nothing Then Ejecutar("DELETE FROM ENT_DETALLE WHERE CIA_CODIGO='01' AND ENT_NUMERO=:n AND NOT EXISTS (SELECT 1 FROM ENT_ENTRADAS E WHERE E.CIA_CODIGO='01' AND E.ENT_NUMERO=:n2)", "n", CInt(numero), "n2", CInt(numero))
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Solicitud_de_almacen_nueva_cuyo_numero_tomo_otra_recibe_el_siguiente_y_no_pisa_la_otra()
+        Dim principal = Usuario.Principal()
+        Dim numero As String = Nothing, siguiente As String = Nothing
+        Try
+            Pulsar(principal, "Solicitud de Almacen")
+            Dim lista = Hija(principal, "Solicitud de Almacen")
+            AlAbrir(Of frmAddSolicitudAlmacen)(Sub(f)
+                                                   numero = f.txtNroSolicitud.Text
+                                                   ' Another user saves a request with the same number meanwhile.
+                                                   Ejecutar("INSERT INTO INV_SOLIALMACEN (CIA_CODIGO,SOLIAL_CODIGO,SOLIAL_NOMBRE) VALUES ('01',:n,'OTRO USUARIO')", "n", numero)
+                                                   f.txtNomSolicitante.Text = "SOLICITANTE LOGC"
+                                                   Pulsar(f, "Adicionar Fila")
+                                                   f.GridView1.SetRowCellValue(0, "SOLIAL_TARJETA", ArticuloA)
+                                                   f.GridView1.SetRowCellValue(0, "SOLIAL_CANTIDAD", 3)
+                                                   Pulsar(f, "Guardar")
+                                                   siguiente = f.txtNroSolicitud.Text
+                                                   Pulsar(f, "Guardar")
+                                               End Sub)
+            Pulsar(lista, "Nuevo")
+            Esperar()
+            Assert.Equal("OTRO USUARIO", Valor("SELECT SOLIAL_NOMBRE FROM INV_SOLIALMACEN WHERE CIA_CODIGO='01' AND SOLIAL_CODIGO=:n", "n", numero))
+            Assert.NotEqual(numero, siguiente)
+            Assert.Equal("SOLICITANTE LOGC", Valor("SELECT SOLIAL_NOMBRE FROM INV_SOLIALMACEN WHERE CIA_CODIGO='01' AND SOLIAL_CODIGO=:n", "n", siguiente))
+            Assert.Equal(3D, Valor("SELECT SOLIAL_CANTIDAD FROM INV_SOLIALMACEN_DETALLE WHERE CIA_CODIGO='01' AND SOLIAL_CODIGO=:n", "n", siguiente))
+        Finally
+            principal.Close()
+            Ejecutar("DELETE FROM INV_SOLIALMACEN_DETALLE WHERE CIA_CODIGO='01' AND SOLIAL_TARJETA=:a", "a", ArticuloA)
+            Ejecutar("DELETE FROM INV_SOLIALMACEN WHERE CIA_CODIGO='01' AND SOLIAL_NOMBRE IN ('OTRO USUARIO','SOLICITANTE LOGC')")
         End Try
     End Sub
 

@@ -57,7 +57,7 @@ Public Class TablasTests
     End Function
 
     <Fact>
-    Public Sub Familia_nueva_se_guarda_con_el_codigo_escrito()
+    Public Sub Familia_nueva_se_guarda_con_el_codigo_escrito_y_otra_nueva_con_ese_codigo_se_rechaza()
         Dim principal = Usuario.Principal()
         Try
             Dim codigo = Agregar(Of frmAddFamilias)(principal, "Familias", Function(f)
@@ -65,6 +65,15 @@ Public Class TablasTests
                                                                                  f.txtNombre.Text = "FAMILIA DE PRUEBA"
                                                                                  Return f.txtCodigo.Text
                                                                              End Function)
+            Assert.Equal("FAMILIA DE PRUEBA", Valor("SELECT FAM_NOMBRE FROM FAM_FAMILIAS WHERE FAM_CODIGO='" & codigo & "'"))
+            AlAbrir(Of frmAddFamilias)(Sub(f)
+                                           f.txtCodigo.Text = codigo
+                                           f.txtNombre.Text = "OTRA FAMILIA"
+                                           Pulsar(f, "Guardar")
+                                           Pulsar(f, "Salir")
+                                       End Sub)
+            Pulsar(Hija(principal, "Familias"), "Nuevo")
+            Assert.Contains("El Codigo ya Existe", Mensajes)
             Assert.Equal("FAMILIA DE PRUEBA", Valor("SELECT FAM_NOMBRE FROM FAM_FAMILIAS WHERE FAM_CODIGO='" & codigo & "'"))
         Finally
             principal.Close()

@@ -95,13 +95,16 @@ Public Module Usuario
     End Sub
 
     Private Sub Reloj_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Reloj.Tick
+        ' A message box is answered first and alone: one shown while a form loads lets the load end before the
+        ' form's action runs.
+        Dim caja = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Visible AndAlso f.GetType().Name.Contains("MessageBox"))
+        If caja IsNot Nothing Then
+            Relevar()
+            Responder(caja)
+            Return
+        End If
         For Each forma As Form In Application.OpenForms.Cast(Of Form)().ToArray()
             If Not forma.Visible Then Continue For
-            If forma.GetType().Name.Contains("MessageBox") Then
-                Relevar()
-                Responder(forma)
-                Continue For
-            End If
             For i = 0 To Pendientes.Count - 1
                 If Pendientes(i).Key.IsInstanceOfType(forma) Then
                     Dim accion = Pendientes(i).Value

@@ -141,7 +141,6 @@ Partial Public Class frmAddProforma
         Dim strconsulta As String
         Dim DATASET As DataSet
         Dim codigo As String
-        Dim salidaDevolucion As Integer = 1
         ' An empty grid leaves the function without Return True, so it returns False and the
         ' caller shows its error message.
         If GridView1.RowCount = 0 Then

@@ -163,7 +163,10 @@ Public Class frmAddEntradas
                             Msgx.Mensaje("Registro Guardado Exitosamente")
                             OBJ.LIMPIA(Me)
                         Else
+                            ' The header goes too, so the form stays open to save both again.
+                            objCdatos.Actualizar("DELETE FROM ENT_ENTRADAS WHERE CIA_CODIGO=:CIA AND ENT_NUMERO=:NUMERO", 4, New OracleClient.OracleParameter("CIA", m_CompaniaNet.Codigo), New OracleClient.OracleParameter("NUMERO", txtNroEntrada.Text.Trim))
                             Msgx.Mensaje("Error al Guardar el Registro")
+                            Exit Sub
                         End If
                     Else
                         Msgx.Mensaje("Error al Guardar el Registro")
@@ -189,6 +192,7 @@ Public Class frmAddEntradas
         FilaBus = Me.GridView1.GetDataRow(GridView1.FocusedRowHandle())
         Dim i As Integer
         Dim SQL As String
+        Dim Sentencias As New List(Of String)
         Try
             Me.GridView1.MoveFirst()
 
@@ -197,13 +201,14 @@ Public Class frmAddEntradas
                       NZ(FilaBus.Table.Rows(i).Item("ENT_CANTIDAD"), 0) & "," & _
                             NZ(FilaBus.Table.Rows(i).Item("ENT_COSTO"), 0) & ",'" & _
                             NZ(FilaBus.Table.Rows(i).Item("ENT_TOTAL"), 0) & "'," & _
-                            ProxConsecutivo.generarCOD("SELECT MAX(ENT_CONSECUTIVO)+1 FROM ENT_DETALLE WHERE CIA_CODIGO='" & m_CompaniaNet.Codigo & "'") & ")")
+                            (CDec(ProxConsecutivo.generarCOD("SELECT MAX(ENT_CONSECUTIVO)+1 FROM ENT_DETALLE WHERE CIA_CODIGO='" & m_CompaniaNet.Codigo & "'")) + i) & ")")
 
-                Call objCdatos.Guardar(SQL, 4)
+                Sentencias.Add(SQL)
 
             Next
-            Return (True)
+            Return objCdatos.GuardarTodo(Sentencias) = 1
         Catch ex As Exception
+            MsgBox(ex.Message)
             Return (False)
         End Try
     End Function

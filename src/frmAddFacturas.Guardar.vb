@@ -283,7 +283,10 @@ Partial Public Class frmAddFacturas
                             Msgx.Mensaje("Registro Guardado Exitosamente")
                             OBJ.LIMPIA(Me)
                         Else
+                            ' The header goes too, so the form stays open to save both again.
+                            objCdatos.Actualizar("DELETE FROM FAC_FACTURAS WHERE CIA_CODIGO=:CIA AND FAC_NUMERO=:NUMERO", 4, New OracleClient.OracleParameter("CIA", m_CompaniaNet.Codigo), New OracleClient.OracleParameter("NUMERO", txtNroFactura.Text.Trim))
                             Msgx.Mensaje("Error al Guardar el Registro")
+                            Exit Sub
                         End If
                     Else
                         Msgx.Mensaje("Error al Guardar el Registro")
@@ -292,8 +295,8 @@ Partial Public Class frmAddFacturas
                 End If
             End If
 
-            ' The form closes after a save, and after a new invoice whose lines failed; any other
-            ' failed check or statement, or an exception, keeps it open.
+            ' The form closes after a save; a failed check or statement, or an exception, keeps it
+            ' open.
             Dispose()
 
 

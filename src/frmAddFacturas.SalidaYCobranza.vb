@@ -230,11 +230,11 @@ Partial Public Class frmAddFacturas
             ds = objCdatos.Consultar(strsql, 4)
             If ds.Tables(0).Rows.Count = 1 Then
                 ' Series "002" pads the sequence to seven digits, so 43 becomes "0020000043".
-                ' Other series use the bare sequence.
+                ' Other series use the bare sequence, 1 for the first invoice, as on Load.
                 If cboSeries.Text = "002" Then
                     Me.txtNroFactura.Text = cboSeries.Text & ds.Tables(0).Rows(0)("Secuencia").ToString.PadLeft(7, "0"c)
                 Else
-                    Me.txtNroFactura.Text = cboSeries.Text & ds.Tables(0).Rows(0)("Secuencia").ToString
+                    Me.txtNroFactura.Text = cboSeries.Text & NZ(ds.Tables(0).Rows(0)("Secuencia"), 1)
                 End If
 
             End If

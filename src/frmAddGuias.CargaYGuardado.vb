@@ -206,7 +206,10 @@ Partial Public Class frmAddGuias
                             Msgx.Mensaje("Registro Guardado Exitosamente")
                             OBJ.LIMPIA(Me)
                         Else
+                            ' The header goes too, so the form stays open to save both again.
+                            objCdatos.Actualizar("DELETE FROM FAC_GUIAS WHERE CIA_CODIGO=:CIA AND FAC_GUIA_NUMERO=:NUMERO", 4, New OracleClient.OracleParameter("CIA", m_CompaniaNet.Codigo), New OracleClient.OracleParameter("NUMERO", txtNroGuia.Text.Trim))
                             Msgx.Mensaje("Error al Guardar el Registro")
+                            Exit Sub
                         End If
                     Else
                         Msgx.Mensaje("Error al Guardar el Registro")

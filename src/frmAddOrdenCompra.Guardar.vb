@@ -280,6 +280,7 @@ Partial Public Class frmAddOrdenCompra
             Next
             Return objCdatos.GuardarTodo(Sentencias) = 1
         Catch ex As Exception
+            MsgBox(ex.Message)
             Return False
         End Try
     End Function

@@ -215,8 +215,8 @@ Public Class frmConOrdenCompraPendientes
                 str = If(dt.Tables(0).Rows.Count > 0, dt.Tables(0).Rows(0)("ENT_NUMERO").ToString, "")
                 TempColum = Tempo.NewRow
                 TempColum("ORD_NUMERO") = ds.Tables(0).Rows(i)("ORD_NUMERO")
-                TempColum("ORD_FECHA") = ds.Tables(0).Rows(i)("ORD_FECHA").ToString
-                TempColum("ORD_FECHA_ENTREGA") = ds.Tables(0).Rows(i)("ORD_FECHA_ENTREGA").ToString
+                TempColum("ORD_FECHA") = ds.Tables(0).Rows(i)("ORD_FECHA")
+                TempColum("ORD_FECHA_ENTREGA") = ds.Tables(0).Rows(i)("ORD_FECHA_ENTREGA")
                 TempColum("PRO_CODIGO") = ds.Tables(0).Rows(i)("PRO_CODIGO").ToString
                 TempColum("PRO_NOMBRE") = ds.Tables(0).Rows(i)("PRO_NOMBRE").ToString
                 TempColum("ORD_MONEDA") = ds.Tables(0).Rows(i)("ORD_MONEDA").ToString

@@ -233,6 +233,9 @@ Public Class CobranzaConsultasTests
                  "('01'," & orden & ",'1094701',10,15,150,0,'PRIMERA',1,0,'202612'), ('01'," & orden & ",'1094701',5,10,50,0,'SEGUNDA',2,0,'202612')")
         ' An entry has received the order.
         Ejecutar("INSERT INTO ENT_ENTRADAS (CIA_CODIGO,ENT_NUMERO,ORD_NUMERO,PRO_CODIGO) SELECT '01',COALESCE(MAX(ENT_NUMERO),0)+1,'" & orden & "','JEPROV01' FROM ENT_ENTRADAS WHERE CIA_CODIGO='01'")
+        ' A later order with no delivery date and no lines yet.
+        Dim vacia = (CInt(orden) + 1).ToString
+        Ejecutar("INSERT INTO ORD_ORDEN_COMPRA (CIA_CODIGO,ORD_NUMERO,PRO_CODIGO,ORD_FECHA,ORD_TOTAL,ORD_ESTADO) VALUES ('01'," & vacia & ",'JEPROV01','05/12/2026',0,'V')")
         Dim principal = Usuario.Principal()
         Try
             ' "Orden de Compra" is also the caption of the Logistica item: click the Consultas one.
@@ -243,12 +246,14 @@ Public Class CobranzaConsultasTests
             Assert.Equal(New Object() {"PROVEEDOR SEGUIMIENTO JE", "CONTADO"}, New Object() {normal("PRO_NOMBRE"), normal("ORD_FORMA_PAGO")})
             Assert.Equal(236.0, normal("ORD_TOTAL"))
             Assert.Equal("Atendida", normal("ORD_SITUACION"))
+            Assert.Equal(New Object() {DBNull.Value, "En Espera"}, New Object() {lista.GridView1.GetDataRow(Fila(lista.GridView1, "ORD_NUMERO", vacia))("ORD_FECHA_ENTREGA"), lista.GridView1.GetDataRow(Fila(lista.GridView1, "ORD_NUMERO", vacia))("ORD_SITUACION")})
 
             Pulsar(lista, "Detallado")
             Dim total = lista.GridColumn17.FieldName
             Dim lineas = Enumerable.Range(0, lista.GridView1.RowCount).Where(Function(h) lista.GridView1.GetDataRow(h)("ORD_NUMERO").ToString = orden) _
                 .Select(Function(h) lista.GridView1.GetDataRow(h)).OrderBy(Function(r) r("ORD_NOTAS")).ToList()
             Assert.Equal(2, lineas.Count)
+            Assert.Equal(0.0, lista.GridView1.GetDataRow(Fila(lista.GridView1, "ORD_NUMERO", vacia))("ORD_COSTO"))
             Assert.Equal(New Object() {10.0, 15.0, 150.0}, New Object() {lineas(0)("ORD_CANTIDAD"), lineas(0)("ORD_COSTO"), lineas(0)(total)})
             Assert.Equal(New Object() {5.0, 10.0, 50.0}, New Object() {lineas(1)("ORD_CANTIDAD"), lineas(1)("ORD_COSTO"), lineas(1)(total)})
         Finally

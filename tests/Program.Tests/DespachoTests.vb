@@ -315,7 +315,7 @@ Public Class DespachoTests
     Public Sub Factura_nueva_con_dos_lineas_guarda_totales_salida_de_stock_y_cuenta_por_cobrar_se_omite_e_incluye_en_cobranza_se_imprime_y_Anular_devuelve_el_stock()
         Preparar()
         Dim principal = Usuario.Principal()
-        Dim numero As String = Nothing
+        Dim numero As String = Nothing, sinLineas As Integer = -1
         Try
             Pulsar(principal, "Facturas")
             Dim lista = Hija(principal, "Facturas")
@@ -323,6 +323,10 @@ Public Class DespachoTests
                                            numero = f.txtNroFactura.Text
                                            Elegir(Cliente)
                                            f.btnCliente.PerformClick()
+                                           ' Saved with no lines, no header stays and the form stays open.
+                                           Pulsar(f, "Guardar")
+                                           sinLineas = CInt(Valor("SELECT COUNT(*) FROM FAC_FACTURAS WHERE CIA_CODIGO='01' AND FAC_NUMERO='" & numero & "'"))
+                                           If f.IsDisposed Then Return
                                            ElegirArticulos("9200001", "9200002")
                                            Pulsar(f, "Adicionar Fila")
                                            Cantidad(f.GridView1, "9200001", 2)
@@ -331,6 +335,7 @@ Public Class DespachoTests
                                        End Sub)
             Pulsar(lista, "Nuevo")
             Esperar()
+            Assert.Equal(0, sinLineas)
             Assert.Contains("Registro Guardado Exitosamente", Mensajes)
             Dim cab = Filas("SELECT CLI_CLIENTE,FAC_TIPO_DOCUMENTO,FAC_ESTADO,FAC_SUBTOTAL,FAC_IMPUESTO,FAC_TOTAL,FAC_SALDO,FAC_MONTOLETRAS FROM FAC_FACTURAS WHERE CIA_CODIGO='01' AND FAC_NUMERO='" & numero & "'")
             Assert.Equal("JD01|FT|V|101.69|18.31|120|120|SON : CIENTO VEINTE CON 00/100 NUEVOS SOLES", Linea(cab.Rows(0)))
@@ -390,15 +395,16 @@ Public Class DespachoTests
     End Sub
 
     <Fact>
-    Public Sub Dos_boletas_nuevas_seguidas_toman_numeros_distintos_y_no_pisan_la_nota_de_venta_ni_la_factura()
+    Public Sub Dos_boletas_y_dos_facturas_nuevas_seguidas_toman_numeros_distintos_y_no_pisan_la_nota_de_venta()
         Preparar()
         Dim principal = Usuario.Principal()
         Dim numeros As New List(Of String)
         Try
             Pulsar(principal, "Facturas")
             Dim lista = Hija(principal, "Facturas")
-            For Each documento In {New With {.Tipo = "NV", .Cantidad = 1}, New With {.Tipo = "BV", .Cantidad = 2}, New With {.Tipo = "BV", .Cantidad = 3}, New With {.Tipo = "FT", .Cantidad = 4}}
+            For Each documento In {New With {.Tipo = "NV", .Cantidad = 1}, New With {.Tipo = "BV", .Cantidad = 2}, New With {.Tipo = "BV", .Cantidad = 3}, New With {.Tipo = "FT", .Cantidad = 4}, New With {.Tipo = "FT", .Cantidad = 5}}
                 AlAbrir(Of frmAddFacturas)(Sub(f)
+                                               f.cboTipoDoc.EditValue = "BV" ' the type is picked after another one
                                                f.cboTipoDoc.EditValue = documento.Tipo
                                                numeros.Add(f.txtNroFactura.Text)
                                                Elegir(Cliente)
@@ -416,7 +422,7 @@ Public Class DespachoTests
                               "(SELECT SUM(D.SAL_CANTIDAD) FROM SAL_SALIDAS S JOIN SAL_DETALLE D ON D.CIA_CODIGO=S.CIA_CODIGO AND D.SAL_NUMERO=S.SAL_NUMERO WHERE S.CIA_CODIGO=F.CIA_CODIGO AND S.SAL_FACTURA=F.FAC_NUMERO)," &
                               "(SELECT CXC_TIPO||' '||CXC_TOTAL FROM CXC_DOCUMENTOS C WHERE C.CIA_CODIGO=F.CIA_CODIGO AND C.CXC_NUMERO=F.FAC_NUMERO) " &
                               "FROM FAC_FACTURAS F WHERE F.CIA_CODIGO='01' AND F.CLI_CLIENTE='JD01' ORDER BY F.FAC_TOTAL")
-            Assert.Equal({numeros(0) & "|NV|10|1|1|NV 10", numeros(1) & "|BV|20|2|2|BV 20", numeros(2) & "|BV|30|3|3|BV 30", numeros(3) & "|FT|40|4|4|FT 40"}, documentos.Rows.Cast(Of DataRow).Select(AddressOf Linea).ToArray())
+            Assert.Equal({numeros(0) & "|NV|10|1|1|NV 10", numeros(1) & "|BV|20|2|2|BV 20", numeros(2) & "|BV|30|3|3|BV 30", numeros(3) & "|FT|40|4|4|FT 40", numeros(4) & "|FT|50|5|5|FT 50"}, documentos.Rows.Cast(Of DataRow).Select(AddressOf Linea).ToArray())
         Finally
             principal.Close()
             numeros.ForEach(AddressOf BorrarFactura)

@@ -322,7 +322,7 @@ Public Class LogisticaTests
         Try
             Pulsar(principal, "Entrada Suministros")
             Dim lista = Hija(principal, "Entrada Suministros")
-            Dim numero As String = Nothing, total As String = Nothing
+            Dim numero As String = Nothing, total As String = Nothing, sinLineas As Integer = -1
             AlAbrir(Of frmAddEntradas)(Sub(f)
                                            numero = f.txtNroEntrada.Text
                                            Elegir(Proveedor)
@@ -331,6 +331,10 @@ Public Class LogisticaTests
                                            f.btnBodega.PerformClick()
                                            Elegir("ECOMN")
                                            f.btnTipoMovi.PerformClick()
+                                           ' Saved with no lines, no header stays and the form stays open.
+                                           Pulsar(f, "Guardar")
+                                           sinLineas = CInt(Valor("SELECT COUNT(*) FROM ENT_ENTRADAS WHERE CIA_CODIGO='01' AND ENT_NUMERO=:n", "n", CInt(numero)))
+                                           If f.IsDisposed Then Return
                                            For i = 0 To 1
                                                Dim codigo = {ArticuloA, ArticuloB}(i)
                                                Pulsar(f.grd, "Nueva Fila")
@@ -345,6 +349,8 @@ Public Class LogisticaTests
                                            Pulsar(f, "Guardar")
                                        End Sub)
             Pulsar(lista, "Nuevo")
+            Assert.Equal(0, sinLineas)
+            Assert.Contains("No hay ningun registro en el detalle", Mensajes)
             Assert.Contains("Registro Guardado Exitosamente", Mensajes)
             Dim det = Filas("SELECT ENT_CANTIDAD,ENT_COSTO,ENT_TOTAL FROM ENT_DETALLE WHERE CIA_CODIGO='01' AND ENT_NUMERO=:n ORDER BY INV_CODIGO", "n", CInt(numero))
             Assert.Equal({1D, 50D, 50D, 4D, 7.5D, 30D}, det.Rows.Cast(Of DataRow)().SelectMany(Function(r) r.ItemArray.Select(Function(v) CDec(v))).ToArray())

@@ -194,6 +194,8 @@ Public Class frmAddEntradas
         Dim SQL As String
         Dim Sentencias As New List(Of String)
         Try
+            ' The lines are saved together, so each takes the company's next number plus its index.
+            Dim Consecutivo As Decimal = CDec(ProxConsecutivo.generarCOD("SELECT MAX(ENT_CONSECUTIVO)+1 FROM ENT_DETALLE WHERE CIA_CODIGO='" & m_CompaniaNet.Codigo & "'"))
             Me.GridView1.MoveFirst()
 
             For i = 0 To GridView1.RowCount - 1
@@ -201,7 +203,7 @@ Public Class frmAddEntradas
                       NZ(FilaBus.Table.Rows(i).Item("ENT_CANTIDAD"), 0) & "," & _
                             NZ(FilaBus.Table.Rows(i).Item("ENT_COSTO"), 0) & ",'" & _
                             NZ(FilaBus.Table.Rows(i).Item("ENT_TOTAL"), 0) & "'," & _
-                            (CDec(ProxConsecutivo.generarCOD("SELECT MAX(ENT_CONSECUTIVO)+1 FROM ENT_DETALLE WHERE CIA_CODIGO='" & m_CompaniaNet.Codigo & "'")) + i) & ")")
+                            (Consecutivo + i) & ")")
 
                 Sentencias.Add(SQL)
 
